@@ -1,0 +1,53 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtSay As System.Windows.Forms.TextBox
+    Friend WithEvents txtWhisper As System.Windows.Forms.TextBox
+    Friend WithEvents cboWhisper As System.Windows.Forms.ComboBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents FileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cboTeleports As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents cboAW As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
+    Friend WithEvents ToolStripStatusLabel1 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabel2 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents Timer2 As System.Windows.Forms.Timer
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents lblUsers2 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents OptionsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SettingsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AlwaysOnTopToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AlertsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HelpToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents AboutToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ExitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AWTimer As System.Windows.Forms.Timer
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents TeleportsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TeleportToToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ManageTeleportsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RememberCurrentCocationToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MakeThisHomeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btnMetAW As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripLabel3 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents Timer3 As System.Windows.Forms.Timer
+    Friend WithEvents ToolStripLabel1 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents TeleportHomeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BotToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RestartBotToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TeleportBackToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StartBotToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents KillBotToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripButton1 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents lblUsers As System.Windows.Forms.Label
+    Friend WithEvents CitizenQueriesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents chkFreeze As System.Windows.Forms.CheckBox
+    Friend WithEvents btnInc As System.Windows.Forms.Button
+End Class

@@ -1,0 +1,59 @@
+Partial Class frmAttributes
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label158 As System.Windows.Forms.Label
+    Friend WithEvents txtUniDefaultWorld As System.Windows.Forms.TextBox
+    Friend WithEvents lblUniAllowBotsCAV As System.Windows.Forms.Label
+    Friend WithEvents Label172 As System.Windows.Forms.Label
+    Friend WithEvents lblUniAllowTouristCAV As System.Windows.Forms.Label
+    Friend WithEvents Label168 As System.Windows.Forms.Label
+    Friend WithEvents lblUniAllowTourist As System.Windows.Forms.Label
+    Friend WithEvents lblUniA As System.Windows.Forms.Label
+    Friend WithEvents Label170 As System.Windows.Forms.Label
+    Friend WithEvents lblUniCitChangesAllowed As System.Windows.Forms.Label
+    Friend WithEvents Label174 As System.Windows.Forms.Label
+    Friend WithEvents Label176 As System.Windows.Forms.Label
+    Friend WithEvents lblUniUserList As System.Windows.Forms.Label
+    Friend WithEvents Label177 As System.Windows.Forms.Label
+    Friend WithEvents txtUniSearchTab As System.Windows.Forms.TextBox
+    Friend WithEvents Label166 As System.Windows.Forms.Label
+    Friend WithEvents txtUniCavPath2 As System.Windows.Forms.TextBox
+    Friend WithEvents Label179 As System.Windows.Forms.Label
+    Friend WithEvents txtUniCavPath As System.Windows.Forms.TextBox
+    Friend WithEvents Label178 As System.Windows.Forms.Label
+    Friend WithEvents txtUniNotepad As System.Windows.Forms.TextBox
+    Friend WithEvents Label180 As System.Windows.Forms.Label
+    Friend WithEvents lblDisableShadows As System.Windows.Forms.Label
+    Friend WithEvents Label182 As System.Windows.Forms.Label
+    Friend WithEvents btnUpdate As System.Windows.Forms.Button
+    Friend WithEvents chkCavTouristUni As System.Windows.Forms.CheckBox
+    Friend WithEvents chkCavCitUni As System.Windows.Forms.CheckBox
+    Friend WithEvents chkCavCitWorld As System.Windows.Forms.CheckBox
+    Friend WithEvents chkCavBotUni As System.Windows.Forms.CheckBox
+    Friend WithEvents chkCavBotWorld As System.Windows.Forms.CheckBox
+    Friend WithEvents chkCavTouristWorld As System.Windows.Forms.CheckBox
+    Friend WithEvents txtCavObjectPassword As System.Windows.Forms.TextBox
+    Friend WithEvents lblCavObjectPassword As System.Windows.Forms.Label
+    Friend WithEvents lblObjectRefresh As System.Windows.Forms.TextBox
+    Friend WithEvents cboCellDataLimit As System.Windows.Forms.ComboBox
+    Friend WithEvents btnChange As System.Windows.Forms.Button
+    Friend WithEvents lblRestrictedRadius As System.Windows.Forms.TextBox
+    Friend WithEvents lblMaxLightRadius As System.Windows.Forms.TextBox
+    Friend WithEvents cboWorldRating As System.Windows.Forms.ComboBox
+    Friend WithEvents cboMinVisibility As System.Windows.Forms.ComboBox
+    Friend WithEvents lblCAVobjectRefresh As System.Windows.Forms.TextBox
+    Friend WithEvents lblCameraZoom As System.Windows.Forms.TextBox
+    Friend WithEvents lblWorldWaitLimit As System.Windows.Forms.TextBox
+    Friend WithEvents lblMoverUsed As System.Windows.Forms.TextBox
+    Friend WithEvents lblMoverEmpty As System.Windows.Forms.TextBox
+    Friend WithEvents lblAvRefreshRate As System.Windows.Forms.TextBox
+    Friend WithEvents btnOk As System.Windows.Forms.Button
+    Friend WithEvents btnCancel As System.Windows.Forms.Button
+    Friend WithEvents lblGravity As System.Windows.Forms.TextBox
+    Friend WithEvents lblSlopeSlideMax As System.Windows.Forms.TextBox
+    Friend WithEvents lblSlopeSlideMin As System.Windows.Forms.TextBox
+    Friend WithEvents lblUnderwaterFriction As System.Windows.Forms.TextBox
+    Friend WithEvents lblFriction As System.Windows.Forms.TextBox
+    Friend WithEvents lblUnderwaterGravity As System.Windows.Forms.TextBox
+
+End Class

@@ -1,0 +1,52 @@
+Partial Class frmAttributes
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lblTerrainEleOffset As System.Windows.Forms.TextBox
+    Friend WithEvents lblTerrainSurfDiffuse As System.Windows.Forms.TextBox
+    Friend WithEvents lblTerrainSurfAmbi As System.Windows.Forms.TextBox
+    Friend WithEvents lblFogMin As System.Windows.Forms.TextBox
+    Friend WithEvents lblLightSourceSize As System.Windows.Forms.TextBox
+    Friend WithEvents lblLightPosZ As System.Windows.Forms.TextBox
+    Friend WithEvents lblLightPosY As System.Windows.Forms.TextBox
+    Friend WithEvents lblLightPosX As System.Windows.Forms.TextBox
+    Friend WithEvents lblFogDistance As System.Windows.Forms.TextBox
+    Friend WithEvents ColorDialog1 As System.Windows.Forms.ColorDialog
+    Friend WithEvents txtFogColor As System.Windows.Forms.Label
+    Friend WithEvents lblFogColorB As System.Windows.Forms.Label
+    Friend WithEvents lblFogColorG As System.Windows.Forms.Label
+    Friend WithEvents lblFogColorR As System.Windows.Forms.Label
+    Friend WithEvents lblFogColor As System.Windows.Forms.Label
+    Friend WithEvents txtAlternateColor As System.Windows.Forms.Label
+    Friend WithEvents txtDirectLight As System.Windows.Forms.Label
+    Friend WithEvents txtAmbiLight As System.Windows.Forms.Label
+    Friend WithEvents lblAlternateColor As System.Windows.Forms.Label
+    Friend WithEvents lblAmbiLight As System.Windows.Forms.Label
+    Friend WithEvents lblDirectLight As System.Windows.Forms.Label
+    Friend WithEvents txtSkyTop As System.Windows.Forms.Label
+    Friend WithEvents txtSkyEast As System.Windows.Forms.Label
+    Friend WithEvents txtSkyWest As System.Windows.Forms.Label
+    Friend WithEvents txtSkySouth As System.Windows.Forms.Label
+    Friend WithEvents txtSkyNorth As System.Windows.Forms.Label
+    Friend WithEvents txtSkyBottom As System.Windows.Forms.Label
+    Friend WithEvents lblSkyNorth As System.Windows.Forms.Label
+    Friend WithEvents lblSkySouth As System.Windows.Forms.Label
+    Friend WithEvents lblSkyWest As System.Windows.Forms.Label
+    Friend WithEvents lblSkyEast As System.Windows.Forms.Label
+    Friend WithEvents lblSkyTop As System.Windows.Forms.Label
+    Friend WithEvents lblSkyBottom As System.Windows.Forms.Label
+    Friend WithEvents lblLay1SpeedZ As System.Windows.Forms.TextBox
+    Friend WithEvents lblLay1SpeedX As System.Windows.Forms.TextBox
+    Friend WithEvents lblLay1Opacity As System.Windows.Forms.TextBox
+    Friend WithEvents lblLay1Tile As System.Windows.Forms.TextBox
+    Friend WithEvents lblLay2Opacity As System.Windows.Forms.TextBox
+    Friend WithEvents lblLay2Tile As System.Windows.Forms.TextBox
+    Friend WithEvents lblLay2SpeedZ As System.Windows.Forms.TextBox
+    Friend WithEvents lblLay2SpeedX As System.Windows.Forms.TextBox
+    Friend WithEvents lblLay3SpeedX As System.Windows.Forms.TextBox
+    Friend WithEvents lblLay3SpeedZ As System.Windows.Forms.TextBox
+    Friend WithEvents lblLay3Tile As System.Windows.Forms.TextBox
+    Friend WithEvents lblLay3Opacity As System.Windows.Forms.TextBox
+    Friend WithEvents TabPage6 As System.Windows.Forms.TabPage
+    Friend WithEvents GroupBox12 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox11 As System.Windows.Forms.GroupBox
+End Class

@@ -1,0 +1,4 @@
+Partial Public Class frmAttributes
+    Inherits System.Windows.Forms.Form
+
+End Class

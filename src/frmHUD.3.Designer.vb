@@ -1,0 +1,4 @@
+Partial Class frmHUD
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,54 @@
+Partial Class frmQuery
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents lblStatus As System.Windows.Forms.Label
+    Friend WithEvents txtWorld As System.Windows.Forms.TextBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents txtCoords As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents txtOwner As System.Windows.Forms.TextBox
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents txtAction As System.Windows.Forms.TextBox
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents txtDescription As System.Windows.Forms.TextBox
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents txtModel As System.Windows.Forms.TextBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents chk5x5 As System.Windows.Forms.RadioButton
+    Friend WithEvents chk3x3 As System.Windows.Forms.RadioButton
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents btnStop As System.Windows.Forms.Button
+    Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents CopyCoordsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CopyModelToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CopyDescriptionToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CopyActionToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CopyOwnerToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CopyBuildTimeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CopyObjectIDToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents CopyToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents dg As System.Windows.Forms.DataGridView
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents lblStop As System.Windows.Forms.Label
+    Friend WithEvents chkSort As System.Windows.Forms.CheckBox
+    Friend WithEvents CoordsNS As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Model As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Desc As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Action As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents OwnerID As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Built As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ObjID As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents chkDump As System.Windows.Forms.CheckBox
+    Friend WithEvents btnLoadDump As System.Windows.Forms.Button
+End Class
