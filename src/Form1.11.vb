@@ -29,7 +29,7 @@ Partial Public Class Form1
                     ElseIf tmpFunc1 = Result.PARAM_MISSING_1 Then
                         ' UsersArr rows hold the citizen number in column 0 and the name in column
                         ' 1.
-                        For Each user In UsersArr
+                        For Each user As Object In UsersArr
                             If (user(0) = sublist(0)) Then 'if match is found
                                 sender_name = user(1) ' get sender's name
                                 Exit For

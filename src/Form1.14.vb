@@ -227,7 +227,7 @@ Partial Public Class Form1
             WriteLog("Immigration Officer: " & tmp, True)
         End If
     End Sub
-    Private Sub AW_EventObjectAdded(ByVal sender As AW.Instance)
+    Public Sub AW_EventObjectAdded(ByVal sender As AW.Instance)
         If frmAttributes.Visible Then
             ' Each added object refreshes the attributes form if it is visible.
             frmAttributes.GetAttributes()

@@ -127,17 +127,17 @@ Partial Public Class Form1
 
         Try
             'find the user in My userlist that just moved
-            Dim my_index As Integer = greeterAW.GetInt(AW.Attributes.MySession)
+            Dim my_index As Integer = sender.GetInt(AW.Attributes.AvatarSession)
             For Each temp_string() As String In users_aw
                 ' Index 1 of each entry holds the session number, and index 5 receives the
                 ' position text.
                 If temp_string(1) = my_index Then
 
-                    z = sender.GetInt(AW.Attributes.MyZ) / 1000
-                    x = sender.GetInt(AW.Attributes.MyX) / 1000
-                    y = sender.GetInt(AW.Attributes.MyY) / 1000
+                    z = sender.GetInt(AW.Attributes.AvatarZ) / 1000
+                    x = sender.GetInt(AW.Attributes.AvatarX) / 1000
+                    y = sender.GetInt(AW.Attributes.AvatarY) / 1000
 
-                    hdg = sender.GetInt(AW.Attributes.MyYaw) / 10
+                    hdg = sender.GetInt(AW.Attributes.AvatarYaw) / 10
 
                     ' Each value keeps two decimals, so 12.346 becomes 12.35.
                     z = CDbl(Format(z, "0.00"))

@@ -134,21 +134,18 @@ Partial Public Class Form1
                     ' These are the IP values treated as "no address", so no geo lookup is
                     ' attempted for them.
                     If strIP <> "0.0.0.0" And strIP <> "" And strIP <> "N/A" Then
-                        ' The string needs at least 15 pipe-separated fields. Field 0 is the
-                        ' country code, 1 the country name, and 4 the hostname.
+                        ' The string needs at least 15 pipe-separated fields, in GeoLocation's
+                        ' order. Field 0 is the country name, 1 the country code, and 4 the
+                        ' hostname.
                         Dim arrGeoInfoArr As String() = arrGeoInfo.Split("|")
-                        countryName = arrGeoInfoArr(1)
-                        countryCode = arrGeoInfoArr(0)
+                        countryName = arrGeoInfoArr(0)
+                        countryCode = arrGeoInfoArr(1)
                         regionName = arrGeoInfoArr(2)
                         city = arrGeoInfoArr(3)
                         strHostname = arrGeoInfoArr(4)
-                        longitude = arrGeoInfoArr(5)
-                        latitude = arrGeoInfoArr(6)
                         continent = arrGeoInfoArr(7)
                         region = arrGeoInfoArr(8)
                         postalCode = arrGeoInfoArr(9)
-                        ' Latitude and longitude are assigned twice. Fields 10 and 11 overwrite
-                        ' fields 5 and 6, so the later pair is what gets printed.
                         latitude = arrGeoInfoArr(10)
                         longitude = arrGeoInfoArr(11)
                         capital = arrGeoInfoArr(12)

@@ -551,7 +551,7 @@ Partial Public Class Form1
         Try
             ' Existing HUD elements are destroyed first so rebuilding them does not stack
             ' duplicates.
-            greeterAW.HudDestroy(0, 656)
+            greeterAW.HudDestroy(0, HUD_ID & 656)
 
             If hud10 = True Then
 

@@ -463,48 +463,48 @@ Partial Public Class Form1
                             HUDCreate1(sessionNum, True)
                         Case CStr(HUD_ID) & CStr(602)
                             HUDCreate2(sessionNum, True)
-                        Case 603
+                        Case CStr(HUD_ID) & CStr(603)
                             HUDCreate3(sessionNum, True)
-                        Case 604
+                        Case CStr(HUD_ID) & CStr(604)
                             HUDCreate4(sessionNum, True)
-                        Case 605
+                        Case CStr(HUD_ID) & CStr(605)
                             HUDCreate5(sessionNum, True)
-                        Case 606
+                        Case CStr(HUD_ID) & CStr(606)
                             HUDCreate6(sessionNum, True)
-                        Case 607
+                        Case CStr(HUD_ID) & CStr(607)
                             HUDCreate7(sessionNum, True)
-                        Case 608
+                        Case CStr(HUD_ID) & CStr(608)
                             HUDCreate8(sessionNum, True)
-                        Case 609
+                        Case CStr(HUD_ID) & CStr(609)
                             HUDCreate9(sessionNum, True)
-                        Case 610
+                        Case CStr(HUD_ID) & CStr(610)
                             HUDCreate10(sessionNum, True)
-                        Case 655
+                        Case CStr(HUD_ID) & CStr(655)
                             HUDCreateHide(sessionNum, True)
                     End Select
                 Else
                     Select Case HudElementId
-                        Case 601
+                        Case CStr(HUD_ID) & CStr(601)
                             HUDCreatePic1(sessionNum, True)
-                        Case 602
+                        Case CStr(HUD_ID) & CStr(602)
                             HUDCreatePic2(sessionNum, True)
-                        Case 603
+                        Case CStr(HUD_ID) & CStr(603)
                             HUDCreatePic3(sessionNum, True)
-                        Case 604
+                        Case CStr(HUD_ID) & CStr(604)
                             HUDCreatePic4(sessionNum, True)
-                        Case 605
+                        Case CStr(HUD_ID) & CStr(605)
                             HUDCreatePic5(sessionNum, True)
-                        Case 606
+                        Case CStr(HUD_ID) & CStr(606)
                             HUDCreatePic6(sessionNum, True)
-                        Case 607
+                        Case CStr(HUD_ID) & CStr(607)
                             HUDCreatePic7(sessionNum, True)
-                        Case 608
+                        Case CStr(HUD_ID) & CStr(608)
                             HUDCreatePic8(sessionNum, True)
-                        Case 609
+                        Case CStr(HUD_ID) & CStr(609)
                             HUDCreatePic9(sessionNum, True)
-                        Case 610
+                        Case CStr(HUD_ID) & CStr(610)
                             HUDCreatePic10(sessionNum, True)
-                        Case 656
+                        Case CStr(HUD_ID) & CStr(656)
                             HUDCreatePicHide(sessionNum, True)
                             Return
                     End Select

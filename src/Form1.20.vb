@@ -1463,7 +1463,7 @@ Partial Public Class Form1
                             ' Entries are matched by the stored name at index 0, not by session.
                             ' Entries added under the same name from another session therefore
                             ' match too.
-                            For Each value As Object In HUDusers
+                            For Each value As Object In HUDusers.ToArray()
                                 If value(0) = str_HUDuser Then
                                     HUDusers.Remove(value)
                                 End If
@@ -1525,7 +1525,7 @@ Partial Public Class Form1
                     ' Entries are removed by name. An error here stays inside this empty Catch and
                     ' is not logged.
                     If str_HUDuser <> Nothing Then
-                        For Each value As Object In HUDusers
+                        For Each value As Object In HUDusers.ToArray()
                             If value(0) = str_HUDuser Then
                                 HUDusers.Remove(value)
                             End If

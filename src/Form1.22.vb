@@ -375,7 +375,6 @@ Partial Public Class Form1
 
         Try
             LoginForm1.Enter_AW()
-            AWworld()
 
         Catch ex As Exception
         End Try

@@ -387,7 +387,11 @@ Partial Public Class Form1
         txtSay.Focus()
     End Sub
 
-    Public Sub WriteLog(ByVal mesg As String, ByVal tid As Boolean)
+    Public Sub WriteLog(ByVal log As String, ByVal mesg As String)
+        frmHUD.WriteLog(log, mesg)
+    End Sub
+
+    Public Sub WriteLog(ByVal mesg As String, Optional ByVal tid As Boolean = False)
         Dim tr As System.IO.StreamWriter
         Dim name_file As String
         mesg = Trim(mesg)

@@ -874,4 +874,55 @@ Partial Public Class Form1
         End Try
     End Sub
 
+    ' The three logs open in frmLogViewer, whose own menu items of the same names load them.
+    Private Sub CurrentLogToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CurrentLogToolStripMenuItem.Click
+        frmLogViewer.Show()
+        frmLogViewer.CurrentLogToolStripMenuItem.PerformClick()
+    End Sub
+
+    Private Sub OldLogsToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles OldLogsToolStripMenuItem.Click
+        frmLogViewer.Show()
+        frmLogViewer.OlderLogsToolStripMenuItem.PerformClick()
+    End Sub
+
+    Private Sub UserInformationLogToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles UserInformationLogToolStripMenuItem.Click
+        frmLogViewer.Show()
+        frmLogViewer.UserInformationLogToolStripMenuItem.PerformClick()
+    End Sub
+
+    ' frmSeed seeds in the world named by its txtWorld; "at bot location" also gets the bot's
+    ' position in the "12.34N 5W 0a" form WhereAmI keeps.
+    Private Sub SeedToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SeedToolStripMenuItem.Click
+        WhereAmI()
+        frmSeed.txtWorld.Text = greeterAW.Attributes.WorldName
+        frmSeed.txtCoords.Text = curr_z & " " & curr_x & " " & curr_y
+        frmSeed.Show()
+    End Sub
+
+    Private Sub SeedAObjectAtLocationToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SeedAObjectAtLocationToolStripMenuItem.Click
+        frmSeed.txtWorld.Text = greeterAW.Attributes.WorldName
+        frmSeed.Show()
+    End Sub
+
+    ' The chat menu opens only over a selection, in the frozen view while it is shown.
+    Private Sub TranslateToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TranslateToolStripMenuItem.Click
+        If txtFreezeAW.Visible Then
+            TranslateAW(txtFreezeAW.SelectedText)
+        Else
+            TranslateAW(txtAW.SelectedText)
+        End If
+    End Sub
+
+    Private Sub WorldRightsToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles WorldRightsToolStripMenuItem.Click
+        frmWorldRights.Show()
+    End Sub
+
+    Private Sub btnEject_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnEject.Click
+        frmEject.Show()
+    End Sub
+
+    Private Sub btnTeleport_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnTeleport.Click
+        frmTeleportUser.Show()
+    End Sub
+
 End Class

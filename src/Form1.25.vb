@@ -50,6 +50,69 @@ Partial Public Class Form1
     End Class
 #End Region
 
-    Private Delegate Sub DutyCheck(ByVal text As String, ByVal bold As Boolean)
+    ''' <summary>
+    ''' Shows the counters the arrival and departure handlers keep: the total in lblUsers and
+    ''' citizens and bots apart in lblUsers2, or "No users near the bot" when both are 0.
+    ''' </summary>
+    Public Sub CountUsersAW()
+        Dim intUsers As Integer = int_citsAW + int_botsAW
+
+        If int_citsAW = 0 And int_botsAW = 0 Then
+            lblUsers.Text = "No users near the bot"
+            lblUsers2.Text = "No users near the bot"
+        Else
+            If intUsers = 1 Then
+                lblUsers.Text = CStr(intUsers) & " user near the bot"
+            Else
+                lblUsers.Text = CStr(intUsers) & " users near the bot"
+            End If
+            lblUsers2.Text = "Citizens: " & CStr(int_citsAW) & "  Bots: " & CStr(int_botsAW)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Peacekeeper option "Click on avatar to get user info": when a peacekeeper session recorded
+    ''' on arrival (int_PK, int_PKcit) clicks an avatar, the USER INFO block that a pick in the
+    ''' visitor list writes to txtAW is built for the clicked avatar and whispered to the clicker
+    ''' line by line.
+    ''' </summary>
+    Public Sub AW_EventAvatarClick(ByVal sender As AW.IInstance)
+        Try
+            Dim ClickerSession As Integer = sender.Attributes.AvatarSession
+            Dim ClickedSession As Integer = sender.Attributes.ClickedSession
+
+            If (user = 911) And frmSettings.chkAvatarClickPK.Checked Then
+                If ClickerSession <> 0 And (ClickerSession = int_PK Or ClickerSession = int_PKcit) Then
+                    Dim ClickedName As String = Nothing
+                    For Each usersLine As String() In users_aw
+                        If usersLine(1) = ClickedSession Then
+                            ClickedName = usersLine(0)
+                            Exit For
+                        End If
+                    Next
+                    If ClickedName = Nothing Then Exit Sub
+
+                    ' The block is whatever cboAW_SelectedIndexChanged appends to txtAW for the
+                    ' clicked name. Picking the name that is already selected raises no event, so
+                    ' the handler is called directly then.
+                    Dim BlockStart As Integer = Len(txtAW.Text)
+                    If CType(cboAW.SelectedItem, String) = ClickedName Then
+                        cboAW_SelectedIndexChanged(cboAW, EventArgs.Empty)
+                    Else
+                        cboAW.SelectedItem = ClickedName
+                    End If
+                    Dim UserInfo As String = Mid(txtAW.Text, BlockStart + 1)
+
+                    For Each InfoLine As String In UserInfo.Split(New Char() {ControlChars.Cr, ControlChars.Lf}, StringSplitOptions.RemoveEmptyEntries)
+                        ' The star rules around the block are left out.
+                        If InfoLine.Trim.Trim("*"c) <> "" Then
+                            sender.Whisper(ClickerSession, InfoLine.Replace(vbTab, " ").Trim)
+                        End If
+                    Next
+                End If
+            End If
+        Catch ex As Exception
+        End Try
+    End Sub
 
 End Class

@@ -104,7 +104,7 @@ Partial Public Class Form1
             lngZ = sender.Attributes.AvatarZ / 1000
             lngX = sender.Attributes.AvatarX / 1000
             lngY = sender.Attributes.AvatarY / 1000
-            Dim intYaw As Integer = sender.Attributes.AvatarYaw
+            Dim intYaw As Integer = sender.Attributes.AvatarYaw / 10
             ' Format returns a string that is converted back to Double, so this only rounds to two
             ' decimals. Trailing zeros are lost again: 12500 / 1000 = 12.5 becomes "12.50" and
             ' then 12.5.
@@ -140,6 +140,7 @@ Partial Public Class Form1
             users_aw.Add(New String() {AvName, AvSession, "", AvCit, AvPriv, (lngA & " " & lngN & " " & lngE & " " & intYaw), citizen_name, ""})
             cboAW.Items.Add(AvName)
             frmTeleportUser.cboEjectName.Items.Add(AvName)
+            frmEject.cboEjectName.Items.Add(AvName)
             frmConference.AddUsers()
             ' Set after the row is added and before notices, so the owner's own arrival is
             ' recognised at the bot_owner_Session <> AvSession test below.

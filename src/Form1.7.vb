@@ -219,6 +219,7 @@ Partial Public Class Form1
             cboAW.Items.Remove(AvatarName)
 
             frmTeleportUser.cboEjectName.Items.Remove(AvatarName)
+            frmEject.cboEjectName.Items.Remove(AvatarName)
 
             ' Conference errors are swallowed so the chat list, whisper list and counters below
             ' are still updated.

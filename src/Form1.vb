@@ -55,7 +55,6 @@ Partial Public Class Form1
     Public str_CompleteName As String 'complete name (spaces)
 
     'geotracking/iso language variables
-    Private country As CountryLookup
     Public ISO_language As String
     Public str_LastUser As String
     'geotracking

@@ -862,6 +862,7 @@ Public Class LoginForm1
 
             AddHandler Form1.greeterAW.EventWorldInfo, AddressOf Form1.AW_EventWorldInfo
             AddHandler Form1.greeterAW.CallbackHudResult, AddressOf Form1.AW_OnCallbackHudCreate
+            AddHandler Form1.greeterAW.EventObjectAdd, AddressOf Form1.AW_EventObjectAdded
 
 
             Form1.greeterAW.Attributes.LoginName = Form1.bot_name
@@ -1185,7 +1186,7 @@ Public Class LoginForm1
       Form1.CheckCTRights()
       End If
 
-        If chkGlobal.Checked = True And chkInvisible.Checked = False Then
+        If Form1.enter_global = True And Form1.bol_GlobalInvisible = False Then
             Form1.greeterAW.Attributes.MyX = Form1.int_x
             Form1.greeterAW.Attributes.MyY = Form1.int_y
             Form1.greeterAW.Attributes.MyZ = Form1.int_z
@@ -1212,7 +1213,7 @@ Public Class LoginForm1
                         Exit Sub
                 End Select
             End If
-        ElseIf chkGlobal.Checked = False Then
+        ElseIf Form1.enter_global = False Then
             Form1.greeterAW.Attributes.MyX = Form1.int_x
             Form1.greeterAW.Attributes.MyY = Form1.int_y
             Form1.greeterAW.Attributes.MyZ = Form1.int_z

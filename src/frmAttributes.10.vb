@@ -641,27 +641,27 @@ Partial Public Class frmAttributes
         If Not "0123456789".IndexOf(e.KeyChar) <> -1 Then e.Handled = True
     End Sub
 
-    Private Sub lblWaterOpacity_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub lblWaterOpacity_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles lblWaterOpacity.KeyPress
         If Not "0123456789".IndexOf(e.KeyChar) <> -1 Then e.Handled = True
     End Sub
 
-    Private Sub lblWaterLevel_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub lblWaterLevel_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles lblWaterLevel.KeyPress
         If Not "0123456789,.-".IndexOf(e.KeyChar) <> -1 Then e.Handled = True
     End Sub
 
-    Private Sub lblWaterWaveMovement_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub lblWaterWaveMovement_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles lblWaterWaveMovement.KeyPress
         If Not "0123456789,.-".IndexOf(e.KeyChar) <> -1 Then e.Handled = True
     End Sub
 
-    Private Sub lblWaterSurfaceMovement_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub lblWaterSurfaceMovement_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles lblWaterSurfaceMovement.KeyPress
         If Not "0123456789,.-".IndexOf(e.KeyChar) <> -1 Then e.Handled = True
     End Sub
 
-    Private Sub lblWaterMovementSpeed_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub lblWaterMovementSpeed_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles lblWaterMovementSpeed.KeyPress
         If Not "0123456789,.".IndexOf(e.KeyChar) <> -1 Then e.Handled = True
     End Sub
 
-    Private Sub lblWaterViewDistance_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub lblWaterViewDistance_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles lblWaterViewDistance.KeyPress
         If Not "0123456789".IndexOf(e.KeyChar) <> -1 Then e.Handled = True
     End Sub
 

@@ -8,7 +8,7 @@ Partial Public Class frmAttributes
     ''' Runs when the form loads. The icon is set before the attributes are read, so it is already
     ''' in place if reading them fails.
     ''' </summary>
-    Private Sub frmAttributes_Load(sender As Object, e As EventArgs)
+    Private Sub frmAttributes_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         Me.Icon = My.Resources.EARTH 'Load up icon
         ' Attributes are read on every load. Anything changed by EnableRights stays changed only

@@ -173,10 +173,10 @@ Partial Public Class frmAttributes
 
             int_WorldObjectRefresh = savedAttributes(9)
 
-            ' When bol_Radix is True, the unit suffix is left off and the bare number is shown.
+            ' When ct is True, the unit suffix is left off and the bare number is shown.
             ' The same rule applies to every unit label below, whichever way round the test is
             ' written.
-            If bol_Radix = False Then
+            If ct = False Then
                 lblObjectRefresh.Text = int_WorldObjectRefresh & " minutes"
             Else
                 lblObjectRefresh.Text = int_WorldObjectRefresh
@@ -184,7 +184,7 @@ Partial Public Class frmAttributes
 
             int_WorldRestrictedRadius = savedAttributes(10)
 
-            If bol_Radix = False Then
+            If ct = False Then
                 lblRestrictedRadius.Text = int_WorldRestrictedRadius & " meters"
             Else
                 lblRestrictedRadius.Text = int_WorldRestrictedRadius
@@ -192,7 +192,7 @@ Partial Public Class frmAttributes
 
             int_WorldMaxLightRadius = savedAttributes(11)
 
-            If bol_Radix = False Then
+            If ct = False Then
                 lblMaxLightRadius.Text = int_WorldMaxLightRadius & " meters"
             Else
                 lblMaxLightRadius.Text = int_WorldMaxLightRadius
@@ -215,7 +215,7 @@ Partial Public Class frmAttributes
 
             End If
 
-            If bol_Radix = False Then
+            If ct = False Then
                 lblCellDataLimit.Text = int_CellLimit & str_cell
             Else
                 ' In this mode the combo box is selected by its exact text. The item must read
@@ -241,7 +241,7 @@ Partial Public Class frmAttributes
             lblWorldRating.Text = WorldRating
             cboWorldRating.SelectedItem = WorldRating
 
-            ' Unlike the other distances, this label always carries " meters" whatever bol_Radix
+            ' Unlike the other distances, this label always carries " meters" whatever ct
             ' is. The combo box is matched on the same "<n> meters" text.
             int_WorldMinimumVisibility = savedAttributes(14)
             lblMinVisibility.Text = int_WorldMinimumVisibility & " meters"
@@ -249,7 +249,7 @@ Partial Public Class frmAttributes
 
             int_AvatarRefresh = savedAttributes(15)
 
-            If bol_Radix = True Then
+            If ct = True Then
                 lblAvRefreshRate.Text = int_AvatarRefresh
             Else
                 lblAvRefreshRate.Text = int_AvatarRefresh & " time(s)/second"
@@ -257,7 +257,7 @@ Partial Public Class frmAttributes
 
             int_WorldMoverEmptyResetTimeout = savedAttributes(16)
 
-            If bol_Radix = False Then
+            If ct = False Then
                 lblMoverEmpty.Text = int_WorldMoverEmptyResetTimeout & " seconds"
             Else
                 lblMoverEmpty.Text = int_WorldMoverEmptyResetTimeout
@@ -265,7 +265,7 @@ Partial Public Class frmAttributes
 
             int_WorldMoverUsedResetTimeout = savedAttributes(17)
 
-            If bol_Radix = False Then
+            If ct = False Then
                 lblMoverUsed.Text = int_WorldMoverUsedResetTimeout & " seconds"
             Else
                 lblMoverUsed.Text = int_WorldMoverUsedResetTimeout
@@ -273,7 +273,7 @@ Partial Public Class frmAttributes
 
             int_WorldWaitLimit = savedAttributes(18)
 
-            If bol_Radix = False Then
+            If ct = False Then
                 lblWorldWaitLimit.Text = int_WorldWaitLimit & " seconds"
             Else
                 lblWorldWaitLimit.Text = int_WorldWaitLimit
@@ -283,7 +283,7 @@ Partial Public Class frmAttributes
             ' 150 or 150%.
             sng_CameraZoom = savedAttributes(19)
 
-            If bol_Radix = True Then
+            If ct = True Then
                 lblCameraZoom.Text = sng_CameraZoom * 100
             Else
                 lblCameraZoom.Text = (sng_CameraZoom * 100) & "%"
@@ -291,7 +291,7 @@ Partial Public Class frmAttributes
 
             int_CavObjectRefresh = savedAttributes(20)
 
-            If bol_Radix = True Then
+            If ct = True Then
                 lblCAVobjectRefresh.Text = int_CavObjectRefresh
             Else
                 lblCAVobjectRefresh.Text = int_CavObjectRefresh & " minutes"
@@ -562,7 +562,7 @@ Partial Public Class frmAttributes
 
             sng_WorldSlopeSlideMin = savedAttributes(52)
 
-            If bol_Radix = False Then
+            If ct = False Then
                 lblSlopeSlideMin.Text = sng_WorldSlopeSlideMin & " degrees"
             Else
                 lblSlopeSlideMin.Text = sng_WorldSlopeSlideMin
@@ -571,7 +571,7 @@ Partial Public Class frmAttributes
 
             sng_WorldSlopeSlideMax = savedAttributes(53)
 
-            If bol_Radix = False Then
+            If ct = False Then
                 lblSlopeSlideMax.Text = sng_WorldSlopeSlideMax & " degrees"
             Else
                 lblSlopeSlideMax.Text = sng_WorldSlopeSlideMax
@@ -603,7 +603,7 @@ Partial Public Class frmAttributes
 
             sng_WorldTerrain_Offset = savedAttributes(57)
 
-            If bol_Radix = False Then
+            If ct = False Then
                 lblTerrainEleOffset.Text = sng_WorldTerrain_Offset & " meters"
             Else
                 lblTerrainEleOffset.Text = sng_WorldTerrain_Offset
@@ -638,14 +638,14 @@ Partial Public Class frmAttributes
             End If
 
             int_FogMin = savedAttributes(64)
-            If bol_Radix = False Then
+            If ct = False Then
                 lblFogMin.Text = int_FogMin & " meters"
             Else
                 lblFogMin.Text = int_FogMin
             End If
 
             int_FogMax = savedAttributes(65)
-            If bol_Radix = False Then
+            If ct = False Then
                 lblFogDistance.Text = int_FogMax & " meters"
             Else
                 lblFogDistance.Text = int_FogMax
@@ -658,9 +658,9 @@ Partial Public Class frmAttributes
             sng_WorldLight_Z = savedAttributes(68)
             lblLightPosZ.Text = sng_WorldLight_Z
 
-            ' The light source draw size is shown as a percentage unless bol_Radix is set.
+            ' The light source draw size is shown as a percentage unless ct is set.
             int_WorldLight_DrawSize = savedAttributes(69)
-            If bol_Radix = False Then
+            If ct = False Then
                 lblLightSourceSize.Text = int_WorldLight_DrawSize & "%"
             Else
                 lblLightSourceSize.Text = int_WorldLight_DrawSize
@@ -775,21 +775,21 @@ Partial Public Class frmAttributes
             lblWaterOpacity.Text = int_WorldWater_Opacity
 
             sng_WorldWater_Level = savedAttributes(84)
-            If bol_Radix = False Then
+            If ct = False Then
                 lblWaterLevel.Text = sng_WorldWater_Level & " meters"
             Else
                 lblWaterLevel.Text = sng_WorldWater_Level
             End If
 
             sng_WorldWater_WaveMove = savedAttributes(85)
-            If bol_Radix = False Then
+            If ct = False Then
                 lblWaterWaveMovement.Text = sng_WorldWater_WaveMove & " meters"
             Else
                 lblWaterWaveMovement.Text = sng_WorldWater_WaveMove
             End If
 
             sng_WorldWater_SurfaceMove = savedAttributes(86)
-            If bol_Radix = False Then
+            If ct = False Then
                 lblWaterSurfaceMovement.Text = sng_WorldWater_SurfaceMove & " meters"
             Else
                 lblWaterSurfaceMovement.Text = sng_WorldWater_SurfaceMove
@@ -799,7 +799,7 @@ Partial Public Class frmAttributes
             lblWaterMovementSpeed.Text = sng_WorldWater_Speed
 
             int_WorldWater_Visibility = savedAttributes(88)
-            If bol_Radix = False Then
+            If ct = False Then
                 lblWaterViewDistance.Text = int_WorldWater_Visibility & " meters"
             Else
                 lblWaterViewDistance.Text = int_WorldWater_Visibility

@@ -83,4 +83,23 @@ Public Class frmFont
 
     End Sub ' DrawItem
 
+    ''' <summary>
+    ''' Gives both chat boxes the picked family, keeping their size and style.
+    ''' </summary>
+    Private Sub btnApply_Click(sender As System.Object, e As System.EventArgs) Handles btnApply.Click
+        If cboFont.SelectedItem IsNot Nothing Then
+            Form1.txtAW.Font = New Font(CStr(cboFont.SelectedItem), Form1.txtAW.Font.Size, Form1.txtAW.Font.Style)
+            Form1.txtFreezeAW.Font = New Font(CStr(cboFont.SelectedItem), Form1.txtFreezeAW.Font.Size, Form1.txtFreezeAW.Font.Style)
+        End If
+    End Sub
+
+    Private Sub btnOK_Click(sender As System.Object, e As System.EventArgs) Handles btnOK.Click
+        btnApply_Click(sender, e)
+        Me.Close()
+    End Sub
+
+    Private Sub btnCancel_Click(sender As System.Object, e As System.EventArgs) Handles btnCancel.Click
+        Me.Close()
+    End Sub
+
 End Class

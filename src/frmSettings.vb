@@ -245,9 +245,9 @@ Public Class frmSettings
 
             Form1.Jump_Enabled = qSettings.GetSetting("Jumps/Enabled", 0)
             Form1.Jump_MaxPoints = qSettings.GetSetting("Jumps/MaxJumps", "50")
-            Form1.Jump_Prefix = qSettings.GetSetting("Jumps/Prefix", "<j/")
-            Form1.Jump_Create = qSettings.GetSetting("Jumps/Create", "create")
-            Form1.Jump_Delete = qSettings.GetSetting("Jumps/Delete", "delete")
+            Form1.Jump_Prefix = qSettings.GetSetting("Jumps/Prefix", "<j")
+            Form1.Jump_Create = qSettings.GetSetting("Jumps/Create", "/create")
+            Form1.Jump_Delete = qSettings.GetSetting("Jumps/Delete", "/delete")
             Form1.Jump_List = qSettings.GetSetting("Jumps/List", "/list")
             Form1.Jump_Random = qSettings.GetSetting("Jumps/Random", "/random")
             Form1.Jump_Info = qSettings.GetSetting("Jumps/Info", "/info")
