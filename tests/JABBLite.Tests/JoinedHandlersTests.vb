@@ -1,0 +1,247 @@
+Imports System.Diagnostics
+Imports System.Net
+Imports System.Net.Sockets
+Imports System.Text
+
+' The handlers of issue 7, each reached the way the program joins it (its menu item, button or
+' event), with the bot logged in to the server stand-in (stubs/AWServer) on a loopback port.
+<TestFixture>
+Public Class JoinedHandlersTests
+
+    Private _server As Process
+    Private ReadOnly _output As New StringBuilder
+    Private _worldFile As String
+
+    Private Const World As String =
+        "[universe]" & vbLf & "UniverseWelcomeMessage=Welcome" & vbLf &
+        "[citizens]" & vbLf & "1|Lead Owner|secret|" & vbLf & "2|Alice|alicepw|" & vbLf & "3|Bob|bobpw|" & vbLf & "4|Carol|carolpw|" & vbLf &
+        "[world Testworld]" & vbLf & "WorldTitle=Joined world" & vbLf & "WorldAvatarRefreshRate=10" & vbLf & "WorldBotsRight=*" & vbLf &
+        "WorldBuildRight=*" & vbLf & "WorldEjectRight=1 7" & vbLf & "Caretakers=1" & vbLf
+
+    Private Function ServerOutput() As String
+        SyncLock _output
+            Return _output.ToString()
+        End SyncLock
+    End Function
+
+    Private Sub Server(ByVal line As String)
+        _server.StandardInput.WriteLine(line)
+        _server.StandardInput.Flush()
+    End Sub
+
+    ''' <summary>
+    ''' Answers the next dialog that is not one of the program's forms (a message box, or an input
+    ''' box given the text), as a user would press its OK button.
+    ''' </summary>
+    Private Function AnswerDialog(ByVal text As String) As Timer
+        Dim answer As New Timer With {.Interval = 200}
+        AddHandler answer.Tick, Sub()
+                                    For Each open As Form In Application.OpenForms
+                                        If open.GetType.Namespace <> "JABB_Lite" AndAlso open.Visible Then
+                                            For Each box As TextBox In open.Controls.OfType(Of TextBox)()
+                                                box.Text = text
+                                            Next
+                                            Dim ok As Button = If(TryCast(open.AcceptButton, Button), open.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.Text.Replace("&", "") = "OK"))
+                                            answer.Stop()
+                                            If ok IsNot Nothing Then ok.PerformClick() Else open.Close()
+                                            Exit For
+                                        End If
+                                    Next
+                                End Sub
+        answer.Start()
+        Return answer
+    End Function
+
+    <OneTimeSetUp>
+    Public Sub LogIn()
+        Dim probe As New TcpListener(IPAddress.Loopback, 0)
+        probe.Start()
+        Dim port As Integer = CType(probe.LocalEndpoint, IPEndPoint).Port
+        probe.Stop()
+        _worldFile = Path.Combine(Path.GetTempPath(), "joined-world-" & port & ".txt")
+        File.WriteAllText(_worldFile, World)
+        Dim exe As String = DataPath("AWServer.exe")
+        Dim onMono As Boolean = Type.GetType("Mono.Runtime") IsNot Nothing
+        Dim info As New ProcessStartInfo(If(onMono, "mono", exe), If(onMono, """" & exe & """ ", "") & port & " """ & _worldFile & """")
+        info.UseShellExecute = False
+        info.RedirectStandardInput = True
+        info.RedirectStandardOutput = True
+        _server = Process.Start(info)
+        AddHandler _server.OutputDataReceived, Sub(s, e)
+                                                   SyncLock _output
+                                                       _output.AppendLine(e.Data)
+                                                   End SyncLock
+                                               End Sub
+        _server.BeginOutputReadLine()
+        Assert.IsTrue(PumpUntil(Function() ServerOutput().Contains("listening"), 20), "server did not start")
+
+        ' Form1 takes its size from the settings (0 when missing).
+        Dim settings As New JABB_Lite.QuickNDirtyXML.Settings
+        settings.PutSetting("Settings/FormHeight", 600)
+        settings.PutSetting("Settings/FormWidth", 900)
+        If Forms.Form1.KillBotToolStripMenuItem.Enabled Then Forms.Form1.KillBotToolStripMenuItem.PerformClick()
+        Dim login = Forms.LoginForm1
+        login.Show()
+        login.txtCitNR.Text = "1"
+        login.txtPW.Text = "secret"
+        login.txtBotName.Text = "Joiner"
+        login.txtWorld.Text = "Testworld"
+        login.txtCoords.Text = ""
+        login.chkGlobal.Checked = False
+        Forms.Form1.UNIHost = "127.0.0.1"
+        Forms.Form1.UNIPort = port
+        login.OK.PerformClick()
+        Assert.IsTrue(PumpUntil(Function() ServerOutput().Contains("Enter Testworld") AndAlso Forms.Form1.greeterAW IsNot Nothing, 20), "bot did not enter: " & ServerOutput())
+        PumpUntil(Function() False, 1)
+    End Sub
+
+    <OneTimeTearDown>
+    Public Sub StopServer()
+        Try
+            _server.Kill()
+        Catch ex As Exception
+        End Try
+        File.Delete(_worldFile)
+    End Sub
+
+    <Test>
+    Public Sub ViewLogsOpenTheCurrentAndUserInformationLogsInTheLogViewer()
+        Directory.CreateDirectory(DataPath("Logs"))
+        Dim current As String = DataPath("Logs\" & Now.Year & "-" & Format(Now.Month, "00") & ".txt")
+        File.AppendAllText(current, "current log marker" & vbCrLf)
+        Forms.Form1.CurrentLogToolStripMenuItem.PerformClick()
+        Assert.IsTrue(Forms.frmLogViewer.Visible)
+        StringAssert.Contains("current log marker", Forms.frmLogViewer.rtbLogs.Text)
+
+        Using box As New RichTextBox
+            box.Text = "user info marker"
+            box.SaveFile(DataPath("Logs\UserInfo.rtf"))
+        End Using
+        Forms.Form1.UserInformationLogToolStripMenuItem.PerformClick()
+        StringAssert.Contains("user info marker", Forms.frmLogViewer.rtbLogs.Text)
+        Forms.frmLogViewer.Close()
+    End Sub
+
+    <Test>
+    Public Sub SeedMenuItemsAddTheObjectAtTheBotAndAtTypedCoordinates()
+        Forms.Form1.SeedToolStripMenuItem.PerformClick()
+        Assert.AreEqual("Testworld", Forms.frmSeed.txtWorld.Text)
+        StringAssert.StartsWith("0N 0W 0a", Forms.frmSeed.txtCoords.Text)
+        Dim answer As Timer = AnswerDialog("")
+        Forms.frmSeed.btnOK.PerformClick()
+        answer.Stop()
+        Assert.IsTrue(PumpUntil(Function() ServerOutput().Contains("ObjectAdd") AndAlso ServerOutput().Contains("at x=0 y=0 z=0"), 10), ServerOutput())
+
+        Forms.Form1.SeedAObjectAtLocationToolStripMenuItem.PerformClick()
+        Assert.AreEqual("Testworld", Forms.frmSeed.txtWorld.Text)
+        Forms.frmSeed.txtCoords.Text = "1.5N 2W"
+        answer = AnswerDialog("")
+        Forms.frmSeed.btnOK.PerformClick()
+        answer.Stop()
+        Assert.IsTrue(PumpUntil(Function() ServerOutput().Contains("at x=2000 y=0 z=1500"), 10), ServerOutput())
+    End Sub
+
+    <Test>
+    Public Sub TranslateOnTheSelectedChatTextPrintsTheTranslation()
+        Dim form1 = Forms.Form1
+        form1.ISO_language = "es"
+        form1.txtAW.AppendText("Alice:" & vbTab & "good morning" & vbCrLf)
+        form1.txtAW.Select(form1.txtAW.Text.IndexOf("good morning"), "good morning".Length)
+        form1.TranslateToolStripMenuItem.PerformClick()
+        StringAssert.Contains("[es] Translated from English:  [es] good morning", form1.txtAW.Text)
+    End Sub
+
+    <Test>
+    Public Sub WorldRightsOpensWithTheWorldsRights()
+        Forms.Form1.WorldRightsToolStripMenuItem.PerformClick()
+        Assert.IsTrue(Forms.frmWorldRights.Visible)
+        Assert.AreEqual("1 7", Forms.frmWorldRights.txtEject.Text)
+        Forms.frmWorldRights.Close()
+    End Sub
+
+    <Test>
+    Public Sub EjectButtonEjectsAPersonPresent()
+        Server("arrive Bob citizen=3 ip=127.0.0.2")
+        Assert.IsTrue(PumpUntil(Function() Forms.frmEject.cboEjectName.Items.Contains("Bob"), 10), "Bob not offered for eject")
+        Forms.Form1.btnEject.PerformClick()
+        Assert.IsTrue(Forms.frmEject.Visible)
+        Forms.frmEject.cboEjectName.SelectedItem = "Bob"
+        Forms.frmEject.chkEject5mins.Checked = True
+        Forms.frmEject.btnEject.PerformClick()
+        Assert.IsTrue(PumpUntil(Function() ServerOutput().Contains("WorldEject Bob"), 10), ServerOutput())
+    End Sub
+
+    <Test>
+    Public Sub TeleportButtonTeleportsAPersonPresent()
+        Server("arrive Alice citizen=2 ip=127.0.0.3")
+        Assert.IsTrue(PumpUntil(Function() Forms.frmTeleportUser.cboEjectName.Items.Contains("Alice"), 10), "Alice not offered")
+        Forms.Form1.btnTeleport.PerformClick()
+        Assert.IsTrue(Forms.frmTeleportUser.Visible)
+        Forms.frmTeleportUser.cboEjectName.SelectedItem = "Alice"
+        Forms.frmTeleportUser.txtCoords.Text = "Testworld 2N 3W 0a"
+        Forms.frmTeleportUser.btnTeleport.PerformClick()
+        Assert.IsTrue(PumpUntil(Function() ServerOutput().Contains("Teleport Alice") AndAlso ServerOutput().Contains("to x=3000"), 10), ServerOutput())
+        Forms.frmTeleportUser.Close()
+    End Sub
+
+    <Test>
+    Public Sub HudPresetSavedWithButton4IsListedAndReloadsItsValues()
+        File.Delete(DataPath("HUD-Presets.txt"))
+        Dim hud = Forms.frmHUD
+        hud.Show()
+        hud.txtPicHUD1.Text = "http://127.0.0.1/sign.png"
+        hud.trkTranspHUD1.Value = hud.trkTranspHUD1.Minimum
+        hud.txtPicHUDShow.Text = "http://127.0.0.1/open.png"
+        Dim answer As Timer = AnswerDialog("Evening")
+        hud.Button4.PerformClick()
+        answer.Stop()
+        Assert.IsTrue(hud.cboPreset.Items.Contains("Evening"), "preset not listed")
+
+        hud.txtPicHUD1.Text = "changed"
+        hud.txtPicHUDShow.Text = "changed"
+        hud.cboPreset.SelectedItem = "Evening"
+        Assert.AreEqual("http://127.0.0.1/sign.png", hud.txtPicHUD1.Text)
+        Assert.AreEqual("http://127.0.0.1/open.png", hud.txtPicHUDShow.Text)
+        hud.Close()
+        File.Delete(DataPath("HUD-Presets.txt"))
+    End Sub
+
+    <Test>
+    Public Sub AttributesWindowOpensFilled()
+        Forms.frmAttributes.Show()
+        Assert.AreEqual("Joined world", Forms.frmAttributes.txtTitle.Text)
+        Forms.frmAttributes.Close()
+    End Sub
+
+    <Test>
+    Public Sub FontPickedInFrmFontShowsInTheChatBox()
+        Dim font = Forms.frmFont
+        Dim before As Font = Forms.Form1.txtAW.Font
+        font.Show()
+        Dim other As String = font.cboFont.Items.Cast(Of String)().First(Function(name) name <> Forms.Form1.txtAW.Font.FontFamily.Name AndAlso New FontFamily(name).IsStyleAvailable(Forms.Form1.txtAW.Font.Style))
+        font.cboFont.SelectedItem = other
+        font.btnOK.PerformClick()
+        Assert.AreEqual(other, Forms.Form1.txtAW.Font.FontFamily.Name)
+        Assert.AreEqual(other, Forms.Form1.txtFreezeAW.Font.FontFamily.Name)
+        Assert.IsFalse(font.Visible)
+        Forms.Form1.txtAW.Font = before
+        Forms.Form1.txtFreezeAW.Font = before
+    End Sub
+
+    <Test>
+    Public Sub JumpPointMadeAfterAMoveStoresThePlaceAndHeadingMovedTo()
+        Dim form1 = Forms.Form1
+        form1.Jump_Regular = True
+        ' Jump point names are unique, and the points of earlier runs are loaded at login.
+        Dim pointName As String = "porch" & Now.Ticks Mod 100000
+        Server("arrive Carol citizen=4 x=1000 y=0 z=-2000 yaw=900 ip=127.0.0.4")
+        Assert.IsTrue(PumpUntil(Function() form1.cboAW.Items.Contains("Carol"), 10), "Carol did not arrive")
+        Server("move Carol 3000 500 5000 1800")
+        PumpUntil(Function() False, 2)
+        Server("say Carol <j/create " & pointName)
+        Dim ini As String = DataPath("JumpPoints-" & form1.Jump_World & ".ini")
+        Assert.IsTrue(PumpUntil(Function() File.Exists(ini) AndAlso File.ReadAllText(ini).Contains(pointName), 10), "no jump point: " & ServerOutput())
+        StringAssert.Contains(pointName & "=5N 3W 0.5a 180", File.ReadAllText(ini))
+        File.Delete(ini)
+    End Sub
+End Class
