@@ -235,9 +235,9 @@ Partial Public Class Form1
         End If
         ' Get saved Settings
         Dim settings As New QuickNDirtyXML.Settings
-        ' A missing setting falls back to 0 for size and position.
-        Me.Height = settings.GetSetting("Settings/FormHeight", 0)
-        Me.Width = settings.GetSetting("Settings/FormWidth", 0)
+        ' A missing setting keeps the designer's size and falls back to 0 for the position.
+        Me.Height = settings.GetSetting("Settings/FormHeight", Me.Height)
+        Me.Width = settings.GetSetting("Settings/FormWidth", Me.Width)
         Me.Top = settings.GetSetting("Settings/FormX", 0)
         Me.Left = settings.GetSetting("Settings/FormY", 0)
         old_changes = settings.GetSetting("Settings/Changes", 0)

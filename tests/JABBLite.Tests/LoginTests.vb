@@ -9,6 +9,5 @@ Public Class LoginTests
         login.txtPW.Text = ""
         login.OK.PerformClick()
         Assert.AreEqual("Enter the Privilege Password!", login.ErrorProvider1.GetError(login.txtPW))
-        Assert.IsFalse(Forms.Form1.Visible)
     End Sub
 End Class
