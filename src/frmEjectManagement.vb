@@ -8,7 +8,7 @@ Public Class frmEjectManagement
     End Sub
 
     ''' <summary>
-    ''' Fills the list with the ejections the world server holds. WorldEjectionNext returns the
+    ''' Fills the list with the ejections the server holds. EjectionNext returns the
     ''' ejection after the one whose address is set, so the walk starts at address 0 and each
     ''' answer becomes the start of the next call; a nonzero Result ends the list.
     ''' </summary>
@@ -17,7 +17,7 @@ Public Class frmEjectManagement
         Try
             Dim result As Result
             Form1.greeterAW.Attributes.EjectionAddress = 0
-            result = Form1.greeterAW.WorldEjectionNext()
+            result = EjectionNext()
             Do While result = 0
                 Dim address As Integer = Form1.greeterAW.Attributes.EjectionAddress
                 Dim item As New ListViewItem(AddressText(address))
@@ -27,7 +27,7 @@ Public Class frmEjectManagement
                 ' The address is kept in Tag so Lift can hand it back to the server.
                 item.Tag = address
                 lvEjects.Items.Add(item)
-                result = Form1.greeterAW.WorldEjectionNext()
+                result = EjectionNext()
             Loop
         Catch ex As Exception
             MsgBox(ex.Message, , "Error!")
@@ -61,17 +61,26 @@ Public Class frmEjectManagement
         Try
             Dim result As Result
             Form1.greeterAW.Attributes.EjectionAddress = CInt(item.Tag)
-            result = Form1.greeterAW.WorldEjectionDelete()
+            result = EjectionDelete()
             If result = 0 Then
                 lvEjects.Items.Remove(item)
                 lblCount.Text = lvEjects.Items.Count & " ejections"
             Else
-                MsgBox("The eject of " & item.Text & " could not be lifted (" & result.ToString & ")", MsgBoxStyle.Exclamation, "Eject Management")
+                MsgBox("The eject of " & item.Text & " could not be lifted (" & result.ToString & ")", MsgBoxStyle.Exclamation, Me.Text)
             End If
         Catch ex As Exception
             MsgBox(ex.Message, , "Error!")
         End Try
     End Sub
+
+    ''' <summary>The world's ejections; frmEjectManagementUNI lists the universe's.</summary>
+    Protected Overridable Function EjectionNext() As Result
+        Return Form1.greeterAW.WorldEjectionNext()
+    End Function
+
+    Protected Overridable Function EjectionDelete() As Result
+        Return Form1.greeterAW.WorldEjectionDelete()
+    End Function
 
     Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
         Me.Close()

@@ -27,16 +27,7 @@ Public Class EjectFormsTests
         SaveSetting("Peacekeepers", "E-reports", "Date", "2000-01-01")
 
         Dim forms = JABB_Lite.My.MyProject.Forms
-        Dim acceptSave As New System.Windows.Forms.Timer With {.Interval = 300}
-        AddHandler acceptSave.Tick, Sub()
-                                        For Each open As Form In Application.OpenForms
-                                            If open.GetType.Name = "DialogForm" AndAlso open.AcceptButton IsNot Nothing Then
-                                                acceptSave.Stop()
-                                                CType(open.AcceptButton, Button).PerformClick()
-                                                Exit For
-                                            End If
-                                        Next
-                                    End Sub
+        Dim acceptSave As System.Windows.Forms.Timer = Nothing
         Try
             Dim report = forms.frmEjectReport
             report.Show()
@@ -63,7 +54,7 @@ Public Class EjectFormsTests
 
             report.ToolStripButton1.PerformClick()
             Application.DoEvents()
-            acceptSave.Start()
+            acceptSave = AnswerDialog()
             forms.frmPreview.ToolStripButton1.PerformClick()
 
             Dim saved As String = Path.Combine(folder, "E2001-02-03-07-01.rtf")
@@ -77,7 +68,7 @@ Public Class EjectFormsTests
                 StringAssert.Contains("spam spam", box.Text)
             End Using
         Finally
-            acceptSave.Stop()
+            If acceptSave IsNot Nothing Then acceptSave.Stop()
             forms.frmEjectReport.Close()
             settings.PutSetting("Eject/E_Path", oldPath)
             If oldDate = "" Then

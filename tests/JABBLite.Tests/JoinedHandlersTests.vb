@@ -1,16 +1,8 @@
-Imports System.Diagnostics
-Imports System.Net
-Imports System.Net.Sockets
-Imports System.Text
 
 ' The handlers of issue 7, each reached the way the program joins it (its menu item, button or
 ' event), with the bot logged in to the server stand-in (stubs/AWServer) on a loopback port.
 <TestFixture>
 Public Class JoinedHandlersTests
-
-    Private _server As Process
-    Private ReadOnly _output As New StringBuilder
-    Private _worldFile As String
 
     Private Const World As String =
         "[universe]" & vbLf & "UniverseWelcomeMessage=Welcome" & vbLf &
@@ -18,90 +10,25 @@ Public Class JoinedHandlersTests
         "[world Testworld]" & vbLf & "WorldTitle=Joined world" & vbLf & "WorldAvatarRefreshRate=10" & vbLf & "WorldBotsRight=*" & vbLf &
         "WorldBuildRight=*" & vbLf & "WorldEjectRight=1 7" & vbLf & "Caretakers=1" & vbLf
 
+    Private _server As ServerStandIn
+
     Private Function ServerOutput() As String
-        SyncLock _output
-            Return _output.ToString()
-        End SyncLock
+        Return _server.Output
     End Function
 
     Private Sub Server(ByVal line As String)
-        _server.StandardInput.WriteLine(line)
-        _server.StandardInput.Flush()
+        _server.Send(line)
     End Sub
-
-    ''' <summary>
-    ''' Answers the next dialog that is not one of the program's forms (a message box, or an input
-    ''' box given the text), as a user would press its OK button.
-    ''' </summary>
-    Private Function AnswerDialog(ByVal text As String) As Timer
-        Dim answer As New Timer With {.Interval = 200}
-        AddHandler answer.Tick, Sub()
-                                    For Each open As Form In Application.OpenForms
-                                        If open.GetType.Namespace <> "JABB_Lite" AndAlso open.Visible Then
-                                            For Each box As TextBox In open.Controls.OfType(Of TextBox)()
-                                                box.Text = text
-                                            Next
-                                            Dim ok As Button = If(TryCast(open.AcceptButton, Button), open.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.Text.Replace("&", "") = "OK"))
-                                            answer.Stop()
-                                            If ok IsNot Nothing Then ok.PerformClick() Else open.Close()
-                                            Exit For
-                                        End If
-                                    Next
-                                End Sub
-        answer.Start()
-        Return answer
-    End Function
 
     <OneTimeSetUp>
     Public Sub LogIn()
-        Dim probe As New TcpListener(IPAddress.Loopback, 0)
-        probe.Start()
-        Dim port As Integer = CType(probe.LocalEndpoint, IPEndPoint).Port
-        probe.Stop()
-        _worldFile = Path.Combine(Path.GetTempPath(), "joined-world-" & port & ".txt")
-        File.WriteAllText(_worldFile, World)
-        Dim exe As String = DataPath("AWServer.exe")
-        Dim onMono As Boolean = Type.GetType("Mono.Runtime") IsNot Nothing
-        Dim info As New ProcessStartInfo(If(onMono, "mono", exe), If(onMono, """" & exe & """ ", "") & port & " """ & _worldFile & """")
-        info.UseShellExecute = False
-        info.RedirectStandardInput = True
-        info.RedirectStandardOutput = True
-        _server = Process.Start(info)
-        AddHandler _server.OutputDataReceived, Sub(s, e)
-                                                   SyncLock _output
-                                                       _output.AppendLine(e.Data)
-                                                   End SyncLock
-                                               End Sub
-        _server.BeginOutputReadLine()
-        Assert.IsTrue(PumpUntil(Function() ServerOutput().Contains("listening"), 20), "server did not start")
-
-        ' Form1 takes its size from the settings (0 when missing).
-        Dim settings As New JABB_Lite.QuickNDirtyXML.Settings
-        settings.PutSetting("Settings/FormHeight", 600)
-        settings.PutSetting("Settings/FormWidth", 900)
-        If Forms.Form1.KillBotToolStripMenuItem.Enabled Then Forms.Form1.KillBotToolStripMenuItem.PerformClick()
-        Dim login = Forms.LoginForm1
-        login.Show()
-        login.txtCitNR.Text = "1"
-        login.txtPW.Text = "secret"
-        login.txtBotName.Text = "Joiner"
-        login.txtWorld.Text = "Testworld"
-        login.txtCoords.Text = ""
-        login.chkGlobal.Checked = False
-        Forms.Form1.UNIHost = "127.0.0.1"
-        Forms.Form1.UNIPort = port
-        login.OK.PerformClick()
-        Assert.IsTrue(PumpUntil(Function() ServerOutput().Contains("Enter Testworld") AndAlso Forms.Form1.greeterAW IsNot Nothing, 20), "bot did not enter: " & ServerOutput())
-        PumpUntil(Function() False, 1)
+        _server = New ServerStandIn(World)
+        _server.LogIn("Joiner", "Testworld")
     End Sub
 
     <OneTimeTearDown>
     Public Sub StopServer()
-        Try
-            _server.Kill()
-        Catch ex As Exception
-        End Try
-        File.Delete(_worldFile)
+        _server.Dispose()
     End Sub
 
     <Test>
@@ -127,7 +54,7 @@ Public Class JoinedHandlersTests
         Forms.Form1.SeedToolStripMenuItem.PerformClick()
         Assert.AreEqual("Testworld", Forms.frmSeed.txtWorld.Text)
         StringAssert.StartsWith("0N 0W 0a", Forms.frmSeed.txtCoords.Text)
-        Dim answer As Timer = AnswerDialog("")
+        Dim answer As Timer = AnswerDialog()
         Forms.frmSeed.btnOK.PerformClick()
         answer.Stop()
         Assert.IsTrue(PumpUntil(Function() ServerOutput().Contains("ObjectAdd") AndAlso ServerOutput().Contains("at x=0 y=0 z=0"), 10), ServerOutput())
@@ -135,7 +62,7 @@ Public Class JoinedHandlersTests
         Forms.Form1.SeedAObjectAtLocationToolStripMenuItem.PerformClick()
         Assert.AreEqual("Testworld", Forms.frmSeed.txtWorld.Text)
         Forms.frmSeed.txtCoords.Text = "1.5N 2W"
-        answer = AnswerDialog("")
+        answer = AnswerDialog()
         Forms.frmSeed.btnOK.PerformClick()
         answer.Stop()
         Assert.IsTrue(PumpUntil(Function() ServerOutput().Contains("at x=2000 y=0 z=1500"), 10), ServerOutput())

@@ -47,21 +47,7 @@ Public Class WebJobsTests
         ' The job downloads and moves files by names relative to the current folder.
         Environment.CurrentDirectory = Application.StartupPath
 
-        Dim answerYes As New System.Windows.Forms.Timer With {.Interval = 300}
-        AddHandler answerYes.Tick, Sub()
-                                       For Each open As Form In Application.OpenForms
-                                           If open.GetType.Name = "MessageBoxForm" Then
-                                               For Each control As Control In open.Controls
-                                                   If TypeOf control Is Button AndAlso control.Text.Replace("&", "") = "Yes" Then
-                                                       CType(control, Button).PerformClick()
-                                                       Exit Sub
-                                                   End If
-                                               Next
-                                               If open.AcceptButton IsNot Nothing Then CType(open.AcceptButton, Button).PerformClick()
-                                               Exit Sub
-                                           End If
-                                       Next
-                                   End Sub
+        Dim answerYes As System.Windows.Forms.Timer = Nothing
         Try
             File.WriteAllText(usersFile, "1 Oldname" & vbCrLf)
             Dim program = Forms.Form1
@@ -70,7 +56,7 @@ Public Class WebJobsTests
             Assert.That(program.UsersArr.Count, [Is].EqualTo(1), "the old Users.txt was not loaded")
 
             program.UpdateTheUserstxtFileToolStripMenuItem.Visible = True
-            answerYes.Start()
+            answerYes = AnswerDialog(caption:="Yes")
             program.UpdateTheUserstxtFileToolStripMenuItem.PerformClick()
             answerYes.Stop()
 
@@ -82,7 +68,7 @@ Public Class WebJobsTests
             Assert.That(program.UsersArr.Cast(Of String()).First(Function(u) u(1) = "Bram Stoker")(2), [Is].EqualTo("builder"))
             Assert.That(program.LastUserToolStripMenuItem.Text, [Is].EqualTo("Newest citizen encountered: Elena Ruiz #5"))
         Finally
-            answerYes.Stop()
+            If answerYes IsNot Nothing Then answerYes.Stop()
             Environment.CurrentDirectory = oldDirectory
             If File.Exists(usersFile) Then File.Delete(usersFile)
             If oldUsers IsNot Nothing Then File.WriteAllText(usersFile, oldUsers)
