@@ -143,9 +143,13 @@ Partial Public Class Form1
                         regionName = arrGeoInfoArr(2)
                         city = arrGeoInfoArr(3)
                         strHostname = arrGeoInfoArr(4)
+                        longitude = arrGeoInfoArr(5)
+                        latitude = arrGeoInfoArr(6)
                         continent = arrGeoInfoArr(7)
                         region = arrGeoInfoArr(8)
                         postalCode = arrGeoInfoArr(9)
+                        ' Latitude and longitude are assigned twice. Fields 10 and 11 overwrite
+                        ' fields 5 and 6, so the later pair is what gets printed.
                         latitude = arrGeoInfoArr(10)
                         longitude = arrGeoInfoArr(11)
                         capital = arrGeoInfoArr(12)

@@ -10,4 +10,26 @@ Public Class LoginTests
         login.OK.PerformClick()
         Assert.AreEqual("Enter the Privilege Password!", login.ErrorProvider1.GetError(login.txtPW))
     End Sub
+
+    <Test>
+    Public Sub WrongPrivilegePasswordShowsTheProgramsOwnMessage()
+        Using server As New ServerStandIn("[citizens]" & vbLf & "1|Lead Owner|secret|" & vbLf & "[world Testworld]" & vbLf & "WorldBotsRight=*" & vbLf)
+            If Forms.Form1.KillBotToolStripMenuItem.Enabled Then Forms.Form1.KillBotToolStripMenuItem.PerformClick()
+            Dim login = Forms.LoginForm1
+            login.Show()
+            login.txtCitNR.Text = "1"
+            login.txtPW.Text = "wrong"
+            login.txtBotName.Text = "Greeter"
+            login.txtWorld.Text = "Testworld"
+            Forms.Form1.UNIHost = "127.0.0.1"
+            Forms.Form1.UNIPort = server.Port
+            DialogText = Nothing
+            Dim answer = AnswerDialog()
+            login.OK.PerformClick()
+            Assert.IsTrue(PumpUntil(Function() DialogText IsNot Nothing, 20), "no message: " & server.Output)
+            answer.Stop()
+            StringAssert.Contains("Unable to login due to invalid password", DialogText)
+            Assert.IsFalse(server.Output.Contains("Enter Testworld"))
+        End Using
+    End Sub
 End Class

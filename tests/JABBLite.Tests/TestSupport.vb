@@ -28,6 +28,8 @@ Friend Module TestSupport
     ''' given the text, a file dialog) as a user would, with the button of that caption or its
     ''' accept button.
     ''' </summary>
+    Friend DialogText As String
+
     Friend Function AnswerDialog(Optional ByVal text As String = Nothing, Optional ByVal caption As String = "OK") As System.Windows.Forms.Timer
         Dim answer As New System.Windows.Forms.Timer With {.Interval = 200}
         AddHandler answer.Tick, Sub()
@@ -40,6 +42,9 @@ Friend Module TestSupport
                                             End If
                                             Dim press As Button = If(open.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.Text.Replace("&", "") = caption), TryCast(open.AcceptButton, Button))
                                             answer.Stop()
+                                            ' Mono draws a message box's text itself and keeps it in a field of the form.
+                                            DialogText = open.Text & " " & String.Join(" ", open.GetType.GetFields(Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).
+                                                Where(Function(f) f.FieldType Is GetType(String)).Select(Function(f) CStr(f.GetValue(open))))
                                             If press IsNot Nothing Then press.PerformClick() Else open.Close()
                                             Exit For
                                         End If
