@@ -81,4 +81,54 @@ Public Class EjectFormsTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Tools > Eject Management lists the world's ejection and Lift removes it from the server;
+    ''' Admin tools > Eject Management Universe does the same with the universe's ejection.
+    ''' </summary>
+    <Test>
+    Public Sub EjectManagementListsAndLiftsTheWorldsAndTheUniversesEjections()
+        Dim settingsFile As String = DataPath("settings.xml")
+        Dim settingsBackup As Byte() = If(File.Exists(settingsFile), File.ReadAllBytes(settingsFile), Nothing)
+        Dim universeFile As String = Nothing
+        Try
+            Using server As New ServerStandIn(
+                "[citizens]" & vbLf & "1|Lead Owner|secret|" & vbLf &
+                "[world Ejectworld]" & vbLf & "WorldAvatarRefreshRate=10" & vbLf & "WorldBotsRight=*" & vbLf & "Caretakers=1" & vbLf &
+                "[ejections Ejectworld]" & vbLf & "10.9.9.9|2000000000|1700000000|spammer" & vbLf &
+                "[universe ejections]" & vbLf & "10.8.8.8|2000000000|1700000000|universe spammer" & vbLf)
+                ' The login keeps a file of the universe's people, named for the port.
+                universeFile = DataPath("db-" & server.Port & ".txt")
+                server.LogIn("Ejector", "Ejectworld")
+
+                Forms.Form1.EjectManagementToolStripMenuItem.PerformClick()
+                Dim world = Forms.frmEjectManagement
+                Assert.AreEqual(1, world.lvEjects.Items.Count)
+                Assert.AreEqual("10.9.9.9", world.lvEjects.Items(0).Text)
+                Assert.AreEqual("spammer", world.lvEjects.Items(0).SubItems(3).Text)
+                world.lvEjects.Items(0).Selected = True
+                world.btnLift.PerformClick()
+                Assert.IsTrue(PumpUntil(Function() server.Output.Contains("WorldEjectionDelete 10.9.9.9"), 10), server.Output)
+                world.btnRefresh.PerformClick()
+                Assert.AreEqual(0, world.lvEjects.Items.Count)
+                world.Close()
+
+                Forms.Form1.EjectManagementUniverseToolStripMenuItem.PerformClick()
+                Dim universe = Forms.frmEjectManagementUNI
+                Assert.AreEqual(1, universe.lvEjects.Items.Count)
+                Assert.AreEqual("10.8.8.8", universe.lvEjects.Items(0).Text)
+                Assert.AreEqual("universe spammer", universe.lvEjects.Items(0).SubItems(3).Text)
+                universe.lvEjects.Items(0).Selected = True
+                universe.btnLift.PerformClick()
+                Assert.IsTrue(PumpUntil(Function() server.Output.Contains("UniverseEjectionDelete 10.8.8.8"), 10), server.Output)
+                universe.btnRefresh.PerformClick()
+                Assert.AreEqual(0, universe.lvEjects.Items.Count)
+                universe.Close()
+            End Using
+        Finally
+            If File.Exists(settingsFile) Then File.Delete(settingsFile)
+            If settingsBackup IsNot Nothing Then File.WriteAllBytes(settingsFile, settingsBackup)
+            If universeFile IsNot Nothing Then File.Delete(universeFile)
+        End Try
+    End Sub
+
 End Class

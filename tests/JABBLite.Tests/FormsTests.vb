@@ -49,4 +49,59 @@ Public Class FormsTests
         End Try
     End Sub
 
+    ''' <summary>Help > About opens the about box, which shows the program's version.</summary>
+    <Test>
+    Public Sub AboutBoxFromTheHelpMenuShowsTheVersion()
+        Forms.Form1.AboutToolStripMenuItem.PerformClick()
+        Assert.IsTrue(Forms.AboutBox1.Visible)
+        StringAssert.Contains(JABB_Lite.My.MyProject.Application.Info.Version.ToString, Forms.AboutBox1.LabelVersion.Text)
+        Forms.AboutBox1.Close()
+    End Sub
+
+    ''' <summary>Tools > Translate: the text goes through the translator stand-in, which marks it with the target language.</summary>
+    <Test>
+    Public Sub TranslateShowsTheTranslatorsAnswer()
+        Forms.Form1.TranslateToolStripMenuItem1.PerformClick()
+        Dim form = Forms.frmTranslate
+        form.txtText.Text = "good morning"
+        form.cboLanguage.SelectedItem = "es"
+        form.btnTranslate.PerformClick()
+        Assert.AreEqual("[es] good morning", form.txtTranslation.Text)
+        form.Close()
+    End Sub
+
+    ''' <summary>Tools > Reader: Read passes the text to the speech synthesizer, whose stand-in writes it to standard output.</summary>
+    <Test>
+    Public Sub ReaderSpeaksItsText()
+        Forms.Form1.ToolStripMenuItem11.PerformClick()
+        Dim form = Forms.frmReader
+        form.txtText.Text = "read this aloud"
+        Dim spoken As New StringWriter
+        Dim before As TextWriter = Console.Out
+        Console.SetOut(spoken)
+        Try
+            form.btnRead.PerformClick()
+        Finally
+            Console.SetOut(before)
+        End Try
+        StringAssert.StartsWith("[speech ", spoken.ToString)
+        StringAssert.Contains("] read this aloud", spoken.ToString)
+        form.Close()
+    End Sub
+
+    ''' <summary>
+    ''' The notice of EventsHUD (shown directly: Mono lacks the user32 call) stays for the Interval
+    ''' the caller sets, then closes itself.
+    ''' </summary>
+    <Test>
+    Public Sub HudNoticeClosesItselfAfterItsInterval()
+        Dim notice As New JABB_Lite.frmShowHUD
+        notice.Label1.Text = "Alice arrived"
+        notice.Timer1.Interval = 1500
+        notice.Show()
+        PumpUntil(Function() False, 1)
+        Assert.IsTrue(notice.Visible, "closed before its interval")
+        Assert.IsTrue(PumpUntil(Function() notice.IsDisposed, 3), "still open after its interval")
+    End Sub
+
 End Class
