@@ -215,6 +215,7 @@ Public Class frmQueryCits
                         Form1.txtAW.SelectedText = "Connection to the server is down!" & ControlChars.NewLine
                         Exit Sub
                     End If
+                    grr1 += 1
                     GoTo cont
                 End If
 

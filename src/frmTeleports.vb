@@ -247,9 +247,9 @@ Public Class frmTeleports
         Dim x As Integer
         Dim y As Integer
         Try
-            For y = 0 To (dgAlerts.Rows.Count - 2)
-                Dim y2 As Integer = y + 1
-                For x = y2 To (dgAlerts.Rows.Count - 2)
+            ' Counting down from the last row, so a removal never shifts a row still to be compared.
+            For y = (dgAlerts.Rows.Count - 1) To 1 Step -1
+                For x = 0 To y - 1
                     ' Only world, N-S, W-E and height are compared; yaw and description are
                     ' ignored. The earlier row is kept.
                     If dgAlerts.Rows(y).Cells(0).Value = dgAlerts.Rows(x).Cells(0).Value And
@@ -257,7 +257,8 @@ Public Class frmTeleports
                          dgAlerts.Rows(y).Cells(2).Value = dgAlerts.Rows(x).Cells(2).Value And
                         dgAlerts.Rows(y).Cells(3).Value = dgAlerts.Rows(x).Cells(3).Value Then
                         'this record has already been found
-                        dgAlerts.Rows.Remove(dgAlerts.Rows(x))
+                        dgAlerts.Rows.Remove(dgAlerts.Rows(y))
+                        Exit For
                     End If
                 Next
             Next
