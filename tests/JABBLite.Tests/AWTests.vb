@@ -21,9 +21,13 @@ Public Class AWTests
             Assert.IsTrue(PumpUntil(Function() server.Output.Contains("Whisper to Carol Ann#") AndAlso server.Output.Contains("""Welcome Carol Ann!"""), 20),
                           "no greeting: " & server.Output)
             Assert.IsTrue(Forms.Form1.cboAW.Items.Cast(Of Object).Any(Function(item) CStr(item).Contains("Carol Ann")), "not in the user list")
+            Assert.IsTrue(PumpUntil(Function() Forms.Form1.lblUsers.Text = "1 user near the bot", 10), "arrival not counted: " & Forms.Form1.lblUsers.Text)
 
             server.Send("say ""Carol Ann"" hello from Carol")
             Assert.IsTrue(PumpUntil(Function() Forms.Form1.txtAW.Text.Contains("hello from Carol"), 20), "chat not shown: " & Forms.Form1.txtAW.Text)
+
+            server.Send("leave ""Carol Ann""")
+            Assert.IsTrue(PumpUntil(Function() Forms.Form1.lblUsers.Text = "No users near the bot", 10), "departure not counted: " & Forms.Form1.lblUsers.Text)
         End Using
     End Sub
 End Class

@@ -156,6 +156,33 @@ Public Class JoinedHandlersTests
     End Sub
 
     <Test>
+    Public Sub StartBotAfterKillBotEntersInTheGlobalModeChosen()
+        Dim form1 = Forms.Form1
+        Dim oldHudWarn As Boolean = form1.HudWarn
+        form1.KillBotToolStripMenuItem.PerformClick()
+        Dim before As Integer = ServerOutput().Length
+        form1.enter_global = True
+        form1.bol_GlobalInvisible = False
+        ' The question whether to disable the HUDs in global mode is not this test's.
+        form1.HudWarn = False
+        Try
+            form1.StartBotToolStripMenuItem.PerformClick()
+            Assert.IsTrue(PumpUntil(Function() ServerOutput().Substring(before).Contains("StateChange"), 20), "bot did not enter: " & ServerOutput().Substring(before))
+            Dim entered As String = ServerOutput().Substring(before)
+            Assert.AreEqual(1, entered.Split({vbLf}, StringSplitOptions.None).Count(Function(line) line.Contains("] Enter Testworld global=True")), entered)
+            StringAssert.DoesNotContain("global=False", entered)
+            Assert.IsTrue(form1.bol_InGlobal, "not in global mode")
+            Assert.IsTrue(form1.KillBotToolStripMenuItem.Enabled, "Kill Bot not offered after the start")
+        Finally
+            form1.HudWarn = oldHudWarn
+            ' The other tests expect the bot in the world in normal mode; a normal entry leaves
+            ' bol_InGlobal as it was.
+            form1.bol_InGlobal = False
+            _server.LogIn("Joiner", "Testworld")
+        End Try
+    End Sub
+
+    <Test>
     Public Sub JumpPointMadeAfterAMoveStoresThePlaceAndHeadingMovedTo()
         Dim form1 = Forms.Form1
         form1.Jump_Regular = True

@@ -110,11 +110,11 @@ Friend Class ServerStandIn
     End Sub
 
     ''' <summary>Logs the bot in from the login window, as a user would, and waits until it has entered.</summary>
-    Friend Sub LogIn(ByVal botName As String, ByVal world As String)
+    Friend Sub LogIn(ByVal botName As String, ByVal world As String, Optional ByVal citizen As Integer = 1)
         If Forms.Form1.KillBotToolStripMenuItem.Enabled Then Forms.Form1.KillBotToolStripMenuItem.PerformClick()
         Dim login = Forms.LoginForm1
         login.Show()
-        login.txtCitNR.Text = "1"
+        login.txtCitNR.Text = CStr(citizen)
         login.txtPW.Text = "secret"
         login.txtBotName.Text = botName
         login.txtWorld.Text = world
