@@ -457,22 +457,9 @@ Namespace AW
             Return CallWithCallback("CallbackAddress", CallbackAddressEvent IsNot Nothing, "Address", session)
         End Function
 
-        ''' <summary>
-        ''' Answers from the world's rights attributes sent on Enter: lists of citizen numbers
-        ''' (separated by commas or blanks, "a-b" for a range), "*" for everyone.
-        ''' </summary>
+        ''' <summary>Answers from the world's rights attributes sent on Enter.</summary>
         Public Function HasWorldRight(ByVal citizen As Integer, ByVal right As Global.AW.Attributes) As Boolean Implements IInstance.HasWorldRight
-            For Each entry As String In GetString(right).Split(New Char() {","c, " "c, ";"c}, StringSplitOptions.RemoveEmptyEntries)
-                If entry = "*" Then Return True
-                Dim dash As Integer = entry.IndexOf("-"c, 1)
-                Dim low, high As Integer
-                If dash > 0 AndAlso Integer.TryParse(entry.Substring(0, dash), low) AndAlso Integer.TryParse(entry.Substring(dash + 1), high) Then
-                    If citizen >= low AndAlso citizen <= high Then Return True
-                ElseIf Integer.TryParse(entry, low) AndAlso low = citizen Then
-                    Return True
-                End If
-            Next
-            Return False
+            Return Utility.InRightsList(GetString(right), citizen)
         End Function
 
         Public Function CitizenAttributesByNumber(ByVal citizen As Integer) As Result Implements IInstance.CitizenAttributesByNumber

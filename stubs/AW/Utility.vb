@@ -29,6 +29,24 @@ Namespace AW
             Return CInt(Math.Floor((cell + 4) / 8.0))
         End Function
 
+        ''' <summary>
+        ''' A world rights list, as the server keeps it and sends it on Enter: citizen numbers
+        ''' (separated by commas or blanks, "a-b" for a range), "*" for everyone.
+        ''' </summary>
+        Public Shared Function InRightsList(ByVal list As String, ByVal citizen As Integer) As Boolean
+            For Each entry As String In If(list, "").Split(New Char() {","c, " "c, ";"c}, StringSplitOptions.RemoveEmptyEntries)
+                If entry = "*" Then Return True
+                Dim dash As Integer = entry.IndexOf("-"c, 1)
+                Dim low, high As Integer
+                If dash > 0 AndAlso Integer.TryParse(entry.Substring(0, dash), low) AndAlso Integer.TryParse(entry.Substring(dash + 1), high) Then
+                    If citizen >= low AndAlso citizen <= high Then Return True
+                ElseIf Integer.TryParse(entry, low) AndAlso low = citizen Then
+                    Return True
+                End If
+            Next
+            Return False
+        End Function
+
     End Class
 
 End Namespace

@@ -235,7 +235,7 @@ Public Module Program
         Put(attrs, AWAttribute.WorldObjectCount, world.Objects.Count)
         Dim caretaker As Boolean = world.IsCaretaker(client.Citizen)
         Put(attrs, AWAttribute.WorldCaretakerCapability, caretaker)
-        Put(attrs, AWAttribute.WorldEjectCapability, caretaker OrElse World.InList(world.Attribute("WorldEjectRight"), client.Citizen))
+        Put(attrs, AWAttribute.WorldEjectCapability, caretaker OrElse Global.AW.Utility.InRightsList(world.Attribute("WorldEjectRight"), client.Citizen))
     End Sub
 
     Private Function PersonAttrs(ByVal p As Person) As JObject
@@ -502,7 +502,7 @@ Public Module Program
             Print(client.Label & " Enter " & Quote(worldName) & " -> 27 no such world")
             Return AWResult.NoSuchWorld
         End If
-        If Not World.InList(world.Attribute("WorldBotsRight"), client.Citizen) AndAlso Not world.IsCaretaker(client.Citizen) Then
+        If Not Global.AW.Utility.InRightsList(world.Attribute("WorldBotsRight"), client.Citizen) AndAlso Not world.IsCaretaker(client.Citizen) Then
             Print(client.Label & " Enter " & world.Name & " -> 467 no bot rights for citizen " & client.Citizen)
             Return AWResult.BotRightsMissing
         End If
@@ -543,7 +543,7 @@ Public Module Program
         Dim session As Integer = Number(a, AWAttribute.EjectSession)
         Dim duration As Integer = Number(a, AWAttribute.EjectDuration)
         Print(client.Label & " WorldEject " & Describe(session, world) & " for " & duration & " s")
-        If Not world.IsCaretaker(client.Citizen) AndAlso Not World.InList(world.Attribute("WorldEjectRight"), client.Citizen) Then Return AWResult.NotAuthorized
+        If Not world.IsCaretaker(client.Citizen) AndAlso Not Global.AW.Utility.InRightsList(world.Attribute("WorldEjectRight"), client.Citizen) Then Return AWResult.NotAuthorized
         Dim p As Person = world.FindPerson(session)
         If p Is Nothing Then Return AWResult.NoSuchSession
         Dim now As Integer = WorldFile.Now1970()
@@ -641,7 +641,7 @@ Public Module Program
             .Yaw = Number(a, AWAttribute.ObjectYaw), .Tilt = Number(a, AWAttribute.ObjectTilt), .Roll = Number(a, AWAttribute.ObjectRoll),
             .Type = Number(a, AWAttribute.ObjectType), .Model = Text(a, AWAttribute.ObjectModel), .Description = Text(a, AWAttribute.ObjectDescription),
             .Action = Text(a, AWAttribute.ObjectAction), .Data = Text(a, AWAttribute.ObjectData)}
-        Dim allowed As Boolean = world.IsCaretaker(client.Citizen) OrElse World.InList(world.Attribute("WorldBuildRight"), client.Citizen)
+        Dim allowed As Boolean = world.IsCaretaker(client.Citizen) OrElse Global.AW.Utility.InRightsList(world.Attribute("WorldBuildRight"), client.Citizen)
         Print(client.Label & " " & op & " model=" & Quote(o.Model) & " at x=" & o.X & " y=" & o.Y & " z=" & o.Z & " yaw=" & o.Yaw & " owner=" & o.Owner &
               " description=" & Quote(o.Description) & " action=" & Quote(o.Action) & If(allowed, " -> object " & o.Number, " -> refused: no build right"))
         If Not allowed Then Return AWResult.NotAuthorized
@@ -658,7 +658,7 @@ Public Module Program
             Print(client.Label & " ObjectDelete number=" & Number(a, AWAttribute.ObjectNumber) & " -> no such object")
             Return AWResult.NoSuchObject
         End If
-        Dim allowed As Boolean = o.Owner = client.Citizen OrElse world.IsCaretaker(client.Citizen) OrElse World.InList(world.Attribute("WorldEminentDomainRight"), client.Citizen)
+        Dim allowed As Boolean = o.Owner = client.Citizen OrElse world.IsCaretaker(client.Citizen) OrElse Global.AW.Utility.InRightsList(world.Attribute("WorldEminentDomainRight"), client.Citizen)
         Print(client.Label & " ObjectDelete object " & o.Number & " model=" & Quote(o.Model) & " owner=" & o.Owner & If(allowed, "", " -> refused: not the owner"))
         If Not allowed Then Return AWResult.NotAuthorized
         world.Objects.Remove(o)

@@ -83,23 +83,8 @@ Public Class World
         Return ""
     End Function
 
-    ''' <summary>A rights list: citizen numbers separated by commas or blanks, a-b ranges, * for all.</summary>
-    Public Shared Function InList(ByVal list As String, ByVal citizen As Integer) As Boolean
-        For Each entry As String In If(list, "").Split(New Char() {","c, " "c, ";"c}, StringSplitOptions.RemoveEmptyEntries)
-            If entry = "*" Then Return True
-            Dim dash As Integer = entry.IndexOf("-"c, 1)
-            Dim low, high As Integer
-            If dash > 0 AndAlso Integer.TryParse(entry.Substring(0, dash), low) AndAlso Integer.TryParse(entry.Substring(dash + 1), high) Then
-                If citizen >= low AndAlso citizen <= high Then Return True
-            ElseIf Integer.TryParse(entry, low) AndAlso low = citizen Then
-                Return True
-            End If
-        Next
-        Return False
-    End Function
-
     Public Function IsCaretaker(ByVal citizen As Integer) As Boolean
-        Return InList(Attribute("Caretakers"), citizen)
+        Return Global.AW.Utility.InRightsList(Attribute("Caretakers"), citizen)
     End Function
 
     Public Function FindPerson(ByVal session As Integer) As Person
