@@ -1,6 +1,7 @@
 ' Stands in for AW.Color of the AW SDK wrapper. Files that import AW write Color.Red,
 ' Color.FromArgb(...) and so on meaning System.Drawing.Color, so this type offers those members and
-' converts both ways with System.Drawing.Color and with Integer (ARGB).
+' converts both ways with System.Drawing.Color and with Integer (ARGB). The named colours are
+' System.Drawing colours, so late binding (Mono's does not use these conversions) takes them too.
 Namespace AW
 
     Public Structure Color
@@ -61,57 +62,57 @@ Namespace AW
             Return New Color(System.Drawing.Color.FromArgb(alpha, red, green, blue))
         End Function
 
-        Public Shared ReadOnly Property Black As Color
+        Public Shared ReadOnly Property Black As System.Drawing.Color
             Get
-                Return New Color(System.Drawing.Color.Black)
+                Return System.Drawing.Color.Black
             End Get
         End Property
 
-        Public Shared ReadOnly Property Blue As Color
+        Public Shared ReadOnly Property Blue As System.Drawing.Color
             Get
-                Return New Color(System.Drawing.Color.Blue)
+                Return System.Drawing.Color.Blue
             End Get
         End Property
 
-        Public Shared ReadOnly Property Chocolate As Color
+        Public Shared ReadOnly Property Chocolate As System.Drawing.Color
             Get
-                Return New Color(System.Drawing.Color.Chocolate)
+                Return System.Drawing.Color.Chocolate
             End Get
         End Property
 
-        Public Shared ReadOnly Property DarkCyan As Color
+        Public Shared ReadOnly Property DarkCyan As System.Drawing.Color
             Get
-                Return New Color(System.Drawing.Color.DarkCyan)
+                Return System.Drawing.Color.DarkCyan
             End Get
         End Property
 
-        Public Shared ReadOnly Property Gray As Color
+        Public Shared ReadOnly Property Gray As System.Drawing.Color
             Get
-                Return New Color(System.Drawing.Color.Gray)
+                Return System.Drawing.Color.Gray
             End Get
         End Property
 
-        Public Shared ReadOnly Property Red As Color
+        Public Shared ReadOnly Property Red As System.Drawing.Color
             Get
-                Return New Color(System.Drawing.Color.Red)
+                Return System.Drawing.Color.Red
             End Get
         End Property
 
-        Public Shared ReadOnly Property Sienna As Color
+        Public Shared ReadOnly Property Sienna As System.Drawing.Color
             Get
-                Return New Color(System.Drawing.Color.Sienna)
+                Return System.Drawing.Color.Sienna
             End Get
         End Property
 
-        Public Shared ReadOnly Property Transparent As Color
+        Public Shared ReadOnly Property Transparent As System.Drawing.Color
             Get
-                Return New Color(System.Drawing.Color.Transparent)
+                Return System.Drawing.Color.Transparent
             End Get
         End Property
 
-        Public Shared ReadOnly Property White As Color
+        Public Shared ReadOnly Property White As System.Drawing.Color
             Get
-                Return New Color(System.Drawing.Color.White)
+                Return System.Drawing.Color.White
             End Get
         End Property
 

@@ -5,7 +5,7 @@
 '   reply:   {"re":N,"rc":<Result>,"attrs":{...}}
 '   push:    {"event":"EventAvatarAdd","attrs":{...}} or {"callback":"CallbackCellResult","rc":0,"attrs":{...}}
 ' Pushes are queued and raised on the caller's thread inside Utility.Wait, with their attributes
-' set on the instance first.
+' set on the instance first; a call returns only after those that came before its reply were raised.
 Imports System.Collections.Concurrent
 Imports System.IO
 Imports System.Net.Sockets
@@ -236,6 +236,8 @@ Namespace AW
                     If line.Trim() = "" Then Continue Do
                     Dim message As JObject = JObject.Parse(line)
                     If message("re") IsNot Nothing Then
+                        ' The pushes queued so far came before this reply: the call raises them.
+                        message("queued") = _pushes.Count
                         SyncLock _replyLock
                             _replies(message.Value(Of Integer)("re")) = message
                             Monitor.PulseAll(_replyLock)
@@ -317,6 +319,7 @@ Namespace AW
                 _replies.Remove(id)
             End SyncLock
             rc = CType(reply.Value(Of Integer)("rc"), Result)
+            DispatchPending(reply.Value(Of Integer)("queued"))
             ApplyAttributes(TryCast(reply("attrs"), JObject))
             Return reply
         End Function
@@ -350,14 +353,15 @@ Namespace AW
 
 #Region "Dispatch (Utility.Wait)"
 
-        ''' <summary>Raises everything queued so far. Returns whether anything was raised.</summary>
-        Friend Shared Function DispatchPending() As Boolean
+        ''' <summary>Raises what is queued (at most count items). Returns whether anything was raised.</summary>
+        Friend Shared Function DispatchPending(Optional ByVal count As Integer = Integer.MaxValue) As Boolean
             If _dispatching Then Return False
             Dim raised As Boolean = False
             _dispatching = True
             Try
                 Dim item As KeyValuePair(Of Instance, JObject)
-                Do While _pushes.TryDequeue(item)
+                Do While count > 0 AndAlso _pushes.TryDequeue(item)
+                    count -= 1
                     raised = True
                     If item.Key._disposed Then Continue Do
                     item.Key.Raise(item.Value)

@@ -30,15 +30,18 @@ Namespace AW
         End Function
 
         ''' <summary>
-        ''' A world rights list, as the server keeps it and sends it on Enter: citizen numbers
-        ''' (separated by commas or blanks, "a-b" for a range), "*" for everyone.
+        ''' A world rights list, as the program writes it and the server keeps it and sends it on
+        ''' Enter: citizen numbers separated by blanks, "a~b" for a range, "-n" leaves citizen n
+        ''' out, "0" for tourists, "*" for everyone.
         ''' </summary>
         Public Shared Function InRightsList(ByVal list As String, ByVal citizen As Integer) As Boolean
-            For Each entry As String In If(list, "").Split(New Char() {","c, " "c, ";"c}, StringSplitOptions.RemoveEmptyEntries)
+            Dim entries As String() = If(list, "").Split(New Char() {","c, " "c, ";"c}, StringSplitOptions.RemoveEmptyEntries)
+            If entries.Contains("-" & citizen) Then Return False
+            For Each entry As String In entries
                 If entry = "*" Then Return True
-                Dim dash As Integer = entry.IndexOf("-"c, 1)
+                Dim tilde As Integer = entry.IndexOf("~"c)
                 Dim low, high As Integer
-                If dash > 0 AndAlso Integer.TryParse(entry.Substring(0, dash), low) AndAlso Integer.TryParse(entry.Substring(dash + 1), high) Then
+                If tilde > 0 AndAlso Integer.TryParse(entry.Substring(0, tilde), low) AndAlso Integer.TryParse(entry.Substring(tilde + 1), high) Then
                     If citizen >= low AndAlso citizen <= high Then Return True
                 ElseIf Integer.TryParse(entry, low) AndAlso low = citizen Then
                     Return True

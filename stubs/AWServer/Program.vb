@@ -231,7 +231,7 @@ Public Module Program
     ''' <summary>The attributes of a world as a bot in it sees them.</summary>
     Private Sub PutWorld(ByVal attrs As JObject, ByVal client As BotClient, ByVal world As World)
         PutAll(attrs, world.Attributes)
-        Put(attrs, AWAttribute.WorldName, world.Name)
+        Put(attrs, AWAttribute.WorldName, world.Name.ToLower())
         Put(attrs, AWAttribute.WorldObjectCount, world.Objects.Count)
         Dim caretaker As Boolean = world.IsCaretaker(client.Citizen)
         Put(attrs, AWAttribute.WorldCaretakerCapability, caretaker)
@@ -352,11 +352,12 @@ Public Module Program
                     found = _state.Citizens.FirstOrDefault(Function(c) String.Equals(c.Name, wanted, StringComparison.OrdinalIgnoreCase))
                 End If
                 Print(client.Label & " " & op & " " & Arg(args, 0) & If(found Is Nothing, " -> no such citizen", " -> " & found.Name))
-                If found Is Nothing Then Return AWResult.CitizenNotFound
+                If found Is Nothing Then found = New Citizen With {.Name = "", .Url = ""}
                 Put(reply, AWAttribute.CitizenNumber, found.Number)
                 Put(reply, AWAttribute.CitizenName, found.Name)
                 Put(reply, AWAttribute.CitizenUrl, found.Url)
                 Put(reply, AWAttribute.CitizenOnTrial, False)
+                If found.Number = 0 Then Return AWResult.CitizenNotFound
                 Return AWResult.Success
             Case "UniverseAttributesChange"
                 Dim changed As New List(Of String)
@@ -402,6 +403,15 @@ Public Module Program
             Case "ConsoleMessage"
                 Print(client.Label & " ConsoleMessage to " & Describe(CInt(Val(Arg(args, 0))), world) & " rgb=" & Number(a, AWAttribute.ConsoleRed) & "," & Number(a, AWAttribute.ConsoleGreen) & "," & Number(a, AWAttribute.ConsoleBlue) &
                       " bold=" & Flag(a, AWAttribute.ConsoleBold) & " italics=" & Flag(a, AWAttribute.ConsoleItalics) & " " & Quote(Text(a, AWAttribute.ConsoleMessage)))
+                ' Bots it targets get it (session 0: every other bot in the world).
+                Dim message As New JObject
+                For Each attribute As AWAttribute In {AWAttribute.ConsoleMessage, AWAttribute.ConsoleRed, AWAttribute.ConsoleGreen, AWAttribute.ConsoleBlue, AWAttribute.ConsoleBold, AWAttribute.ConsoleItalics}
+                    message(Key(attribute)) = a(Key(attribute))
+                Next
+                Dim session As Integer = CInt(Val(Arg(args, 0)))
+                For Each c As BotClient In _clients.ToArray()
+                    If c IsNot client AndAlso c.World Is world AndAlso (session = 0 OrElse c.Session = session) Then c.Send(EventMessage("EventConsoleMessage", message))
+                Next
             Case "UrlSend"
                 Print(client.Label & " UrlSend to " & Describe(CInt(Val(Arg(args, 0))), world) & " url=" & Quote(Arg(args, 1)) & " target3d=" & Flag(a, AWAttribute.UrlTarget3D))
             Case "Teleport"

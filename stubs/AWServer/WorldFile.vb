@@ -5,7 +5,7 @@
 ' Format (lines starting with # are comments; attribute keys are AW.Attributes names):
 '   [universe]                 Name=value lines (UniverseWelcomeMessage=...)
 '   [citizens]                 number|name|privilege password|URL
-'   [world NAME]               Name=value lines (WorldTitle=..., WorldBotsRight=*, WorldEjectRight=1 2)
+'   [world NAME]               Name=value lines (WorldTitle=..., WorldBotsRight=*, WorldEjectRight=1 2~4 -3)
 '                              plus Caretakers=<citizen list> (who gets caretaker capability)
 '   [people NAME]              name|citizen|privilege|session|x y z yaw|IP
 '   [objects NAME]             number|owner|build time|x y z|yaw tilt roll|type|model|description|action|data (Base64)

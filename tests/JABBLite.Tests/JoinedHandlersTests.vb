@@ -52,7 +52,7 @@ Public Class JoinedHandlersTests
     <Test>
     Public Sub SeedMenuItemsAddTheObjectAtTheBotAndAtTypedCoordinates()
         Forms.Form1.SeedToolStripMenuItem.PerformClick()
-        Assert.AreEqual("Testworld", Forms.frmSeed.txtWorld.Text)
+        Assert.AreEqual("testworld", Forms.frmSeed.txtWorld.Text)
         StringAssert.StartsWith("0N 0W 0a", Forms.frmSeed.txtCoords.Text)
         Dim answer As Timer = AnswerDialog()
         Forms.frmSeed.btnOK.PerformClick()
@@ -60,7 +60,7 @@ Public Class JoinedHandlersTests
         Assert.IsTrue(PumpUntil(Function() ServerOutput().Contains("ObjectAdd") AndAlso ServerOutput().Contains("at x=0 y=0 z=0"), 10), ServerOutput())
 
         Forms.Form1.SeedAObjectAtLocationToolStripMenuItem.PerformClick()
-        Assert.AreEqual("Testworld", Forms.frmSeed.txtWorld.Text)
+        Assert.AreEqual("testworld", Forms.frmSeed.txtWorld.Text)
         Forms.frmSeed.txtCoords.Text = "1.5N 2W"
         answer = AnswerDialog()
         Forms.frmSeed.btnOK.PerformClick()
