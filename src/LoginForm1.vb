@@ -1167,6 +1167,7 @@ Public Class LoginForm1
                     Case 467
                         CloseBot()
                         MsgBox("Citizenship of the owner does not have bot rights in the world", MsgBoxStyle.Critical)
+                        Exit Sub
                     Case 67
                         CloseBot()
                         MsgBox("No user with a matching session number has entered the world", MsgBoxStyle.Critical)
@@ -1178,6 +1179,7 @@ Public Class LoginForm1
                     Case Else
                         CloseBot()
                         MsgBox(ret.ToString, MsgBoxStyle.Critical)
+                        Exit Sub
                 End Select
 
             End If

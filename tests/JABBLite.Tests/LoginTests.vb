@@ -32,4 +32,31 @@ Public Class LoginTests
             Assert.IsFalse(server.Output.Contains("Enter Testworld"))
         End Using
     End Sub
+
+    <Test>
+    Public Sub WorldWithoutBotRightsShowsTheMessageAndLeavesTheProgramUsable()
+        Using server As New ServerStandIn("[citizens]" & vbLf & "1|Lead Owner|secret|" & vbLf & "[world Testworld]" & vbLf & "WorldBotsRight=2" & vbLf)
+            If Forms.Form1.KillBotToolStripMenuItem.Enabled Then Forms.Form1.KillBotToolStripMenuItem.PerformClick()
+            Dim login = Forms.LoginForm1
+            login.Show()
+            login.txtCitNR.Text = "1"
+            login.txtPW.Text = "secret"
+            login.txtBotName.Text = "Greeter"
+            login.txtWorld.Text = "Testworld"
+            login.chkGlobal.Checked = False
+            Forms.Form1.UNIHost = "127.0.0.1"
+            Forms.Form1.UNIPort = server.Port
+            DialogText = Nothing
+            Dim answer = AnswerDialog()
+            login.OK.PerformClick()
+            Assert.IsTrue(PumpUntil(Function() DialogText IsNot Nothing, 20), "no message: " & server.Output)
+            answer.Stop()
+            StringAssert.Contains("does not have bot rights", DialogText)
+            PumpUntil(Function() False, 2)
+            Assert.IsNull(Forms.Form1.greeterAW)
+            Assert.IsTrue(Forms.Form1.StartBotToolStripMenuItem.Enabled, "Start Bot not offered")
+            StringAssert.DoesNotContain("StateChange", server.Output)
+            File.Delete(DataPath("db-" & server.Port & ".txt"))
+        End Using
+    End Sub
 End Class
