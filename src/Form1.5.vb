@@ -23,9 +23,10 @@ Partial Public Class Form1
 
 #Region "Load database into Arraylist"
     ''' <summary>
-    ''' IPArray is not cleared here, so each call appends the file's lines again.
+    ''' IPArray is cleared first, so each call reloads the file's lines.
     ''' </summary>
     Public Sub LoadIP()
+        IPArray.Clear()
 
         ' The empty file is created so the reader below can open it. An empty file adds nothing.
         If File.Exists(Application.StartupPath & "\" & UniDB) Then
@@ -55,6 +56,7 @@ Partial Public Class Form1
             Else
                 Exit Sub
             End If
+            AlertsArr.Clear()
 
             Dim browseFile As New StreamReader((Application.StartupPath & "\" & "Alerts.txt"), True)
             Dim line As String = ""
