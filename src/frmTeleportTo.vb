@@ -193,6 +193,8 @@ Public Class frmTeleportTo
                 Form1.cboWhisper.Text = ""
                 Form1.WhisperCount()
                 Form1.int_whisper = 0
+                Form1.int_citsAW = 0
+                Form1.int_botsAW = 0
 
                 If Form1.enter_global = True Then
                     ' EnterGlobal is set before Enter so the entry uses it.
