@@ -693,9 +693,7 @@ Partial Public Class Form1
 
     Private Sub CopyToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CopyToolStripMenuItem.Click
 
-        ' Sends Ctrl+C to whichever control has focus, so one menu entry serves both txtAW and
-        ' txtFreezeAW.
-        My.Computer.Keyboard.SendKeys("^c")
+        If txtFreezeAW.Visible Then txtFreezeAW.Copy() Else txtAW.Copy()
 
     End Sub
 

@@ -139,9 +139,7 @@ Public Class frmLogViewer
     End Sub
 
     Private Sub CopyToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CopyToolStripMenuItem.Click
-        ' Sends Ctrl+C as a keystroke, so the copy depends on the control that has focus handling
-        ' it.
-        My.Computer.Keyboard.SendKeys("^c")
+        rtbLogs.Copy()
     End Sub
 
     Private Sub frmLogViewer_Load(sender As Object, e As EventArgs) Handles MyBase.Load
