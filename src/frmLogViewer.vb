@@ -156,4 +156,8 @@ Public Class frmLogViewer
             MsgBox("No eject log was found", MsgBoxStyle.OkOnly, "Log missing")
         End If
     End Sub
+
+    Private Sub UsersFileToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles UsersFileToolStripMenuItem.Click
+        rtbLogs.LoadFile(Application.StartupPath() & "\Users.txt", RichTextBoxStreamType.PlainText)
+    End Sub
 End Class
