@@ -54,7 +54,7 @@ Partial Class frmQuery
         arr_error.Clear()
 
         ' Empty lines are skipped, so blank lines in the pasted text add no errors.
-        Dim cmds As String() = frmErrorSearch.TextBox1.Text.Split(vbNewLine)
+        Dim cmds As String() = frmErrorSearch.TextBox1.Lines
 
         For Each line As String In cmds
             If Not line = vbNullString Then
@@ -200,7 +200,7 @@ Partial Class frmQuery
                         ' name plus extension, both case-insensitive. For ".../wood.jpg (...)"
                         ' fl_nme is "wood" and word_sp2(1) is "jpg". A file name without a dot
                         ' makes word_sp2(1) throw, and the Catch then ends the whole search.
-                        If Trim(model.ToLower.Contains(Trim(fl_nme.ToLower))) Or Trim(action.ToLower.Contains(Trim(fl_nme.ToLower & "." & word_sp2(1)))) Then
+                        If model.ToLower.Contains(Trim(fl_nme.ToLower)) Or action.ToLower.Contains(Trim(fl_nme.ToLower & "." & word_sp2(1))) Then
 
                             new_aw_objects.Add(New String() {coord, model, action, owner})
 
