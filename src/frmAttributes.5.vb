@@ -32,7 +32,7 @@ Partial Public Class frmAttributes
             Else
                 LoadASavedWorldAttributesToolStripMenuItem.Enabled = True
                 For Each wa In txtFiles
-                    Dim strarr2 As String = wa.ToString
+                    Dim strarr2 As String = wa.Name
                     ' The last four characters, the ".txt" extension, are dropped for display. For
                     ' example "Beach.txt" is listed as "Beach".
                     strarr2 = strarr2.Substring(0, strarr2.Length - 4)
