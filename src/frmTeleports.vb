@@ -162,6 +162,9 @@ Public Class frmTeleports
     Private Sub EditToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditToolStripMenuItem.Click
         ' The grid stays editable from now on, for every row.
         dgAlerts.ReadOnly = False
+        For Each col As DataGridViewColumn In dgAlerts.Columns
+            col.ReadOnly = False
+        Next
     End Sub
 
     Private Sub Delete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Delete.Click
