@@ -19,6 +19,10 @@ Public Class frmEject
     Private Sub frmEject_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Icon = My.Resources.EARTH
         ReadSettings()
+        cboEjectName.Items.Clear()
+        For Each u As String() In Form1.users_aw
+            cboEjectName.Items.Add(u(0))
+        Next
     End Sub
 
     Private Sub ReadSettings()

@@ -9,6 +9,10 @@ Public Class frmTeleportUser
         Me.Icon = My.Resources.EARTH
         LoadTeleports()
         ReadSettings()
+        cboEjectName.Items.Clear()
+        For Each u As String() In Form1.users_aw
+            cboEjectName.Items.Add(u(0))
+        Next
     End Sub
 
     Private Sub cboTeleports_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboTeleports.SelectedIndexChanged
