@@ -156,7 +156,7 @@ Public Module Program
         End Try
     End Sub
 
-    ' Pushes to the calling bot that must follow its reply (events of Enter / Login).
+    ' Pushes to the calling bot that must follow its reply (events of Enter / Login, WorldEject, WorldAttributesChange).
     Private ReadOnly _afterReply As New List(Of JObject)
 
 #End Region
@@ -562,7 +562,8 @@ Public Module Program
         world.People.Remove(p)
         Dim attrs As JObject = PersonAttrs(p)
         Put(attrs, AWAttribute.EjectDuration, duration)
-        PushWorld(world, "EventAvatarDelete", attrs)
+        PushWorld(world, "EventAvatarDelete", attrs, client)
+        _afterReply.Add(EventMessage("EventAvatarDelete", attrs))
         _state.Save()
         Return AWResult.Success
     End Function
@@ -588,7 +589,7 @@ Public Module Program
             If c.World Is world Then
                 Dim attrs As New JObject
                 PutWorld(attrs, c, world)
-                c.Send(EventMessage("EventWorldAttributes", attrs))
+                If c Is client Then _afterReply.Add(EventMessage("EventWorldAttributes", attrs)) Else c.Send(EventMessage("EventWorldAttributes", attrs))
             End If
         Next
         Return AWResult.Success

@@ -96,6 +96,8 @@ Public Class JoinedHandlersTests
         Forms.frmEject.chkEject5mins.Checked = True
         Forms.frmEject.btnEject.PerformClick()
         Assert.IsTrue(PumpUntil(Function() ServerOutput().Contains("WorldEject Bob"), 10), ServerOutput())
+        Assert.IsTrue(PumpUntil(Function() Forms.Form1.txtAW.Text.Contains("Bob (# 3, IP: 127.0.0.2) has been ejected for"), 10), Forms.Form1.txtAW.Text)
+        Assert.IsFalse(Forms.frmEject.Visible, "eject window still open")
     End Sub
 
     <Test>
