@@ -36,7 +36,7 @@ Partial Friend Class frmQuery
         Dim returncode As Result
         ' Only a query for the bot's own world goes on to load a file. The other branch logs in a
         ' second bot and always returns at the Exit Sub below.
-        If Form1.greeterAW.Attributes.WorldName <> Trim(txtWorld.Text) Then
+        If Form1.greeterAW.Attributes.WorldName.ToLower <> Trim(txtWorld.Text.ToLower) Then
             Dim KSure As Microsoft.VisualBasic.MsgBoxResult = MsgBox("This will log in a second bot as the query is in another world" & vbCrLf _
                                                                     & "Do you want to proceed?", MsgBoxStyle.YesNo, "Second Bot?")
             If KSure = vbYes Then

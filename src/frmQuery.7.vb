@@ -30,7 +30,7 @@ Partial Class frmQuery
 
         ' When the greeter is already in the target world, it runs the query itself and no
         ' second login is made.
-        If Form1.greeterAW.Attributes.WorldName = Trim(txtWorld.Text) Then
+        If Form1.greeterAW.Attributes.WorldName.ToLower = Trim(txtWorld.Text.ToLower) Then
             'full steam ahead with that old query. As greeter obviously in that world should not not butt into another's query with its
             'chatter
             GoTo queryin
@@ -289,6 +289,8 @@ queryin:
         If Not queryStop Then
             queryComplete = True
             query_all_complete = True
+            RemoveHandler Form1.greeterAW.EventCellObject, _EventCellObjectAll
+            RemoveHandler Form1.greeterAW.CallbackCellResult, AddressOf AW_OnCallbackCellResult
             Try
                 'Query all completed! So no need to resume - delete the relevant registry key
                 My.Computer.Registry.CurrentUser.DeleteSubKey("JABB_Lite")
