@@ -376,7 +376,7 @@ Partial Class frmQuery
     ''' Adds a row for every object in aw_objects and sorts only when chkSort is checked.
     ''' </summary>
     Private Sub Reset_ErrorSearch()
-
+        dg.Rows.Clear()
         For Each objarr As String() In aw_objects
 
             Dim coord As String = objarr(0)
