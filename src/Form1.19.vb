@@ -106,8 +106,7 @@ Partial Public Class Form1
                     End If
 
                     If user = 911 Then
-                        frmSettings.ReadSettings()
-                        If frmSettings.chkIPWhisperPK.Checked = True Then
+                        If bolIPWhisperPK = True Then
                             ' A value of 0 means there is no session to whisper to.
                             If int_PKcit <> 0 Then
                                 greeterAW.Whisper(int_PKcit, "IP for " & g(0) & ":  " & "(" & g(2) & ")" & " - " & geoCountry)

@@ -81,8 +81,7 @@ Partial Public Class Form1
             Dim ClickerSession As Integer = sender.Attributes.AvatarSession
             Dim ClickedSession As Integer = sender.Attributes.ClickedSession
 
-            If user = 911 Then frmSettings.ReadSettings()
-            If (user = 911) AndAlso frmSettings.chkAvatarClickPK.Checked Then
+            If (user = 911) AndAlso bolAvatarClickPK Then
                 If ClickerSession <> 0 And (ClickerSession = int_PK Or ClickerSession = int_PKcit) Then
                     Dim ClickedName As String = Nothing
                     For Each usersLine As String() In users_aw

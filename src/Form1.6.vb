@@ -257,8 +257,7 @@ Partial Public Class Form1
             ' runs. Names with "[" show priv# and citizen name. Others show cit#, plus priv# and
             ' name when the two numbers differ. Any rights label goes before "entered at".
             If (user = 911) Then
-                frmSettings.ReadSettings()
-                If (frmSettings.chkWhisperPK.Checked) Then
+                If (bolWhisperPK) Then
                     If AvName.Contains("[") Then
                         Dim StrCitName As String = citizen_name
                         If StrPriv = "" Then

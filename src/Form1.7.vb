@@ -153,8 +153,7 @@ Partial Public Class Form1
                         ' Reached only when user is 911. The report is whispered to int_PKcit and
                         ' int_PK, and each is skipped while it is 0. The IP and location parts are
                         ' included even when they are empty.
-                        frmSettings.ReadSettings()
-                        If frmSettings.chkWhisperPK.Checked Then
+                        If bolWhisperPK Then
                             If AvatarName.Contains("[") Then
                                 If int_PKcit <> 0 Then
                                     sender.Whisper(int_PKcit, AvatarName + " just left (priv#: " + userArray(4) + ", IP#: (" & AvatarX & ") " & strGeoIP & ", Session#: " + CStr(AvatarSession) + ",  " + CStr(tm_vrt) + " VRT)")

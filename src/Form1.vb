@@ -130,6 +130,7 @@ Partial Public Class Form1
 
     'login settings
     Public bolShowIP As Boolean
+    Public bolWhisperPK, bolIPWhisperPK, bolAvatarClickPK As Boolean
 
     'alerts (fellow citizens)
     Public bolAlerts As Boolean

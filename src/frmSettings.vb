@@ -354,6 +354,9 @@ Public Class frmSettings
         Form1.bol_SpeechSpeak = chkSpeechSpeak.Checked
         Form1.bol_SpeechSpeakGlobal = chkSpeechSpeakGlobal.Checked
         Form1.bol_SpeechWhisper = chkSpeechWhisper.Checked
+        Form1.bolWhisperPK = chkWhisperPK.Checked
+        Form1.bolIPWhisperPK = chkIPWhisperPK.Checked
+        Form1.bolAvatarClickPK = chkAvatarClickPK.Checked
     End Sub
    
     ''' <summary>
