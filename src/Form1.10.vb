@@ -385,7 +385,7 @@ Partial Public Class Form1
             ShowWindow(HUDMess.Handle, 8)
             User32.SetActiveWindow(active)
             Dim desktopSize As System.Drawing.Rectangle = Screen.PrimaryScreen.WorkingArea
-            HUDMess.Left = (Screen.PrimaryScreen.WorkingArea.Width - Me.Width) / 2
+            HUDMess.Left = (Screen.PrimaryScreen.WorkingArea.Width - HUDMess.Width) / 2
         Catch ex As Exception
 
         End Try
@@ -431,7 +431,7 @@ Partial Public Class Form1
         Dim languageName As String
         Try
             languageName = Nothing
-            Dim LSC As New JABB_Lite.TranslatorService.LanguageServiceClient("BasicHttpBinding_LanguageService")
+            Using LSC As New JABB_Lite.TranslatorService.LanguageServiceClient("BasicHttpBinding_LanguageService")
             ' Detect runs before the hi/no check, so those words still cost a service call.
             Dim detectString As String = LSC.Detect("YOUR_TRANSLATOR_APP_ID", text)
             ' Exactly "hi" and "no", ignoring case, are never translated or relayed.
@@ -491,6 +491,7 @@ Partial Public Class Form1
                     End If
                 End If
             End If
+            End Using
 1:
         Catch ex As Exception
         End Try
@@ -516,9 +517,8 @@ Partial Public Class Form1
                         lcurr = sz
                         lcurr = lcurr.Replace("[", Nothing)
                         lcurr = lcurr.Replace("]", Nothing)
-                    Else
-                        ' A line without "=", including a blank line, makes splits(1) throw. The
-                        ' catch then stops loading and keeps the entries added so far. Any text
+                    ElseIf sz.Contains("=") Then
+                        ' A line without "=", including a blank line, is skipped. Any text
                         ' after a second "=" is dropped.
                         Dim splits As String() = Split(sz, "=")
                         arr_JumpPoints.Add(New String() {lcurr, splits(0), splits(1)})

@@ -9,6 +9,7 @@
 Namespace TranslatorService
 
     Public Class LanguageServiceClient
+        Implements IDisposable
 
         Private Shared ReadOnly LanguageNames As New Dictionary(Of String, String) From {
             {"ar", "Arabic"}, {"de", "German"}, {"el", "Greek"}, {"en", "English"}, {"es", "Spanish"},
@@ -58,6 +59,10 @@ Namespace TranslatorService
         Public Function Translate(ByVal appId As String, ByVal text As String, ByVal from As String, ByVal [to] As String, ByVal contentType As String, ByVal category As String) As String
             Return "[" & [to] & "] " & text
         End Function
+
+        ' The generated client closed its channel here; this one holds none.
+        Public Sub Dispose() Implements IDisposable.Dispose
+        End Sub
 
     End Class
 
