@@ -19,8 +19,8 @@ Partial Public Class Form1
             For Each sublist In arr_JumpPoints
                 If sublist(1).ToString.ToLower = PointName.ToLower Then
                     Dim tmpFunc1 As Result
-                    ' On PARAM_MISSING_1 the name is taken from UsersArr instead. If no row there
-                    ' matches, sender_name stays Nothing and the reply shows no name.
+                    ' On any failure but NO_SUCH_CITIZEN the name is taken from UsersArr instead. If
+                    ' no row there matches, sender_name stays Nothing and the reply shows no name.
                     tmpFunc1 = greeterAW.CitizenAttributesByNumber(sublist(0))
                     Dim sender_name As String
 
@@ -38,7 +38,12 @@ Partial Public Class Form1
                     ElseIf tmpFunc1 = Result.NO_SUCH_CITIZEN Then 'if citizen does not exist
                         sender_name = "*No Such Citizen*"
                     Else
-                        sender_name = greeterAW.Attributes.CitizenName
+                        For Each user As Object In UsersArr
+                            If (user(0) = sublist(0)) Then 'if match is found
+                                sender_name = user(1) ' get sender's name
+                                Exit For
+                            End If
+                        Next
                     End If
 
                     Dim jumpname As String = sublist(1)
@@ -426,9 +431,9 @@ Partial Public Class Form1
                     pnts = pnts & sublist(1) & ", "
                 End If
             Next
-            ' Drops the trailing ", ". With no points, pnts stays Nothing, Substring throws, and
-            ' the empty Catch ends the call without a reply.
-            pnts = pnts.Substring(0, pnts.Length - 2)
+            ' Drops the trailing ", ". With no points, pnts stays Nothing and the list is sent
+            ' empty.
+            If pnts IsNot Nothing Then pnts = pnts.Substring(0, pnts.Length - 2)
 
             Dim msg_whisper As String = Nothing
 
