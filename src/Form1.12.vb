@@ -74,8 +74,7 @@ Partial Public Class Form1
                     greeterAW.Attributes.TeleportYaw = Yaw
                     result = greeterAW.Teleport(session)
 
-                    ' Only these four codes are logged and stop the reply; other failures still
-                    ' send the confirmation.
+                    ' Any failure is logged and stops the reply.
                     If Not result = Result._Success Then
 
                         If result = Result._ERR_Not_Initialized Then
@@ -89,6 +88,9 @@ Partial Public Class Form1
                             Exit Sub
                         ElseIf result = Result._ERR_Exceeded Then
                             WriteLog("Error_Log.txt", "JumpTeleport - Would exceed the maximum number of operations per second")
+                            Exit Sub
+                        Else
+                            WriteLog("Error_Log.txt", "JumpTeleport - Teleport failed: " & result.ToString)
                             Exit Sub
                         End If
 
@@ -127,7 +129,7 @@ Partial Public Class Form1
             End If
 
         Catch ex As Exception
-
+            WriteLog("Error_Log.txt", "JumpTeleport - " & ex.Message)
         End Try
 
     End Sub
