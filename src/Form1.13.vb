@@ -53,7 +53,7 @@ Partial Public Class Form1
                     If str.ToLower.StartsWith("<bringme") Then
                         ' Drops the 8-character command and one separator, so "<bringme Bob"
                         ' leaves "Bob".
-                        Dim okey As String = Trim(str.Remove(0, 9))
+                        Dim okey As String = Trim(Mid(str, 10))
                         ' tyaw is never assigned, so the teleported user always gets yaw 0.
                         Dim tx, ty, tz, tyaw As Double
 
@@ -104,7 +104,7 @@ Partial Public Class Form1
 
                     If str.ToLower.StartsWith("<goto") Then
                         ' Drops the 5-character command and one separator.
-                        Dim okey As String = Trim(str.Remove(0, 6))
+                        Dim okey As String = Trim(Mid(str, 7))
                         Dim tx, ty, tz As Double
 
                         For Each LOP As Object In users_aw
@@ -151,7 +151,7 @@ Partial Public Class Form1
                         txtAW.SelectionFont = italicfont
                         txtAW.SelectionColor = Color.Blue
                         txtAW.SelectedText = "Bot whisper:(To " & username & ")" & Chr(9) & "That's none of your business!" & vbCrLf
-                        WriteLog("Bot whisper:" & Chr(9) & "(To " & username & ")   " & Chr(9) & str, True)
+                        WriteLog("Bot whisper:" & Chr(9) & "(To " & username & ")   " & Chr(9) & "That's none of your business!", True)
                     Else
                         txtAW.SelectedText = username & ":" & Chr(9)
                         txtAW.SelectedText = str & vbCrLf
@@ -175,7 +175,7 @@ Partial Public Class Form1
                         txtAW.SelectionFont = italicfont
                         txtAW.SelectionColor = Color.Blue
                         txtAW.SelectedText = "[" & bot_name & "]:" & Chr(9) & "That's none of your business!" & vbCrLf
-                        WriteLog(username & ":" & Chr(9) & "*whisper*  " & str, True)
+                        WriteLog("[" & bot_name & "]:" & Chr(9) & "That's none of your business!", True)
                     Else
                         txtAW.SelectedText = username & ":" & Chr(9)
                         txtAW.SelectedText = str & vbCrLf
