@@ -27,7 +27,7 @@ Partial Public Class Form1
                         str_send = str_send & str_user(0) & ", "
                     Next
                     ' Drops the trailing ", " left by the loop.
-                    str_send = str_send.Substring(0, str_send.Length - 2)
+                    If Not String.IsNullOrEmpty(str_send) Then str_send = str_send.Substring(0, str_send.Length - 2)
                     If bol_InGlobal = True Then
                         greeterAW.SetInt(AW.Attributes.ConsoleBold, 0)
                         greeterAW.SetInt(AW.Attributes.ConsoleItalics, 0)
