@@ -10,13 +10,13 @@ Partial Public Class Form1
     ''' handled it. Any exception is shown in message boxes instead of being raised to the caller.
     ''' </summary>
     Sub SearchTeleports()
+        Dim teleports As IO.StreamReader = Nothing
         Try
             ' A missing file is reported and the method returns before a reader is opened.
             If Not IO.File.Exists(Application.StartupPath & "\Teleports.txt") Then
                 MsgBox("No teleports saved")
                 Exit Sub
             Else
-                Dim teleports As IO.StreamReader
 
                 ' True makes the reader detect the encoding from a byte order mark.
                 teleports = New IO.StreamReader((Application.StartupPath & "\Teleports.txt"), True)
@@ -407,6 +407,8 @@ Partial Public Class Form1
                 MsgBox(currentException.Message)
                 currentException = currentException.InnerException
             Loop
+        Finally
+            If teleports IsNot Nothing Then teleports.Close()
         End Try
 
     End Sub
