@@ -174,7 +174,7 @@ Partial Public Class Form1
             End Try
             'Record time user was selected so time also comes up on UserInfo.rtf
             Dim dtValue As DateTime = TimeVRT()
-            If strIP <> Nothing Then
+            If strIP <> Nothing And strIP <> "0.0.0.0" Then
                 ' Moving the caret to the end makes each SelectedText assignment append rather
                 ' than replace. The colour set after the newline applies to the text inserted
                 ' next.
@@ -310,7 +310,7 @@ Partial Public Class Form1
                     txtUserInfo.Clear()
                 End If
             Else
-                ' Reached when the IP is Nothing or empty. The geo block did not run for such an
+                ' Reached when the IP is Nothing, empty or "0.0.0.0". The geo block did not run for such an
                 ' IP, so the Country line below prints whatever countryCode and countryName hold,
                 ' which here is Nothing.
                 txtAW.SelectionStart = Len(txtAW.Text)
