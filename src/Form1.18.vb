@@ -229,6 +229,7 @@ Partial Public Class Form1
                                     GeoIPCountry = "N/A"
                                 End If
                             Catch ex As Exception
+                                GeoIPCountry = "N/A"
                             End Try
                         End If
                         user = arr(0)
