@@ -160,7 +160,7 @@ Partial Public Class Form1
                     ' print Alert on IP
                     If bolAlerts = True Then
                         For Each h As String() In AlertsArr
-                            If myIP.ToString() <> Nothing Then
+                            If myIP <> Nothing Then
                                 If h(0) = "IP Address" And myIP.ToString().StartsWith(h(1)) Then
                                     If bolAlertsSound = True Then
                                         Timer2.Enabled = True
@@ -205,6 +205,7 @@ Partial Public Class Form1
 
             Next
         Catch ex As Exception
+            frmHUD.WriteLog("Error_Log.txt", "CallbackAddress - " & ex.Message)
         End Try
     End Sub
 
@@ -323,11 +324,14 @@ Partial Public Class Form1
 
                         setting.PutSetting("Settings/NameDBTime", UsersCheck)
 
-                        Dim client As New WebClient()
+                        Using client As New WebClient()
                         Dim fileSizeRequest As WebRequest = WebRequest.Create("http://userdb.example/aw/bots/Users.zip")
                         fileSizeRequest.Method = WebRequestMethods.Http.Get
                         ' Get the file size in Integer
-                        Dim fileSize As Integer = fileSizeRequest.GetResponse.ContentLength
+                        Dim fileSize As Integer
+                        Using fileSizeResponse As WebResponse = fileSizeRequest.GetResponse()
+                            fileSize = fileSizeResponse.ContentLength
+                        End Using
                         If fileSize <> usersdb Then
                             If bolNameDBDownload = True Then
 
@@ -339,9 +343,9 @@ Partial Public Class Form1
                                 ' NameDBTrue is 0 after a download and -1, which is VB True, when
                                 ' an update is waiting for a manual download.
                                 setting.PutSetting("Settings/NameDBTrue", 0) 'set True back to 0
-                                client.DownloadFile("http://userdb.example/aw/bots/Users.zip", "Users.zip")
+                                client.DownloadFile("http://userdb.example/aw/bots/Users.zip", Application.StartupPath & "\" & "Users.zip")
 
-                                ' ZipEntry.Extract() with no arguments throws if the target file
+                                ' ZipEntry.Extract() throws if the target file
                                 ' already exists, so the old Users.txt has to be out of the way
                                 ' before extracting.
                                 If IO.File.Exists(Application.StartupPath & "\" & "Users.txt-old") = True Then
@@ -349,29 +353,29 @@ Partial Public Class Form1
                                 End If
 
                                 If IO.File.Exists(Application.StartupPath & "\" & "Users.txt") = True Then
-                                    IO.File.Move(Application.StartupPath & "\" & "Users.txt", "Users.txt-old")
+                                    IO.File.Move(Application.StartupPath & "\" & "Users.txt", Application.StartupPath & "\" & "Users.txt-old")
                                 End If
+
+                                Using zip As Ionic.Zip.ZipFile = Ionic.Zip.ZipFile.Read(Application.StartupPath & "\" & "Users.zip")
+                                    Dim entry As ZipEntry
+                                    Dim extractDir As String = Application.StartupPath
+                                    For Each entry In zip
+                                        ' Entries whose path resolves outside the startup
+                                        ' folder are skipped. Extract(extractDir) writes to that
+                                        ' folder.
+                                        If EntryStaysInFolder(extractDir, entry.FileName) Then
+                                            entry.Extract(extractDir)
+                                        End If
+                                    Next
+                                End Using
+
+                                ' The new size is stored after extraction, so if extraction fails
+                                ' the next check sees a different size and downloads again.
+                                setting.PutSetting("Settings/UsersDBSize", fileSize)
 
                                 If IO.File.Exists(Application.StartupPath & "\" & "Users.txt-old") = True Then
                                     IO.File.Delete(Application.StartupPath & "\" & "Users.txt-old")
                                 End If
-
-                                ' The new size is stored before extraction, so if extraction fails
-                                ' the next check sees the same size and does not download again.
-                                setting.PutSetting("Settings/UsersDBSize", fileSize)
-
-                                Using zip As Ionic.Zip.ZipFile = Ionic.Zip.ZipFile.Read(Application.StartupPath & "\" & "Users.zip")
-                                    Dim entry As ZipEntry
-                                    Dim extractDir As String = Directory.GetCurrentDirectory()
-                                    For Each entry In zip
-                                        ' Entries whose path resolves outside the current
-                                        ' directory are skipped. Extract() writes to the current
-                                        ' directory, which is the same folder as extractDir.
-                                        If EntryStaysInFolder(extractDir, entry.FileName) Then
-                                            entry.Extract()
-                                        End If
-                                    Next
-                                End Using
 
                                 If IO.File.Exists(Application.StartupPath & "\" & "Users.zip") = True Then
                                     IO.File.Delete(Application.StartupPath & "\" & "Users.zip")
@@ -389,7 +393,7 @@ Partial Public Class Form1
                                 txtAW.SelectionColor = Drawing.Color.Red
                                 txtAW.SelectedText = vbCrLf & "A new version of the ""citizen number / citizen name"" database has been downloaded!" & vbCrLf & vbCrLf
 
-                                waitfrm.Hide()
+                                waitfrm.Close()
 
                             Else 'bolNameDBDownload = False
                                 UpdateTheUserstxtFileToolStripMenuItem.Visible = True
@@ -398,14 +402,19 @@ Partial Public Class Form1
 
                             End If
                         End If
+                        End Using
                     End If 'end users db check
                 End If 'end bolNameDBUpdate
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error")
-            ' On success the wait form is only hidden; it is closed only on this error path.
+            If Not IO.File.Exists(Application.StartupPath & "\" & "Users.txt") AndAlso IO.File.Exists(Application.StartupPath & "\" & "Users.txt-old") Then
+                IO.File.Move(Application.StartupPath & "\" & "Users.txt-old", Application.StartupPath & "\" & "Users.txt")
+            End If
+            ' The wait form is closed on success and on this error path.
             waitfrm.Close()
         End Try
+        waitfrm.Dispose()
 
 
         '######################
