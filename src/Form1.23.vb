@@ -337,7 +337,7 @@ Partial Public Class Form1
             Dim ht As Integer = txtAW.Height
             txtAW.Height = ht - 25
             dif = txtFreezeAW.Height
-            txtFreezeAW.Height = ht - 25
+            txtFreezeAW.Height = dif - 25
             btnGlobalColor.Visible = True
             chkGlobalConsole.Visible = True
             chkGlobalBold.Visible = True
@@ -361,7 +361,7 @@ Partial Public Class Form1
             Dim ht As Integer = txtAW.Height
             txtAW.Height = ht + 25
             dif = txtFreezeAW.Height
-            txtFreezeAW.Height = ht + 25
+            txtFreezeAW.Height = dif + 25
             btnGlobalColor.Visible = False
             chkGlobalConsole.Visible = False
             chkGlobalBold.Visible = False
@@ -471,8 +471,18 @@ Partial Public Class Form1
 
             Dim ebRequest As WebRequest = WebRequest.Create("http://updates.example/aw/bots/Users.zip")
             ebRequest.Method = "GET"
-            Dim ebResponse As WebResponse = ebRequest.GetResponse
+            Dim ebResponse As WebResponse = Nothing
+            Try
+                ebResponse = ebRequest.GetResponse
+            Catch ex As WebException
+                txtAW.SelectionStart = Len(txtAW.Text)
+                txtAW.SelectionHangingIndent = 240
+                txtAW.SelectionColor = Color.Red
+                txtAW.SelectedText = vbNewLine + vbTab + "Unable to connect to the update server" + vbNewLine + vbNewLine
+                Exit Sub
+            End Try
             Dim contentLength As Integer = CType(ebResponse.ContentLength, Integer)
+            ebResponse.Close()
 
 
             If contentLength <> current_usersdb_size Then
@@ -485,24 +495,18 @@ Partial Public Class Form1
                     SettingsN.PutSetting("Settings/NameDBTrue", 0)
 
                     'se actualizó el archivo y se tiene permiso de descargarlo
-                    wcNames.DownloadFile("http://updates.example/aw/bots/Users.zip", "Users.zip")
+                    wcNames.DownloadFile("http://updates.example/aw/bots/Users.zip", Application.StartupPath + "\Users.zip")
 
                     If File.Exists(Application.StartupPath + "\Users.txt-old") Then
                         File.Delete(Application.StartupPath + "\Users.txt-old")
                     End If
 
                     If File.Exists(Application.StartupPath + "\Users.txt") Then
-                        File.Move(Application.StartupPath + "\Users.txt", "Users.txt-old")
+                        File.Move(Application.StartupPath + "\Users.txt", Application.StartupPath + "\Users.txt-old")
                     End If
-
-                    If File.Exists(Application.StartupPath + "\Users.txt-old") Then
-                        File.Delete(Application.StartupPath + "\Users.txt-old")
-                    End If
-
-                    SettingsN.PutSetting("Settings/UsersDBSize", contentLength)
 
                     Using zip As ZipFile = ZipFile.Read(Application.StartupPath + "\Users.zip")
-                        Dim extractDir As String = Path.GetFullPath(Directory.GetCurrentDirectory())
+                        Dim extractDir As String = Path.GetFullPath(Application.StartupPath)
                         If Not extractDir.EndsWith(Path.DirectorySeparatorChar.ToString()) Then
                             extractDir = extractDir & Path.DirectorySeparatorChar
                         End If
@@ -510,10 +514,16 @@ Partial Public Class Form1
                         For Each entry In zip
                             Dim entryTarget As String = Path.GetFullPath(Path.Combine(extractDir, entry.FileName))
                             If entryTarget.StartsWith(extractDir, StringComparison.OrdinalIgnoreCase) Then
-                                entry.Extract()
+                                entry.Extract(extractDir)
                             End If
                         Next
                     End Using
+
+                    SettingsN.PutSetting("Settings/UsersDBSize", contentLength)
+
+                    If File.Exists(Application.StartupPath + "\Users.txt-old") Then
+                        File.Delete(Application.StartupPath + "\Users.txt-old")
+                    End If
 
                     If File.Exists(Application.StartupPath + "\Users.zip") Then
                         File.Delete(Application.StartupPath + "\Users.zip")
