@@ -26,9 +26,9 @@ Partial Public Class Form1
 
             Dim WPC As String = Nothing
             Dim PrevCoords As New ArrayList
-            ' The appended space guarantees an empty trailing field. A line with fewer than five
-            ' fields still throws on indexing, and the Catch returns Nothing.
-            PrevCoords.Add((CoordsHUD & " ").Split(CStr(" ")))
+            ' The two appended spaces guarantee two empty trailing fields, so a line may omit
+            ' altitude and speed.
+            PrevCoords.Add((CoordsHUD & "  ").Split(CStr(" ")))
 
             For Each Coord In PrevCoords
                 ' Each Exit Function returns Nothing. A longitude field holding N or S is also
