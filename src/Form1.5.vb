@@ -85,7 +85,7 @@ Partial Public Class Form1
             Else
                 Exit Sub
             End If
-            Dim browseFile As New StreamReader((Application.StartupPath & "\" & UniUsers), True)
+            Using browseFile As New StreamReader((Application.StartupPath & "\" & UniUsers), True)
             Dim line As String = Nothing
             Do
                 line = browseFile.ReadLine
@@ -130,6 +130,7 @@ Partial Public Class Form1
                 End If
             Loop Until line Is Nothing
             browseFile.Close()
+            End Using
             LastUserToolStripMenuItem.Text = "Newest citizen encountered: " & str_LastUser & " #" & int_LastUser
             LastUserToolStripMenuItem.Visible = True
 
@@ -151,13 +152,14 @@ Partial Public Class Form1
         Dim HostAddress As System.Net.IPAddress = System.Net.Dns.GetHostAddresses(HostName)(0) ' This line will create the needed IP Address of the session.
 
         Try
-            Dim Socket As New Socket(System.Net.Sockets.AddressFamily.InterNetwork, System.Net.Sockets.SocketType.Stream, System.Net.Sockets.ProtocolType.Tcp)
+            Using Socket As New Socket(System.Net.Sockets.AddressFamily.InterNetwork, System.Net.Sockets.SocketType.Stream, System.Net.Sockets.ProtocolType.Tcp)
             Socket.Connect(HostAddress, PortNumber) ' This line will attempt to connect to the host and port specified above.
             If (Socket.Connected = True) Then
                 Return "True"
             Else
                 Socket.Close()
             End If
+            End Using
 
         Catch ex As System.Net.Sockets.SocketException
 
