@@ -46,7 +46,7 @@ Partial Public Class Form1
             Dim limit As Integer = sender.Attributes.CitizenBotLimit
 
             If limit <> 0 Then
-                MsgBox(limit)
+                System.Diagnostics.Debug.WriteLine(limit)
             End If
 
             ' A separate privilege number is looked up by number and its name read back from
