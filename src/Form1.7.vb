@@ -8,8 +8,15 @@ Partial Public Class Form1
 
     Private Sub UploadUser(ByVal nr As String, ByVal nam As String)
         Dim client As WebBrowser = New WebBrowser
-        Dim escapedName As String = Uri.EscapeUriString(nam)
+        Dim escapedName As String = Uri.EscapeDataString(nam)
+        AddHandler client.DocumentCompleted, AddressOf UploadClient_DocumentCompleted
         client.Navigate("http://bots.example/aw/bots/users.php?nr=" + nr + "&name=" + escapedName)
+    End Sub
+
+    Private Sub UploadClient_DocumentCompleted(ByVal sender As Object, ByVal e As WebBrowserDocumentCompletedEventArgs)
+        Dim client As WebBrowser = DirectCast(sender, WebBrowser)
+        RemoveHandler client.DocumentCompleted, AddressOf UploadClient_DocumentCompleted
+        Me.BeginInvoke(New MethodInvoker(AddressOf client.Dispose))
     End Sub
 
     ''' <summary>
