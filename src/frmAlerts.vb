@@ -10,15 +10,20 @@ Public Class frmAlerts
                 MsgBox("You need to enter both Category and Data!")
                 Exit Sub
             End If
+            If txtData.Text.Contains("|") Or txtNotes.Text.Contains("|") Then
+                MsgBox("Data and Notes cannot contain the | character!")
+                Exit Sub
+            End If
             Dim file As System.IO.StreamWriter
             If Not System.IO.File.Exists(Application.StartupPath & "\Alerts.txt") Then
                 System.IO.File.CreateText(Application.StartupPath & "\Alerts.txt").Close()
             End If
+            SaveData()
             Dim ChkMatch As Boolean = chkExactMatch.Checked
             file = New System.IO.StreamWriter(Application.StartupPath & "\Alerts.txt", True)
             ' Each rule is one line, category|data|match|notes|, ending in a pipe, with match
-            ' written as True or False. A pipe typed into data or notes would shift the fields
-            ' that LoadData reads back.
+            ' written as True or False. A pipe in data or notes would shift the fields that
+            ' LoadData reads back, so it is refused above.
             file.WriteLine(cboCategory.SelectedItem & "|" & Trim(txtData.Text) & "|" & ChkMatch & "|" & Trim(txtNotes.Text) & "|")
             file.Close()
             cboCategory.Refresh()
@@ -94,6 +99,7 @@ Public Class frmAlerts
         Try
             Dim tw As System.IO.StreamWriter = New System.IO.StreamWriter(Application.StartupPath + "\Alerts.txt")
             For Each row As DataGridViewRow In dgAlerts.Rows
+                If row.IsNewRow Then Continue For
                 For Each cell As DataGridViewCell In row.Cells
                     tw.Write(cell.Value & "|")
                 Next
