@@ -638,7 +638,7 @@ Partial Public Class frmAttributes
     End Sub
 
     Private Sub lblLightSourceSize_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles lblLightSourceSize.KeyPress
-        If Not "0123456789".IndexOf(e.KeyChar) <> -1 Then e.Handled = True
+        If Not ("0123456789" & vbBack).IndexOf(e.KeyChar) <> -1 Then e.Handled = True
     End Sub
 
     Private Sub lblWaterOpacity_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles lblWaterOpacity.KeyPress
