@@ -484,8 +484,8 @@ Partial Public Class frmAttributes
                 MsgBox("Settings has been applied! ", MsgBoxStyle.Information)
             End If
 
-        Catch
-
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
 
 
