@@ -159,9 +159,11 @@ Partial Public Class frmAttributes
 
         ' Here the shown partners, lblCubemapQuality and lblUpdateInterval, are TextBoxes. Unlike
         ' the world-rating pair, they stay editable unless ReadOnly is set on them as well. This
-        ' routine sets only Visible on them.
+        ' routine sets Visible, BackColor and ReadOnly on them.
         lblCubemapQuality.Visible = True : cboCubemapQuality.Visible = False
+        lblCubemapQuality.BackColor = c : lblCubemapQuality.ReadOnly = True
         lblUpdateInterval.Visible = True : cboUpdateInterval.Visible = False
+        lblUpdateInterval.BackColor = c : lblUpdateInterval.ReadOnly = True
         lblShallowDepth.BackColor = c : lblShallowDepth.ReadOnly = True
         lblShallowIntensity.BackColor = c : lblShallowIntensity.ReadOnly = True
         lblShallowScale.BackColor = c : lblShallowScale.ReadOnly = True
