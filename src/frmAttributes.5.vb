@@ -949,6 +949,7 @@ Partial Public Class frmAttributes
             ' It is set last, so it changes only when every field above was read without error.
             Me.Text = "World Attributes for " & lblWorldName.Text
         Catch ex As Exception
+            System.Windows.Forms.MessageBox.Show("Could not read all world attributes: " & ex.Message, "World Attributes", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Warning)
         End Try
 
     End Sub
