@@ -967,6 +967,7 @@ Partial Public Class frmAttributes
 
             If Not sng_CloudsLayer1_Tile = CSng(Trim(lblLay1Tile.Text)) Then
                 Form1.greeterAW.Attributes.WorldCloudsLayer1Tile = CSng(Trim(lblLay1Tile.Text))
+                sng_CloudsLayer1_Tile = CSng(Trim(lblLay1Tile.Text))
             End If
 
             If Not int_CloudsLayer1_Opacity = CInt(Trim(lblLay1Opacity.Text)) Then
@@ -1051,6 +1052,7 @@ Partial Public Class frmAttributes
 
             If Not str_txtChanName2 = Trim(txtChanName2.Text) Then
                 Form1.greeterAW.Attributes.WorldChatChannel2Name = Trim(txtChanName2.Text)
+                str_txtChanName2 = Trim(txtChanName2.Text)
             End If
 
             If Not col_ChatChannel2 = Color.FromArgb(lblChanColorR2.Text, lblChanColorG2.Text, lblChanColorB2.Text) Then
@@ -1080,6 +1082,7 @@ Partial Public Class frmAttributes
 
             If Not str_txtChanName5 = Trim(txtChanName5.Text) Then
                 Form1.greeterAW.Attributes.WorldChatChannel5Name = Trim(txtChanName5.Text)
+                str_txtChanName5 = Trim(txtChanName5.Text)
             End If
 
             If Not col_ChatChannel5 = Color.FromArgb(lblChanColorR5.Text, lblChanColorG5.Text, lblChanColorB5.Text) Then
@@ -1126,6 +1129,8 @@ Partial Public Class frmAttributes
                         Form1.greeterAW.Attributes.WorldVoipcastPort = CInt(Trim(txtVOIPPort.Text))
                         If Not txtVOIPPort.Text = "0" Then
                             int_WorldVoip_Port = CInt(Trim(txtVOIPPort.Text))
+                        Else
+                            int_WorldVoip_Port = 0
                         End If
 
                     Else
