@@ -46,7 +46,7 @@ Partial Public Class frmAttributes
         ' Only the parsing and display below is inside this handler. A failure reading the file
         ' above goes to the caller. Here, a file with fewer than 138 lines or a value that will
         ' not convert raises an exception at that field. Every field before it has already been
-        ' applied, and only the message is shown.
+        ' applied; the message is shown and the upload button is disabled.
         Try
 
             ' Each index below is the line number of that value in the saved file. Most values go
@@ -90,6 +90,13 @@ Partial Public Class frmAttributes
             ' The flags are peeled off a local copy so that int_EnableCAV keeps the full stored
             ' value.
             Dim intCavValue As Integer = int_EnableCAV
+
+            chkCavTouristWorld.Checked = False
+            chkCavBotWorld.Checked = False
+            chkCavCitWorld.Checked = False
+            chkCavTouristUni.Checked = False
+            chkCavBotUni.Checked = False
+            chkCavCitUni.Checked = False
 
             'This will search for a predefined value that equates to the number that is sent and will set appropriately.
             If intCavValue >= 64 Then
@@ -999,6 +1006,7 @@ Partial Public Class frmAttributes
             lblTerrainEdited.Text = savedAttributes(137)
 
         Catch e2 As Exception
+            btnUploadSavedSetting.Enabled = False
             MsgBox(e2.Message)
         End Try
     End Sub
