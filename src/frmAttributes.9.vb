@@ -62,12 +62,12 @@ Partial Public Class frmAttributes
     'tooltips
 
     Private Sub Label7_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label7.MouseHover
-        ' Each hover builds a balloon ToolTip with an info icon. Delays are in milliseconds: the
+        ' The first hover builds a balloon ToolTip with an info icon, kept for later hovers. Delays are in milliseconds: the
         ' tip appears after 0.5 s, stays up for 10 s, and takes 50 ms to show when the pointer
         ' moves on to another tipped control. ShowAlways lets it appear even when the form is not
         ' the active window. Every label hover handler below uses these same settings; only the
         ' title and text differ.
-        Dim iphelp As New ToolTip
+        Static iphelp As New ToolTip
         With iphelp
             .AutoPopDelay = 10000
             .InitialDelay = 500
@@ -83,7 +83,7 @@ Partial Public Class frmAttributes
     End Sub
 
     Private Sub Label8_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label8.MouseHover
-        Dim iphelp As New ToolTip
+        Static iphelp As New ToolTip
         With iphelp
             .AutoPopDelay = 10000
             .InitialDelay = 500
@@ -97,7 +97,7 @@ Partial Public Class frmAttributes
     End Sub
 
     Private Sub Label6_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label6.MouseHover
-        Dim iphelp As New ToolTip
+        Static iphelp As New ToolTip
 
         With iphelp
             .AutoPopDelay = 10000
@@ -112,7 +112,7 @@ Partial Public Class frmAttributes
     End Sub
 
     Private Sub Label37_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label37.MouseHover
-        Dim iphelp As New ToolTip
+        Static iphelp As New ToolTip
 
         With iphelp
             .AutoPopDelay = 10000
@@ -127,7 +127,7 @@ Partial Public Class frmAttributes
     End Sub
 
     Private Sub Label41_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label41.MouseHover
-        Dim iphelp As New ToolTip
+        Static iphelp As New ToolTip
 
         With iphelp
             .AutoPopDelay = 10000
@@ -142,7 +142,7 @@ Partial Public Class frmAttributes
     End Sub
 
     Private Sub Label44_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label44.MouseHover
-        Dim iphelp As New ToolTip
+        Static iphelp As New ToolTip
         With iphelp
             .AutoPopDelay = 10000
             .InitialDelay = 500
@@ -156,7 +156,7 @@ Partial Public Class frmAttributes
     End Sub
 
     Private Sub Label9_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label9.MouseHover
-        Dim iphelp As New ToolTip
+        Static iphelp As New ToolTip
         With iphelp
             .AutoPopDelay = 10000
             .InitialDelay = 500
@@ -172,7 +172,7 @@ Partial Public Class frmAttributes
     End Sub
 
     Private Sub Label10_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label10.MouseHover
-        Dim iphelp As New ToolTip
+        Static iphelp As New ToolTip
         With iphelp
             .AutoPopDelay = 10000
             .InitialDelay = 500
@@ -187,7 +187,7 @@ Partial Public Class frmAttributes
     End Sub
 
     Private Sub Label12_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label12.MouseHover
-        Dim iphelp As New ToolTip
+        Static iphelp As New ToolTip
         With iphelp
             .AutoPopDelay = 10000
             .InitialDelay = 500
@@ -201,7 +201,7 @@ Partial Public Class frmAttributes
     End Sub
 
     Private Sub Label17_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label17.MouseHover
-        Dim iphelp As New ToolTip
+        Static iphelp As New ToolTip
         With iphelp
             .AutoPopDelay = 10000
             .InitialDelay = 500
@@ -215,7 +215,7 @@ Partial Public Class frmAttributes
     End Sub
 
     Private Sub Label11_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label11.MouseHover
-        Dim iphelp As New ToolTip
+        Static iphelp As New ToolTip
         With iphelp
             .AutoPopDelay = 10000
             .InitialDelay = 500
@@ -229,7 +229,7 @@ Partial Public Class frmAttributes
     End Sub
 
     Private Sub Label13_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label13.MouseHover
-        Dim iphelp As New ToolTip
+        Static iphelp As New ToolTip
         With iphelp
             .AutoPopDelay = 10000
             .InitialDelay = 500
@@ -243,7 +243,7 @@ Partial Public Class frmAttributes
     End Sub
 
     Private Sub Label14_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label14.MouseHover
-        Dim iphelp As New ToolTip
+        Static iphelp As New ToolTip
         With iphelp
             .AutoPopDelay = 10000
             .InitialDelay = 500
@@ -257,7 +257,7 @@ Partial Public Class frmAttributes
     End Sub
 
     Private Sub Label39_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label39.MouseHover
-        Dim iphelp As New ToolTip
+        Static iphelp As New ToolTip
         With iphelp
             .AutoPopDelay = 10000
             .InitialDelay = 500
@@ -273,7 +273,7 @@ Partial Public Class frmAttributes
     End Sub
 
     Private Sub Label40_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label40.MouseHover
-        Dim iphelp As New ToolTip
+        Static iphelp As New ToolTip
         With iphelp
             .AutoPopDelay = 10000
             .InitialDelay = 500
@@ -287,7 +287,7 @@ Partial Public Class frmAttributes
     End Sub
 
     Private Sub Label18_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label18.MouseHover
-        Dim iphelp As New ToolTip
+        Static iphelp As New ToolTip
         With iphelp
             .AutoPopDelay = 10000
             .InitialDelay = 500
@@ -302,7 +302,7 @@ Partial Public Class frmAttributes
     End Sub
 
     Private Sub Label32_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label32.MouseHover
-        Dim iphelp As New ToolTip
+        Static iphelp As New ToolTip
         With iphelp
             .AutoPopDelay = 10000
             .InitialDelay = 500
@@ -316,7 +316,7 @@ Partial Public Class frmAttributes
     End Sub
 
     Private Sub Label26_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label26.MouseHover
-        Dim iphelp As New ToolTip
+        Static iphelp As New ToolTip
         With iphelp
             .AutoPopDelay = 10000
             .InitialDelay = 500
@@ -330,7 +330,7 @@ Partial Public Class frmAttributes
     End Sub
 
     Private Sub Label27_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label27.MouseHover
-        Dim iphelp As New ToolTip
+        Static iphelp As New ToolTip
         With iphelp
             .AutoPopDelay = 10000
             .InitialDelay = 500
@@ -344,7 +344,7 @@ Partial Public Class frmAttributes
     End Sub
 
     Private Sub Label28_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label28.MouseHover
-        Dim iphelp As New ToolTip
+        Static iphelp As New ToolTip
         With iphelp
             .AutoPopDelay = 10000
             .InitialDelay = 500
@@ -361,7 +361,7 @@ Partial Public Class frmAttributes
     End Sub
 
     Private Sub Label29_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label29.MouseHover
-        Dim iphelp As New ToolTip
+        Static iphelp As New ToolTip
         With iphelp
             .AutoPopDelay = 10000
             .InitialDelay = 500
@@ -375,7 +375,7 @@ Partial Public Class frmAttributes
     End Sub
 
     Private Sub Label31_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label31.MouseHover
-        Dim iphelp As New ToolTip
+        Static iphelp As New ToolTip
         With iphelp
             .AutoPopDelay = 10000
             .InitialDelay = 500
@@ -389,7 +389,7 @@ Partial Public Class frmAttributes
     End Sub
 
     Private Sub Label33_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label33.MouseHover
-        Dim iphelp As New ToolTip
+        Static iphelp As New ToolTip
         With iphelp
             .AutoPopDelay = 10000
             .InitialDelay = 500
@@ -404,7 +404,7 @@ Partial Public Class frmAttributes
     End Sub
 
     Private Sub Label34_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label34.MouseHover
-        Dim iphelp As New ToolTip
+        Static iphelp As New ToolTip
         With iphelp
             .AutoPopDelay = 10000
             .InitialDelay = 500
@@ -418,7 +418,7 @@ Partial Public Class frmAttributes
     End Sub
 
     Private Sub Label35_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label35.MouseHover
-        Dim iphelp As New ToolTip
+        Static iphelp As New ToolTip
         With iphelp
             .AutoPopDelay = 10000
             .InitialDelay = 500
@@ -432,7 +432,7 @@ Partial Public Class frmAttributes
     End Sub
 
     Private Sub Label182_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label182.MouseHover
-        Dim iphelp As New ToolTip
+        Static iphelp As New ToolTip
         With iphelp
             .AutoPopDelay = 10000
             .InitialDelay = 500
@@ -446,7 +446,7 @@ Partial Public Class frmAttributes
     End Sub
 
     Private Sub Label51_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label51.MouseHover
-        Dim iphelp As New ToolTip
+        Static iphelp As New ToolTip
         With iphelp
             .AutoPopDelay = 10000
             .InitialDelay = 500
@@ -460,7 +460,7 @@ Partial Public Class frmAttributes
     End Sub
 
     Private Sub Label56_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label56.MouseHover
-        Dim iphelp As New ToolTip
+        Static iphelp As New ToolTip
         With iphelp
             .AutoPopDelay = 10000
             .InitialDelay = 500
@@ -476,7 +476,7 @@ Partial Public Class frmAttributes
     End Sub
 
     Private Sub Label60_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label60.MouseHover
-        Dim iphelp As New ToolTip
+        Static iphelp As New ToolTip
         With iphelp
             .AutoPopDelay = 10000
             .InitialDelay = 500
@@ -490,7 +490,7 @@ Partial Public Class frmAttributes
     End Sub
 
     Private Sub Label64_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label64.MouseHover
-        Dim iphelp As New ToolTip
+        Static iphelp As New ToolTip
         With iphelp
             .AutoPopDelay = 10000
             .InitialDelay = 500
@@ -504,7 +504,7 @@ Partial Public Class frmAttributes
     End Sub
 
     Private Sub Label59_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label59.MouseHover
-        Dim iphelp As New ToolTip
+        Static iphelp As New ToolTip
         With iphelp
             .AutoPopDelay = 10000
             .InitialDelay = 500
@@ -518,7 +518,7 @@ Partial Public Class frmAttributes
     End Sub
 
     Private Sub Label63_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label63.MouseHover
-        Dim iphelp As New ToolTip
+        Static iphelp As New ToolTip
         With iphelp
             .AutoPopDelay = 10000
             .InitialDelay = 500
@@ -532,7 +532,7 @@ Partial Public Class frmAttributes
     End Sub
 
     Private Sub Label61_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label61.MouseHover
-        Dim iphelp As New ToolTip
+        Static iphelp As New ToolTip
         With iphelp
             .AutoPopDelay = 10000
             .InitialDelay = 500
@@ -548,7 +548,7 @@ Partial Public Class frmAttributes
     End Sub
 
     Private Sub Label70_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label70.MouseHover
-        Dim iphelp As New ToolTip
+        Static iphelp As New ToolTip
         With iphelp
             .AutoPopDelay = 10000
             .InitialDelay = 500
@@ -563,7 +563,7 @@ Partial Public Class frmAttributes
     End Sub
 
     Private Sub Label67_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label67.MouseHover
-        Dim iphelp As New ToolTip
+        Static iphelp As New ToolTip
         With iphelp
             .AutoPopDelay = 10000
             .InitialDelay = 500
@@ -577,7 +577,7 @@ Partial Public Class frmAttributes
     End Sub
 
     Private Sub Label71_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label71.MouseHover
-        Dim iphelp As New ToolTip
+        Static iphelp As New ToolTip
         With iphelp
             .AutoPopDelay = 10000
             .InitialDelay = 500
