@@ -25,8 +25,9 @@ Public Class frmData
                 Dim dt As DateTime
                 Dim parsedTime As DateTime
                 For Each item In Form1.arrTextData
-                    If DateTime.TryParse(item(3), provider, style, parsedTime) Then dt = parsedTime
-                    dg.Rows.Add(New String() {item(0), item(1), item(2), dt})
+                    Dim dateText As String = CStr(item(3))
+                    If DateTime.TryParse(item(3), provider, style, parsedTime) Then dt = parsedTime : dateText = CStr(dt)
+                    dg.Rows.Add(New String() {item(0), item(1), item(2), dateText})
                 Next
                 ' Deleting is allowed only here, where the grid holds every record. SaveData
                 ' replaces the whole file with the grid's rows.
@@ -36,6 +37,7 @@ Public Class frmData
                 Dim count As String = dg.Rows.Count
                 lblRecords.Text = "Database contains " & count & " records"
             Catch ex As Exception
+                MsgBox(ex.Message)
             End Try
 
         Else
@@ -54,9 +56,8 @@ Public Class frmData
                         End If
                     Else
                         Dim ItemParts = item(1).split(".")
-                        ' An IP with no dot throws here. The outer Catch then ends the load
-                        ' quietly, keeping the rows added so far.
-                        Dim FirstThreeOnItem = ItemParts(0) & "." & ItemParts(1) & "."
+                        ' An IP with no dot has no first two parts, so it can match by name only.
+                        Dim FirstThreeOnItem = If(ItemParts.Length > 1, ItemParts(0) & "." & ItemParts(1) & ".", Nothing)
                         ' With no IP known for the user, matching falls back to the name alone.
                         If Form1.HaveWeMetIP(0) = Nothing Then
                             If item(0) = Form1.HaveWeMetName Then
@@ -171,7 +172,7 @@ Public Class frmData
                 If e.KeyCode = Keys.Delete Then
                     If MessageBox.Show("Are you sure you wish to delete the selected record(s)?", "Delete?", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = System.Windows.Forms.DialogResult.Yes Then
                         For Each Row As DataGridViewRow In dg.SelectedRows
-                            If dg.CurrentRow.IsNewRow = False Then
+                            If Row.IsNewRow = False Then
                                 dg.Rows.Remove(Row)
                             End If
                         Next
@@ -191,7 +192,7 @@ Public Class frmData
         Try
             If MessageBox.Show("Are you sure you wish to delete the selected record(s)?", "Delete?", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = System.Windows.Forms.DialogResult.Yes Then
                 For Each Row As DataGridViewRow In dg.SelectedRows
-                    If dg.CurrentRow.IsNewRow = False Then dg.Rows.Remove(Row)
+                    If Row.IsNewRow = False Then dg.Rows.Remove(Row)
                 Next
             Else
                 Exit Sub
@@ -275,11 +276,12 @@ Public Class frmData
                         dg.Rows.Clear()
                         lblRecords.Text = ""
                         For Each line In Form1.arrTextData
-                            ' Unlike the TryParse paths, a date that does not convert throws here.
-                            ' The Catch restores the cursor, and the grid keeps only the rows
-                            ' added so far.
-                            Dim dtNow As Date = line(3)
-                            dg.Rows.Add(New String() {line(0), line(1), line(2), dtNow})
+                            ' A date that does not convert with the current culture is shown as
+                            ' its original text.
+                            Dim dtNow As Date
+                            Dim dateText As String = CStr(line(3))
+                            If Date.TryParse(dateText, dtNow) Then dateText = CStr(dtNow)
+                            dg.Rows.Add(New String() {line(0), line(1), line(2), dateText})
                             Application.DoEvents()
                         Next
                         dg.Sort(dataName, System.ComponentModel.ListSortDirection.Ascending)
