@@ -83,14 +83,23 @@ Public Class frmEject
             If chkEjectHour.Checked = True Then seconds = 3600 : dis_text = "one hour"
             If chkEjectDay.Checked = True Then seconds = 86400 : dis_text = "one day"
             If chkEjectWeek.Checked = True Then seconds = 604800 : dis_text = "one week"
-            ' Any text above 546 minutes (32767 / 60) overflows Int16 and throws, so the catch
-            ' below swallows it and nothing is ejected. Example: 90 minutes gives 5400 seconds.
-            If chkEjectUser.Checked = True Then seconds = Convert.ToInt16(txtEjectUser.Text) * 60 : dis_text = txtEjectUser.Text & " minutes"
+            ' Text that is not a number throws, so the catch below reports it and nothing is
+            ' ejected. Example: 90 minutes gives 5400 seconds.
+            If chkEjectUser.Checked = True Then seconds = CInt(CDbl(txtEjectUser.Text) * 60) : dis_text = txtEjectUser.Text & " minutes"
+            If seconds < 0 Then
+                MessageBox.Show("The number of minutes cannot be negative.")
+                Exit Sub
+            End If
 
             Dim result As Result
             ' Read before the eject call and appended to the chat and log lines.
             Dim cur_state As String = Form1.ToolStripStatusLabel2.Text
 
+
+            If cboEjectName.SelectedItem Is Nothing Then
+                MessageBox.Show("Select a name to eject first.")
+                Exit Sub
+            End If
 
             ' Both attributes must be set before WorldEject, which acts on the session and
             ' duration held in Attributes.
@@ -108,6 +117,9 @@ Public Class frmEject
                     Exit Sub
                 ElseIf result = Result.NotSDKInitialized Then
                     Form1.Connection_error("SDK API has not been initialized")
+                    Exit Sub
+                Else
+                    MessageBox.Show("Eject failed with error " & CInt(result).ToString)
                     Exit Sub
                 End If
             End If
@@ -141,6 +153,7 @@ Public Class frmEject
 
         Catch ex As Exception
             ' We're engineers. When we get errors, we blame the user.
+            MessageBox.Show("Eject failed: " & ex.Message)
 
         End Try
     End Sub
