@@ -31,6 +31,7 @@ Public Class frmFont
         For Each family In fonts.Families
             cboFont.Items.Add(family.Name)
         Next family
+        fonts.Dispose()
 
     End Sub ' BindCombo
 
@@ -53,12 +54,13 @@ Public Class frmFont
         Dim myBrush As Brush = Nothing
 
         Dim fontName As String
-        Dim itemFont As Font
+        Dim itemFont As Font = Nothing
 
         Try
             myBrush = New SolidBrush(e.ForeColor)
 
             ' Get the font name of the item to draw and pick a style the font supports.
+            If e.Index < 0 Then Exit Sub
             fontName = CType(cboFont.Items(e.Index), String)
             Dim family As New FontFamily(fontName)
             ' Some families have no Regular face and cannot be built in it, so styles are tried in
@@ -69,16 +71,22 @@ Public Class frmFont
                 itemFont = New Font(family, fontSize, FontStyle.Bold)
             ElseIf family.IsStyleAvailable(FontStyle.Italic) Then
                 itemFont = New Font(family, fontSize, FontStyle.Italic)
+            Else
+                itemFont = New Font(e.Font, e.Font.Style)
             End If
 
             ' Draw the current item text in its own font.
             e.Graphics.DrawString(fontName, itemFont, myBrush, e.Bounds)
+            family.Dispose()
 
         Finally
             If myBrush IsNot Nothing Then
                 myBrush.Dispose()
             End If
             myBrush = Nothing
+            If itemFont IsNot Nothing Then
+                itemFont.Dispose()
+            End If
         End Try
 
     End Sub ' DrawItem
