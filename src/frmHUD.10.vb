@@ -16,11 +16,12 @@ Partial Public Class frmHUD
             If MsgBox("Are you sure you want to delete """ & cboPreset.SelectedItem & """?", CType(MsgBoxStyle.Information + MsgBoxStyle.YesNo, MsgBoxStyle), "Delete?") = vbYes Then
                 Try
                     ' The delete runs before the reload so the combo box is rebuilt from the file
-                    ' as it now stands. DeleteLineFromFile handles its own errors, so this Catch
-                    ' only ever sees errors from LoadPresets, and those are dropped silently.
+                    ' as it now stands. This Catch sees errors from LoadPresets or from the error
+                    ' logger, and those are shown to the user.
                     DeleteLineFromFile()
                     LoadPresets()
                 Catch ex As Exception
+                    MsgBox("The presets could not be reloaded: " & ex.Message, MsgBoxStyle.Exclamation, "Error")
                 End Try
             End If
         End If
@@ -511,9 +512,9 @@ Partial Public Class frmHUD
     End Sub
 
     Private Sub Label4_MouseHover(sender As Object, e As EventArgs) Handles Label4.MouseHover
-        ' A new ToolTip is built and bound to the label on each hover. AutoPopDelay 10000 keeps
+        ' One ToolTip is built once and bound to the label on hover. AutoPopDelay 10000 keeps
         ' the balloon up for 10 s, and InitialDelay 500 waits 0.5 s before showing it.
-        Dim ToolTip1 As New ToolTip
+        Static ToolTip1 As New ToolTip
         With ToolTip1
             .AutoPopDelay = 10000
             .InitialDelay = 500
@@ -527,7 +528,7 @@ Partial Public Class frmHUD
     End Sub
 
     Private Sub Label39_MouseHover(sender As Object, e As EventArgs) Handles Label39.MouseHover
-        Dim ToolTip1 As New ToolTip
+        Static ToolTip1 As New ToolTip
         With ToolTip1
             .AutoPopDelay = 10000
             .InitialDelay = 500
@@ -541,7 +542,7 @@ Partial Public Class frmHUD
     End Sub
 
     Private Sub Label22_MouseHover(sender As Object, e As EventArgs) Handles Label22.MouseHover
-        Dim ToolTip1 As New ToolTip
+        Static ToolTip1 As New ToolTip
         With ToolTip1
             .AutoPopDelay = 10000
             .InitialDelay = 500
@@ -555,7 +556,7 @@ Partial Public Class frmHUD
     End Sub
 
     Private Sub Label19_MouseHover(sender As Object, e As EventArgs) Handles Label19.MouseHover
-        Dim ToolTip1 As New ToolTip
+        Static ToolTip1 As New ToolTip
         With ToolTip1
             .AutoPopDelay = 10000
             .InitialDelay = 500
@@ -569,7 +570,7 @@ Partial Public Class frmHUD
     End Sub
 
     Private Sub Label44_MouseHover(sender As Object, e As EventArgs) Handles Label44.MouseHover
-        Dim ToolTip1 As New ToolTip
+        Static ToolTip1 As New ToolTip
         With ToolTip1
             .AutoPopDelay = 10000
             .InitialDelay = 500
@@ -583,7 +584,7 @@ Partial Public Class frmHUD
     End Sub
 
     Private Sub Label54_MouseHover(sender As Object, e As EventArgs) Handles Label54.MouseHover
-        Dim ToolTip1 As New ToolTip
+        Static ToolTip1 As New ToolTip
         With ToolTip1
             .AutoPopDelay = 10000
             .InitialDelay = 500
@@ -597,7 +598,7 @@ Partial Public Class frmHUD
     End Sub
 
     Private Sub Label5_MouseHover(sender As Object, e As EventArgs) Handles Label5.MouseHover
-        Dim ToolTip1 As New ToolTip
+        Static ToolTip1 As New ToolTip
         With ToolTip1
             .AutoPopDelay = 10000
             .InitialDelay = 500
@@ -614,7 +615,7 @@ Partial Public Class frmHUD
     ''' This text is longer, so AutoPopDelay is 30000, which keeps it up for 30 s.
     ''' </summary>
     Private Sub Label40_MouseHover(sender As Object, e As EventArgs) Handles Label40.MouseHover
-        Dim ToolTip1 As New ToolTip
+        Static ToolTip1 As New ToolTip
         With ToolTip1
             .AutoPopDelay = 30000
             .InitialDelay = 500
@@ -628,7 +629,7 @@ Partial Public Class frmHUD
     End Sub
 
     Private Sub Label32_MouseHover(sender As Object, e As EventArgs) Handles Label32.MouseHover
-        Dim ToolTip1 As New ToolTip
+        Static ToolTip1 As New ToolTip
         With ToolTip1
             .AutoPopDelay = 10000
             .InitialDelay = 500
@@ -642,7 +643,7 @@ Partial Public Class frmHUD
     End Sub
 
     Private Sub Label33_MouseHover(sender As Object, e As EventArgs) Handles Label33.MouseHover
-        Dim ToolTip1 As New ToolTip
+        Static ToolTip1 As New ToolTip
         With ToolTip1
             .AutoPopDelay = 10000
             .InitialDelay = 500
@@ -659,7 +660,7 @@ Partial Public Class frmHUD
     ''' This text is also longer and is kept up for 30 s.
     ''' </summary>
     Private Sub Label64_MouseHover(sender As Object, e As EventArgs) Handles Label64.MouseHover
-        Dim ToolTip1 As New ToolTip
+        Static ToolTip1 As New ToolTip
         With ToolTip1
             .AutoPopDelay = 30000
             .InitialDelay = 500
