@@ -8,9 +8,9 @@ Partial Public Class frmHUD
     Inherits Form
 
     ''' <summary>
-    ''' Fills the HUD window from the saved settings. Everything runs in one Try with an empty
-    ''' Catch, so the first assignment that throws ends the load. Controls after that point keep
-    ''' their current values, and the Form1 fields after it are not updated.
+    ''' Fills the HUD window from the saved settings. Everything runs in one Try, so the first
+    ''' assignment that throws ends the load and the error is shown to the user. Controls after
+    ''' that point keep their current values, and the Form1 fields after it are not updated.
     ''' </summary>
     Sub ReadSettingsHUD()
         ' A new Settings object is created on every call. Nothing is kept between loads.
@@ -303,7 +303,7 @@ Partial Public Class frmHUD
             ' This is the last step, so a failure anywhere above leaves it unloaded.
             chkHudWarn.Checked = ss.GetSetting("HUD/Warn", 0)
         Catch ex As Exception
-
+            MessageBox.Show("Could not load all HUD settings: " & ex.Message, "HUD settings", MessageBoxButtons.OK, MessageBoxIcon.Warning)
         End Try
     End Sub
 End Class
