@@ -9,6 +9,7 @@ Partial Public Class frmHUD
     ''' 9 fields for the open panel, so 140 fields in all (indexes 0 to 139).
     ''' </summary>
     Public Sub SearchPresets()
+        Dim DataReader As StreamReader = Nothing
         Try
             ' With no presets file, it shows a message and returns without touching any control.
             If File.Exists(Application.StartupPath & "\HUD-Presets.txt") = False Then
@@ -17,7 +18,7 @@ Partial Public Class frmHUD
             Else
                 ' The True argument lets the reader pick the encoding from a byte order mark at
                 ' the start of the file.
-                Dim DataReader As New StreamReader(Application.StartupPath & "\HUD-Presets.txt", True)
+                DataReader = New StreamReader(Application.StartupPath & "\HUD-Presets.txt", True)
 
                 Dim PresetList As New ArrayList
 
@@ -228,10 +229,12 @@ Partial Public Class frmHUD
                                         MsgBox("Wrong number if fields in this preset!" & vbNewLine & "Please delete this preset and create a new one", MsgBoxStyle.Critical, "Error!")
                                         WriteLog("Error_Log.txt", "PresetSearch - " & ex.Message)
                                         DataReader.Close()
+                                        Exit Sub
                                     Catch ex As Exception
                                         MsgBox(ex.Message)
                                         WriteLog("Error_Log.txt", "PresetSearch - " & ex.Message)
                                         DataReader.Close()
+                                        Exit Sub
                                     End Try
                                 End If
                             Next
@@ -245,6 +248,7 @@ Partial Public Class frmHUD
             ' Errors outside the per-preset Try, such as failing to open the file, are only logged
             ' and show no message.
             WriteLog("Error_Log.txt", "PresetSearch - " & ex.Message)
+            If DataReader IsNot Nothing Then DataReader.Close()
 
             Exit Sub
         End Try
