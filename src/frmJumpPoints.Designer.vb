@@ -136,7 +136,7 @@ Partial Class frmJumpPoints
         'txtList
         '
         Me.txtList.Location = New System.Drawing.Point(251, 143)
-        Me.txtList.MaxLength = 3
+        Me.txtList.MaxLength = 10
         Me.txtList.Name = "txtList"
         Me.txtList.Size = New System.Drawing.Size(76, 20)
         Me.txtList.TabIndex = 92
@@ -246,7 +246,7 @@ Partial Class frmJumpPoints
         'txtRandom
         '
         Me.txtRandom.Location = New System.Drawing.Point(251, 169)
-        Me.txtRandom.MaxLength = 3
+        Me.txtRandom.MaxLength = 10
         Me.txtRandom.Name = "txtRandom"
         Me.txtRandom.Size = New System.Drawing.Size(76, 20)
         Me.txtRandom.TabIndex = 102
@@ -276,7 +276,7 @@ Partial Class frmJumpPoints
         'txtInfo
         '
         Me.txtInfo.Location = New System.Drawing.Point(251, 195)
-        Me.txtInfo.MaxLength = 3
+        Me.txtInfo.MaxLength = 10
         Me.txtInfo.Name = "txtInfo"
         Me.txtInfo.Size = New System.Drawing.Size(76, 20)
         Me.txtInfo.TabIndex = 105
