@@ -6,7 +6,7 @@ Public Class frmJumpPoints
     End Sub
 
     Private Sub TextBox2_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtCreate.MouseHover
-        Dim msg As New ToolTip()
+        Static msg As New ToolTip()
         msg.AutoPopDelay = 10000
         msg.InitialDelay = 500
         msg.ReshowDelay = 100
@@ -20,6 +20,12 @@ Public Class frmJumpPoints
     End Sub
 
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
+        Dim maxJumps As Integer
+        If Not Integer.TryParse(Trim(txtMaxJumps.Text), maxJumps) Then
+            MessageBox.Show("Please enter a whole number for the max jumps.", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            txtMaxJumps.Focus()
+            Return
+        End If
         Call SaveSettings()
         Me.Close()
     End Sub
@@ -48,8 +54,8 @@ Public Class frmJumpPoints
 
             'Settings for jump points
             Form1.Jump_Enabled = chkJumpPoints.Checked
-            ' An empty box makes CInt throw. The catch then ends the save, so the file keys above
-            ' are already written but the Form1 fields from here on keep their old values.
+            ' btnOK_Click checks that this box holds a whole number before the save, so CInt does
+            ' not throw here.
             Form1.Jump_MaxPoints = CInt(Trim(txtMaxJumps.Text))
             Form1.Jump_Prefix = Trim(txtPrefix.Text)
             Form1.Jump_Create = Trim(txtCreate.Text)
@@ -160,7 +166,7 @@ Public Class frmJumpPoints
     End Sub
 
     Private Sub txtDelete_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtDelete.MouseHover
-        Dim msg As New ToolTip()
+        Static msg As New ToolTip()
         msg.AutoPopDelay = 10000
         msg.InitialDelay = 500
         msg.ReshowDelay = 100
@@ -174,7 +180,7 @@ Public Class frmJumpPoints
     End Sub
 
     Private Sub txtPrefix_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPrefix.MouseHover
-        Dim msg As New ToolTip()
+        Static msg As New ToolTip()
         msg.AutoPopDelay = 10000
         msg.InitialDelay = 500
         msg.ReshowDelay = 100
@@ -186,7 +192,7 @@ Public Class frmJumpPoints
     End Sub
 
     Private Sub txtList_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtList.MouseHover
-        Dim msg As New ToolTip()
+        Static msg As New ToolTip()
         msg.AutoPopDelay = 10000
         msg.InitialDelay = 500
         msg.ReshowDelay = 100
@@ -199,7 +205,7 @@ Public Class frmJumpPoints
     End Sub
 
     Private Sub txtRandom_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtRandom.MouseHover
-        Dim msg As New ToolTip()
+        Static msg As New ToolTip()
         msg.AutoPopDelay = 10000
         msg.InitialDelay = 500
         msg.ReshowDelay = 100
@@ -213,7 +219,7 @@ Public Class frmJumpPoints
     End Sub
 
     Private Sub txtInfo_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtInfo.MouseHover
-        Dim msg As New ToolTip()
+        Static msg As New ToolTip()
         msg.AutoPopDelay = 10000
         msg.InitialDelay = 500
         msg.ReshowDelay = 100
