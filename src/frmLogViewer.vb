@@ -3,7 +3,7 @@ Public Class frmLogViewer
     Dim start As Integer = 0
     Dim indexOfSearchText As Integer = 0
     Private Sub btnSearch_Click(sender As Object, e As EventArgs) Handles btnSearch.Click
-        Dim fnd As Integer = 0
+        Dim fnd As Integer = -1
         If txtSearch.Text.Length > 0 Then
             fnd = FindMyText(txtSearch.Text.Trim, start, rtbLogs.Text.Length)
         End If
@@ -76,7 +76,7 @@ Public Class frmLogViewer
         If e.KeyCode = Keys.Enter Then
             ' Keeps the Enter key press from reaching the TextBox.
             e.SuppressKeyPress = True
-            Dim fnd As Integer = 0
+            Dim fnd As Integer = -1
             If txtSearch.Text.Length > 0 Then
                 fnd = FindMyText(txtSearch.Text.Trim, start, rtbLogs.Text.Length)
             End If
@@ -102,6 +102,8 @@ Public Class frmLogViewer
         ' The current log is named by year and two-digit month, so month 3 gives "-03.txt".
         If File.Exists(Application.StartupPath() & "\Logs\" & Now.Year & "-" & Format(Now.Month, "00") & ".txt") Then
             rtbLogs.LoadFile(Application.StartupPath() & "\Logs\" & Now.Year & "-" & Format(Now.Month, "00") & ".txt", RichTextBoxStreamType.PlainText)
+            start = 0
+            indexOfSearchText = 0
         Else
             MsgBox("No Current log was found", MsgBoxStyle.OkOnly, "Log missing")
         End If
@@ -116,6 +118,8 @@ Public Class frmLogViewer
         OpenFileDialog1.FilterIndex = 1
         If OpenFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
             rtbLogs.LoadFile(OpenFileDialog1.FileName, RichTextBoxStreamType.PlainText)
+            start = 0
+            indexOfSearchText = 0
         End If
     End Sub
 
@@ -123,6 +127,8 @@ Public Class frmLogViewer
         If File.Exists(Application.StartupPath() & "\Logs\UserInfo.rtf") Then
             ' With no stream type, LoadFile expects RTF content, unlike the plain-text logs.
             rtbLogs.LoadFile(Application.StartupPath() & "\Logs\UserInfo.rtf")
+            start = 0
+            indexOfSearchText = 0
         Else
             MsgBox("No current log was found", MsgBoxStyle.OkOnly, "Log missing")
 
@@ -152,6 +158,8 @@ Public Class frmLogViewer
     Private Sub EjectLogToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles EjectLogToolStripMenuItem.Click
         If File.Exists(Application.StartupPath() & "\Logs\Eject_Log.txt") Then
             rtbLogs.LoadFile(Application.StartupPath() & "\Logs\Eject_Log.txt", RichTextBoxStreamType.PlainText)
+            start = 0
+            indexOfSearchText = 0
         Else
             MsgBox("No eject log was found", MsgBoxStyle.OkOnly, "Log missing")
         End If
