@@ -109,7 +109,7 @@ Public Class frmMessages
         End Try
     End Sub
     Private Sub txtGreetMess_MouseHover(sender As Object, e As EventArgs) Handles txtGreetMess.MouseHover
-        Dim TIP As New ToolTip
+        Static TIP As New ToolTip
         With TIP
             .AutoPopDelay = 5000
             .InitialDelay = 1000
@@ -126,7 +126,7 @@ Public Class frmMessages
         End With
     End Sub
     Private Sub txtGreetMess2_MouseHover(sender As Object, e As EventArgs) Handles txtGreetMess2.MouseHover
-        Dim TIP As New ToolTip
+        Static TIP As New ToolTip
         With TIP
             .AutoPopDelay = 5000
             .InitialDelay = 1000
@@ -143,7 +143,7 @@ Public Class frmMessages
         End With
     End Sub
     Private Sub btnColor_MouseHover(sender As Object, e As EventArgs) Handles btnColor.MouseHover
-        Dim TIP As New ToolTip
+        Static TIP As New ToolTip
         With TIP
             .AutoPopDelay = 5000
             .InitialDelay = 1000
@@ -156,7 +156,7 @@ Public Class frmMessages
         End With
     End Sub
     Private Sub btnSendMessColor_MouseHover(sender As Object, e As EventArgs) Handles btnSendMessColor.MouseHover
-        Dim TIP As New ToolTip
+        Static TIP As New ToolTip
         With TIP
             .AutoPopDelay = 5000
             .InitialDelay = 1000
@@ -169,7 +169,7 @@ Public Class frmMessages
         End With
     End Sub
     Private Sub txtSendMess_MouseHover(sender As Object, e As EventArgs) Handles txtSendMess.MouseHover
-        Dim TIP As New ToolTip
+        Static TIP As New ToolTip
         With TIP
             .AutoPopDelay = 5000
             .InitialDelay = 1000
