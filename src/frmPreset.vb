@@ -136,7 +136,7 @@ Public Class frmPreset
                 sr2.Close()
                 ' Only a flag is set here, so every record is scanned.
                 For Each i In namelist
-                    If currentuni = i(0) And i(1) = txtDescription.Text Then
+                    If currentuni = i(0) And i(1) = Trim(txtDescription.Text) Then
                         foundrecord = True
                     End If
                 Next
