@@ -34,10 +34,17 @@ Public Class frmPreview
 
         Dim directoryPath As String = settings.GetSetting("Eject/E_Path", "")
 
+        Try
+            Dim pkNum As Integer = CInt(frmEjectReport.txtEjectPkNum.Text)
+        Catch ex As Exception
+            MessageBox.Show("Please enter a valid PK number.", "E-report", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Exit Sub
+        End Try
+
         'If no saved vars in reg then save as the first E-report of the date.
         If sValue = Nothing Then
             ' The name is E, the date, the two-digit PK number and then 01, so PK number 7 gives
-            ' "-07-01.rtf". An empty or non-numeric PK number makes CInt throw.
+            ' "-07-01.rtf". An empty or non-numeric PK number is turned away before this point.
             Dim saveLocation As String = "E" & CInt(frmEjectReport.dtEjectDate.Value.Year) & "-" & Microsoft.VisualBasic.Format(frmEjectReport.dtEjectDate.Value.Month, "00") & "-" & Microsoft.VisualBasic.Format(frmEjectReport.dtEjectDate.Value.Day, "00") & "-" & Microsoft.VisualBasic.Format(CInt(frmEjectReport.txtEjectPkNum.Text), "00") & "-" & "01" & ".rtf"
             SaveFileDialog1.CreatePrompt = False
             SaveFileDialog1.FileName = saveLocation
