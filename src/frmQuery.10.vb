@@ -10,6 +10,9 @@ Partial Friend Class frmQuery
     ''' Parses a space-separated dump file, one line per object, into the grid and aw_objects.
     ''' </summary>
     Private Sub BuildPropdump(ByVal file_path As String)
+        ' If chkDump was checked, clearing it raises chkDump_CheckedChanged, and that handler
+        ' turns the inputs and btnLoadDump back on, so it is cleared before they are turned off.
+        chkDump.Checked = False
         ' The inputs are turned off before the loop because Application.DoEvents inside it
         ' dispatches clicks, which could start another load or a query partway through.
         DisableControls()
@@ -24,9 +27,6 @@ Partial Friend Class frmQuery
         chkDumpShow.Enabled = False
         chkDumpShow.Checked = False
         btnLoadDump.Enabled = False
-        ' If chkDump was checked, clearing it raises chkDump_CheckedChanged, and that handler
-        ' turns the inputs and btnLoadDump back on.
-        chkDump.Checked = False
         dg.Rows.Clear()
         object_count = 0
         error_count = 0
@@ -43,8 +43,8 @@ Partial Friend Class frmQuery
         Do
             Try
                 ' At end of file ReadLine returns Nothing and GetBytes throws. The Catch then sets
-                ' data to Nothing, which ends the loop. Any other exception ends the whole load
-                ' the same way instead of skipping just that line.
+                ' data to Nothing, which ends the loop. Any other exception skips just that line
+                ' and the load goes on with the next one.
                 data = System.Text.Encoding.Default.GetBytes(sr.ReadLine())
                 ' The header line is recognised by this text and adds no row.
                 If Byte2Str(data).Contains("propdump version") Then
@@ -215,7 +215,7 @@ Partial Friend Class frmQuery
                                 count += 1
                             Next
                             ' The string is converted implicitly to Integer, so a non-numeric
-                            ' field throws and stops the load.
+                            ' field throws and that line is skipped.
                             aw_type = Byte2Str(data2)
                             Dim newdata As Byte() = New Byte(UBound(data) - x - 1) {}
                             Dim count2 As Integer = 0
@@ -399,10 +399,11 @@ Partial Friend Class frmQuery
                     Application.DoEvents()
                 End If
             Catch ex As Exception
-                data = Nothing
+                If sr.EndOfStream Then data = Nothing
                 error_count += 1
             End Try
         Loop Until data Is Nothing
+        sr.Close()
         EnableControls()
         txtCoords.Enabled = True
         chk5x5.Enabled = True
@@ -518,7 +519,7 @@ Partial Friend Class frmQuery
     End Sub
 
     Private Sub chkDumpShow_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkDumpShow.MouseHover
-        Dim tooltip1 As New ToolTip()
+        Static tooltip1 As New ToolTip()
         ' The balloon appears after 500 ms and stays up to 10 seconds.
         tooltip1.AutoPopDelay = 10000
         tooltip1.InitialDelay = 500
