@@ -267,9 +267,9 @@ Partial Class frmQuery
 
     'Tooltips mouse will "stay" a while
     Private Sub btnLoadDump_MouseHover(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLoadDump.MouseHover
-        ' A new ToolTip is built on every hover; AutoPopDelay 10000 keeps it open 10 seconds and
-        ' InitialDelay 500 waits half a second.
-        Dim btnLoadDumpToolTip As New ToolTip
+        ' One ToolTip is kept for the form and reused on every hover; AutoPopDelay 10000 keeps it
+        ' open 10 seconds and InitialDelay 500 waits half a second.
+        Static btnLoadDumpToolTip As New ToolTip
         'load button
         btnLoadDumpToolTip.AutoPopDelay = 10000
         btnLoadDumpToolTip.InitialDelay = 500
@@ -282,7 +282,7 @@ Partial Class frmQuery
     End Sub
 
     Private Sub chkDump_MouseHover(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkDump.MouseHover
-        Dim chkDumpToolTip As New ToolTip
+        Static chkDumpToolTip As New ToolTip
         'startdump
         chkDumpToolTip.AutoPopDelay = 10000
         chkDumpToolTip.InitialDelay = 500
@@ -295,7 +295,7 @@ Partial Class frmQuery
     End Sub
 
     Private Sub chkSafeDump_MouseHover(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkSafeDump.MouseHover
-        Dim chkSafeDumpToolTip As New ToolTip
+        Static chkSafeDumpToolTip As New ToolTip
         'startdump
         chkSafeDumpToolTip.AutoPopDelay = 10000
         chkSafeDumpToolTip.InitialDelay = 500
@@ -417,7 +417,7 @@ Partial Class frmQuery
     End Sub
 
     Private Sub btnBuild_MouseHover(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuild.MouseHover
-        Dim btnBuildToolTip As New ToolTip
+        Static btnBuildToolTip As New ToolTip
         btnBuildToolTip.AutoPopDelay = 10000
         btnBuildToolTip.InitialDelay = 500
         btnBuildToolTip.ReshowDelay = 50
