@@ -129,12 +129,18 @@ Partial Friend Class frmQuery
                                 DestroyBot()
                                 MsgBox("SDK build either contains a serious flaw or is outdated and must be upgraded")
                                 Exit Sub
+                            Case Else
+                                DestroyBot()
+                                MsgBox(returncode.ToString)
+                                Exit Sub
 
                         End Select
                     End If
                     Me.lblStatus.Text = "Bot login successful....."
                     Application.DoEvents()
                 Catch ex As Exception
+                    MsgBox("Failed to log in (Reason: " & ex.Message & ")")
+                    DestroyBot()
                     Exit Sub
                 End Try
                 Try
@@ -417,8 +423,8 @@ Partial Friend Class frmQuery
                                     newobjLength.SetValue(aw(intfxx), intmmm)
                                     intfxx = intfxx + 1
                                 Next
-                                ' A token that is not a whole number makes CInt throw, which ends
-                                ' the read loop through the Catch.
+                                ' A token that is not a whole number makes CInt throw, which skips
+                                ' the line through the Catch.
                                 leng1 = CInt(Byte2Str(newobjLength))
                                 Dim newFileBytes As Byte() = New Byte(UBound(aw) - (intp + 1)) {}
                                 Dim intcounter As Integer = 0
@@ -568,13 +574,13 @@ Partial Friend Class frmQuery
                 Catch
                     ' At end of file ReadLine returns Nothing, GetBytes throws on it, and setting
                     ' aw to Nothing here ends the loop, so error_count counts that normal end as
-                    ' one. Any other exception on a line also ends the loop, such as CInt on a
-                    ' non-numeric length or Substring past the end of the text, so no line after
-                    ' it is queued.
-                    aw = Nothing
+                    ' one. Any other exception on a line, such as CInt on a non-numeric length or
+                    ' Substring past the end of the text, skips only that line.
+                    If sr.EndOfStream Then aw = Nothing
                     error_count += 1
                 End Try
             Loop Until aw Is Nothing
+            sr.Close()
             ' The counter is reset so that the build progress starts again from 1.
             ObjectCount = 0
             ' Building starts only after the whole file is parsed, so the objects are loaded in
