@@ -28,8 +28,6 @@ Partial Class frmQuery
             MsgBox("Object deleted", MsgBoxStyle.Information)
         End If
 
-        ' Runs for every result, so another box follows each message above.
-        MsgBox([error])
     End Sub
 
 
