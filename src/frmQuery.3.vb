@@ -114,6 +114,8 @@ Partial Friend Class frmQuery
                                 MsgBox("Connection to the server is down")
                                 Exit Sub
                             End If
+                            MsgBox("Query failed (Reason: " & gr.ToString() & ")")
+                            Exit Sub
                         End If
                     Else
                         Application.DoEvents()
@@ -131,6 +133,8 @@ Partial Friend Class frmQuery
                                 MsgBox("Connection to the server is down")
                                 Exit Sub
                             End If
+                            MsgBox("Query failed (Reason: " & gr.ToString() & ")")
+                            Exit Sub
                         End If
                     End If
                 Catch ex As Exception
@@ -152,9 +156,9 @@ Partial Friend Class frmQuery
             If queryStop = False Then
                 ' clean up status
                 If Trim(search_model) = "" And Trim(search_desc) = "" And Trim(search_action) = "" And Trim(search_owner) = "" Then
-                    ' "{0:#,###}" groups thousands, so 12345 shows as "12,345". Every digit in the
-                    ' pattern is optional, so a count of 0 formats as an empty string.
-                    lblStatus.Text = "Query complete: " & String.Format("{0:#,###}", object_count) & " objects at sector (" & query_x & "," & query_z & ")"
+                    ' "{0:#,##0}" groups thousands, so 12345 shows as "12,345". The last digit in the
+                    ' pattern is required, so a count of 0 shows as "0".
+                    lblStatus.Text = "Query complete: " & String.Format("{0:#,##0}", object_count) & " objects at sector (" & query_x & "," & query_z & ")"
                     lblStatus2.Text = "Entering live update mode."
 
 
@@ -317,7 +321,8 @@ Partial Friend Class frmQuery
                     lblStatus.Text = "Bot login successful....."
                     Application.DoEvents()
                 Catch ex As Exception
-
+                    DestroyBot()
+                    MsgBox("Failed to log in (Reason: " & ex.Message & ")")
                     Exit Sub
                 End Try
                 '###########################
