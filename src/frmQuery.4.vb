@@ -53,7 +53,7 @@ Partial Friend Class frmQuery
                                     ' match as case-insensitive substrings. Owner must equal the
                                     ' numeric value of the owner term, so "12" matches owner 12
                                     ' but not 120.
-                                    If (Trim(search_model) = "" Or Trim(object_model.ToLower.Contains(Trim(search_model.ToLower))) = True) AndAlso (Trim(search_desc) = "" Or Trim(object_desc.ToLower.Contains(Trim(search_desc.ToLower))) = True) AndAlso (Trim(search_action) = "" Or Trim(object_action.ToLower.Contains(Trim(search_action.ToLower))) = True) AndAlso (Trim(search_owner) = "" Or object_owner = Val(Trim(search_owner))) Then
+                                    If (Trim(search_model) = "" Or Trim(entry(1).ToLower.Contains(Trim(search_model.ToLower))) = True) AndAlso (Trim(search_desc) = "" Or Trim(entry(2).ToLower.Contains(Trim(search_desc.ToLower))) = True) AndAlso (Trim(search_action) = "" Or Trim(entry(3).ToLower.Contains(Trim(search_action.ToLower))) = True) AndAlso (Trim(search_owner) = "" Or Val(entry(4)) = Val(Trim(search_owner))) Then
                                         object_countSearch -= 1
                                     End If
                                     Exit For
@@ -331,7 +331,7 @@ Partial Friend Class frmQuery
             ' empty Catch then leaves the search counter unchanged. An empty search term passes,
             ' because every string contains "".
             Try        'Update Counter for how many objects the search found                           
-                If Trim(object_model.ToLower.Contains(Trim(search_model.ToLower))) = True AndAlso Trim(object_desc.ToLower.Contains(Trim(search_desc.ToLower))) = True AndAlso Trim(object_action.ToLower.Contains(Trim(search_action.ToLower))) = True AndAlso Trim(object_owner.ToLower.Contains(Trim(search_owner.ToLower))) = True Then
+                If Trim(object_model.ToLower.Contains(Trim(search_model.ToLower))) = True AndAlso Trim(object_desc.ToLower.Contains(Trim(search_desc.ToLower))) = True AndAlso Trim(object_action.ToLower.Contains(Trim(search_action.ToLower))) = True AndAlso (Trim(search_owner) = "" Or Val(object_owner) = Val(Trim(search_owner))) Then
                     object_countSearch -= 1
                 End If
             Catch ex As Exception
