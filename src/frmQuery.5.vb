@@ -197,6 +197,7 @@ Partial Friend Class frmQuery
         ' started.
         If CBool(Coords()) = 0 Then
             lblStatus.Text = "Wrong format on the coordinates"
+            EnableControls()
             Exit Sub
         End If
         TestWorkerQuery = New BackgroundWorker()
