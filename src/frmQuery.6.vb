@@ -83,6 +83,8 @@ Partial Friend Class frmQuery
                     Me.dg.CurrentCell = Me.dg(hti.ColumnIndex, hti.RowIndex)
                     ContextMenuStrip1.Show(MousePosition)
                 End If
+            Else
+                ContextMenuStrip1.Show(MousePosition)
             End If
         End If
     End Sub
