@@ -143,9 +143,7 @@ Partial Class frmQuery
         Dim asc_objectActionLegth() As Byte
         asc_objectActionLegth = System.Text.Encoding.ASCII.GetBytes(asc_objectAction.Length)
 
-        ' Counted before the write, so an object whose write fails is still included in the
-        ' totals.
-        object_count += 1
+        ' Counted only after its record has been written in full, so the totals match the file.
 
         Dim asc_space() As Byte
         asc_space = System.Text.Encoding.Default.GetBytes(" ")
@@ -156,8 +154,10 @@ Partial Class frmQuery
         asc_space1 = System.Text.Encoding.Default.GetBytes("" & vbNewLine)
 
 
-        ' Write errors are swallowed; the object is lost from the file but the dump goes on.
+        ' On a write error the partial record is cut off again and the query is marked stopped.
+        Dim recordStart As Long = -1
         Try
+            recordStart = oFileStream.Position
             ' Field order of each record: owner, build timestamp, X, Y, Z, yaw, tilt, roll, class,
             ' then the model, description, action and data lengths, then the four text fields.
             oFileStream.Write(asc_objectOwner, 0, asc_objectOwner.Length)
@@ -205,7 +205,13 @@ Partial Class frmQuery
             ' Flushed after every record so the lines already written reach the file even if the
             ' dump is stopped part way.
             oFileStream.Flush()
+            object_count += 1
         Catch ex As Exception
+            Try
+                If recordStart >= 0 Then oFileStream.SetLength(recordStart)
+            Catch
+            End Try
+            queryStop = True
         End Try
         Try
             ' Going past Maximum throws, which the Catch absorbs, so the bar and percentage simply
