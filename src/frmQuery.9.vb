@@ -219,7 +219,7 @@ Partial Friend Class frmQuery
                     Next
 
                     ' This is the type code, which picks the label and the row colour below. Text
-                    ' that does not convert to Integer throws and ends the loop.
+                    ' that does not convert to Integer throws and the line is skipped.
                     For i = 0 To NPCLine.Length - 1
                         If NPCLine(i) = Asc(" ") Then
                             Dim PropdumpInfo_Temp As Byte() = Nothing
@@ -415,7 +415,7 @@ Partial Friend Class frmQuery
 
                     Dim ObjectModelID As String = Byte2Str(ObjectID)
                     ' CInt throws on a timestamp that is not an integer or is outside the Integer
-                    ' range, which ends the loop.
+                    ' range, which skips the line.
                     Dim ObjectTimeNoVRT As DateTime = TimeVRT(CInt(Byte2Str(ObjectState)))
                     dg.Rows.Add(New Object() {FormatCoords, ObjectType & " ", ObjectName1 & " ", ObjectOwner & " ", ObjectModelID, ObjectTimeNoVRT & " ", " "})
 
@@ -462,8 +462,10 @@ Partial Friend Class frmQuery
                 ' Setting NPCLine to Nothing is the only way out of the loop. At end of file
                 ' ReadLine returns Nothing and GetBytes throws, so every finished load passes
                 ' through here once and error_count is at least 1. Any other exception on a line
-                ' also ends the loop, and no later lines are read.
-                NPCLine = Nothing
+                ' skips that line, counts it in error_count, and reading goes on.
+                If iFile.EndOfStream Then
+                    NPCLine = Nothing
+                End If
                 error_count += 1
             End Try
 
