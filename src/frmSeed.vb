@@ -85,6 +85,7 @@ Public Class frmSeed
                     int_z = int_z_value
                 Else
                     MsgBox("Wrong format on the coordinates")
+                    Exit Sub
 
                 End If
 
@@ -107,6 +108,7 @@ Public Class frmSeed
                     int_x = int_x_value
                 Else
                     MsgBox("Wrong format on the coordinates")
+                    Exit Sub
                 End If
 
                 ' The empty token left by the trailing space counts as Nothing, which makes the
@@ -302,6 +304,10 @@ Public Class frmSeed
                         Close_Bot()
                         MsgBox("SDK build either contains a serious flaw or is outdated and must be upgraded", vbOKOnly)
                         Exit Sub
+                    Else
+                        Close_Bot()
+                        MsgBox("Unable to login! (Unknown reason)", vbOKOnly)
+                        Exit Sub
                     End If
                 End If
 
@@ -336,6 +342,10 @@ Public Class frmSeed
                     ElseIf result = Result.UserNotFound Then
                         Close_Bot()
                         MsgBox("No user with a matching session number has entered the world", vbOKOnly)
+                        Exit Sub
+                    Else
+                        Close_Bot()
+                        MsgBox("Unable to enter the world! (Unknown reason)", vbOKOnly)
                         Exit Sub
                     End If
                 End If
@@ -397,6 +407,7 @@ Public Class frmSeed
                         Close_Bot()
                         MsgBox("Database error", vbCritical)
                     Else
+                        Close_Bot()
                         MsgBox("Unable to seed object! (Unknown reason)", vbCritical)
                     End If
                 Else
@@ -416,6 +427,7 @@ Public Class frmSeed
                 MsgBox(inner.Message)
                 inner = inner.InnerException
             Loop
+            Close_Bot()
         End Try
 
     End Sub
