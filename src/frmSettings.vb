@@ -227,7 +227,9 @@ Public Class frmSettings
                 ' If the installed voices change, the same index can pick another voice. An index
                 ' past the end throws, and the catch swallows it, which also skips the volume,
                 ' rate and speech checkboxes below.
-                cmbSpeech.SelectedIndex = qSettings.GetSetting("Settings/SpeechVoices", CInt(0))
+                If cmbSpeech.Items.Count > 0 Then
+                    cmbSpeech.SelectedIndex = qSettings.GetSetting("Settings/SpeechVoices", CInt(0))
+                End If
                 Form1.strSpeechVoice = cmbSpeech.Text
                 ' Setting the slider values raises ValueChanged, which applies volume and rate to
                 ' Form1.Speech at once. Volume accepts 0 to 100 and rate -10 to 10, since the
@@ -316,7 +318,7 @@ Public Class frmSettings
     Private Sub LoadSettingsToForm()
         ' Pushes control values into Form1 so changes take effect without a restart. It is called
         ' both after reading and on OK.
-        Form1.int_avatar = txtAvatar.Text
+        Form1.int_avatar = CInt(Val(txtAvatar.Text))
         Form1.bolEnterSound = chkAvEnter.Checked
         Form1.bolExitSound = chkAvExit.Checked
         Form1.bolSpeakSound = chkAvSpeak.Checked
@@ -337,9 +339,10 @@ Public Class frmSettings
         ' Needs cboTranslation's selection to be set already; see chooseLanguage.
         chooseLanguage()
         Form1.HUDBackEnabled = chkHUDBackColor.Checked
-        ' HUDTime is held in milliseconds, so "10" seconds becomes 10000. Empty text makes CInt
-        ' throw, and this method has no catch of its own.
-        Form1.HUDTime = CInt(txtHUDTime.Text) * 1000
+        If IsNumeric(txtHUDsize.Text) Then Form1.HUDSize = CInt(txtHUDsize.Text)
+        ' HUDTime is held in milliseconds, so "10" seconds becomes 10000. Empty text leaves the
+        ' current value, as this method has no catch of its own.
+        If IsNumeric(txtHUDTime.Text) Then Form1.HUDTime = CInt(txtHUDTime.Text) * 1000
         Form1.HUDBoldFont = chkHUDBold.Checked
         Form1.bolNameDB = chkNameDB.Checked
         Form1.bolNameDBUpdate = chkNameDBUpdate.Checked 'Update the DB
@@ -632,7 +635,7 @@ Public Class frmSettings
     ''' Enter is marked handled and never reaches the text box.
     ''' </summary>
     Private Sub txtAvatar_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles txtAvatar.KeyPress
-        Dim DenyList As String = "0123456789""c"
+        Dim DenyList As String = "0123456789" & ControlChars.Back
         If e.KeyChar <> ControlChars.Cr _
         AndAlso DenyList.IndexOf(e.KeyChar) = -1 Then
             e.Handled = True
@@ -642,7 +645,7 @@ Public Class frmSettings
     ''' Same key filter as txtAvatar_KeyPress.
     ''' </summary>
     Private Sub txtHUDsize_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles txtHUDsize.KeyPress
-        Dim DenyList As String = "0123456789""c"
+        Dim DenyList As String = "0123456789" & ControlChars.Back
         If e.KeyChar <> ControlChars.Cr _
         AndAlso DenyList.IndexOf(e.KeyChar) = -1 Then
             e.Handled = True
@@ -652,7 +655,7 @@ Public Class frmSettings
     ''' Same key filter as txtAvatar_KeyPress.
     ''' </summary>
     Private Sub txtHUDTime_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles txtHUDTime.KeyPress
-        Dim DenyList As String = "0123456789""c"
+        Dim DenyList As String = "0123456789" & ControlChars.Back
         If e.KeyChar <> ControlChars.Cr _
         AndAlso DenyList.IndexOf(e.KeyChar) = -1 Then
             e.Handled = True
@@ -674,9 +677,9 @@ Public Class frmSettings
     End Sub
 
     Private Sub Label1_MouseHover(ByVal sender As Object, ByVal e As EventArgs) Handles Label1.MouseHover
-        ' Each hover builds a new ToolTip. It appears after 500 ms, stays for 10000 ms (10 s), and
-        ' shows even when the form is inactive.
-        Dim myTip As New ToolTip
+        ' The first hover builds a ToolTip, kept for later hovers. It appears after 500 ms, stays
+        ' for 10000 ms (10 s), and shows even when the form is inactive.
+        Static myTip As New ToolTip
         myTip.AutoPopDelay = 10000
         myTip.InitialDelay = 500
         myTip.ReshowDelay = 100
@@ -691,7 +694,7 @@ Public Class frmSettings
                                   "This means different worlds can have different avatars.")
     End Sub
     Private Sub txtAvatar_MouseHover(ByVal sender As Object, ByVal e As EventArgs) Handles txtAvatar.MouseHover
-        Dim myTip As New ToolTip
+        Static myTip As New ToolTip
         myTip.AutoPopDelay = 10000
         myTip.InitialDelay = 500
         myTip.ReshowDelay = 100
@@ -707,7 +710,7 @@ Public Class frmSettings
     End Sub
 
     Private Sub chkHUD_MouseHover(ByVal sender As Object, ByVal e As EventArgs) Handles chkHUD.MouseHover
-        Dim myTip As New ToolTip
+        Static myTip As New ToolTip
         myTip.AutoPopDelay = 10000
         myTip.InitialDelay = 500
         myTip.ReshowDelay = 100
@@ -722,7 +725,7 @@ Public Class frmSettings
     End Sub
 
     Private Sub chkWhisperOwner_MouseHover(ByVal sender As Object, ByVal e As EventArgs) Handles chkWhisperOwner.MouseHover
-        Dim myTip As New ToolTip
+        Static myTip As New ToolTip
         myTip.AutoPopDelay = 10000
         myTip.InitialDelay = 500
         myTip.ReshowDelay = 100
@@ -738,7 +741,7 @@ Public Class frmSettings
     End Sub
 
     Private Sub chkNameDB_MouseHover(ByVal sender As Object, ByVal e As EventArgs) Handles chkNameDB.MouseHover
-        Dim myTip As New ToolTip
+        Static myTip As New ToolTip
         myTip.AutoPopDelay = 10000
         myTip.InitialDelay = 500
         myTip.ReshowDelay = 100
@@ -752,7 +755,7 @@ Public Class frmSettings
                                   "If this option is enabled it will save cit#/names to a db that the bot will use at times")
     End Sub
     Private Sub chkNameDBShare_MouseHover(ByVal sender As Object, ByVal e As EventArgs) Handles chkNameDBShare.MouseHover
-        Dim myTip As New ToolTip
+        Static myTip As New ToolTip
         myTip.AutoPopDelay = 10000
         myTip.InitialDelay = 500
         myTip.ReshowDelay = 100
@@ -766,7 +769,7 @@ Public Class frmSettings
                                   "This new info is added to the file that can be downloaded from where you got the bot.")
     End Sub
     Private Sub chkNameDBDownload_MouseHover(ByVal sender As Object, ByVal e As EventArgs)
-        Dim myTip As New ToolTip
+        Static myTip As New ToolTip
         myTip.AutoPopDelay = 10000
         myTip.InitialDelay = 500
         myTip.ReshowDelay = 100
@@ -785,7 +788,7 @@ Public Class frmSettings
     End Sub
 
     Private Sub chkGeoIP_MouseHover(ByVal sender As Object, ByVal e As EventArgs) Handles chkGeoIP.MouseHover
-        Dim myTip As New ToolTip
+        Static myTip As New ToolTip
         myTip.AutoPopDelay = 10000
         myTip.InitialDelay = 500
         myTip.ReshowDelay = 100
