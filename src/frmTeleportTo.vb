@@ -448,12 +448,12 @@ Public Class frmTeleportTo
 
             Form1.WhereAmI()
 
-            ' The dialog closes only when this point is reached. Every early Exit Sub, and any
-            ' exception caught below, leaves it open without a message.
+            ' The dialog closes only when this point is reached. Every early Exit Sub leaves it
+            ' open without a message, and any exception caught below leaves it open and shows it.
             Me.Close()
 
         Catch ex As Exception
-
+            MsgBox("Teleport failed: " & ex.Message)
         End Try
     End Sub
 
