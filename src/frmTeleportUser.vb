@@ -70,14 +70,16 @@ Public Class frmTeleportUser
             Do
                 line = sr.ReadLine
                 If line Is Nothing = False Then
-                    ' Each line needs at least six pipe-separated fields, or entry(5) fails below.
+                    ' Lines with fewer than six pipe-separated fields are skipped below.
                     arr.Add(line.Split("|"))
                 End If
             Loop Until line Is Nothing
             sr.Close()
 
             For Each entry As Object In arr
-                cboTeleports.Items.Add(entry(5).ToString)
+                If entry.Length > 5 Then
+                    cboTeleports.Items.Add(entry(5).ToString)
+                End If
             Next
 
         End If
@@ -129,6 +131,10 @@ Public Class frmTeleportUser
                 For Each ary In aryWhyTheHedoNamesNeedSpacesSucks
                     ' Expects at least four space-separated parts: world, N/S, W/E and altitude. A
                     ' north/south or west/east part without its letter leaves that axis at 0.
+                    If ary.Length < 4 Then
+                        MsgBox("Enter at least world, N/S, W/E and altitude")
+                        Exit Sub
+                    End If
                     trimmedChild = ary(0)
                     If ary(1).Contains("N") Then
                         Replace(ary(1), "N", "")
