@@ -112,7 +112,7 @@ Public Class frmUni
             If str_OrgUNIName <> txtUNIName.Text Then
 
                 For Each element In arr_txt
-                    If element(0) = txtUNIName.Text Then
+                    If element(0) = Trim(txtUNIName.Text) And element(0) <> str_OrgUNIName Then
                         MsgBox("The UNI name already exists! Please choose another name", MsgBoxStyle.Critical, "Exist")
                         txtUNIName.Text = Nothing
                         txtUNIName.Focus()
@@ -195,7 +195,7 @@ Public Class frmUni
             Dim bol_exist As Boolean
 
             For Each element In arr_txt
-                If element(0) = txtUNIName.Text Then
+                If element(0) = Trim(txtUNIName.Text) Then
                     bol_exist = True
                 End If
             Next element
