@@ -140,6 +140,8 @@ Public Class frmWorlds
                 ' The date is parsed with en-US rules, so month comes before day.
                 If Date.TryParse(line(3), cultureInfo, dateTimeStyle, dateTemp) Then
                     date2 = dateTemp
+                Else
+                    date2 = Nothing
                 End If
                 dg.Rows.Add(New String() {line(0), line(1), line(2), date2})
             End If
@@ -304,8 +306,8 @@ Public Class frmWorlds
 								For Each line In Form1.arrTextData
 									' The fourth field is converted with the current culture. A
 									' line without a parseable date, or with fewer than four
-									' fields, stops the fill at that row, and the catch only
-									' restores the cursor.
+									' fields, stops the fill at that row, and the catch
+									' restores the cursor and shows the error.
 									Dim date1 As Date = line(3)
 									dg.Rows.Add(New String() {line(0), line(1), line(2), date1})
 									Application.DoEvents()
@@ -319,6 +321,7 @@ Public Class frmWorlds
 								Cursor = Cursors.Default
 							Catch ex As Exception
 								Cursor = Cursors.Default
+								MsgBox(ex.Message)
 							End Try
 						Catch ex As Exception
 							Cursor = Cursors.Default
