@@ -605,7 +605,7 @@ Partial Public Class Form1
         ' 1.2000000476837158 shows as 1.2.
         Dim xZoom As Single = CSng(Format(txtAW.ZoomFactor, "0.0"))
 
-        Dim tt As New ToolTip
+        Static tt As New ToolTip
 
         'Set up the delays
         tt.AutoPopDelay = 5000
@@ -633,7 +633,7 @@ Partial Public Class Form1
 
         Dim xZoom As Single = CSng(Format(txtAW.ZoomFactor, "0.0"))
 
-        Dim tt As New ToolTip
+        Static tt As New ToolTip
 
         'Set up the delays
         tt.AutoPopDelay = 5000
@@ -661,7 +661,7 @@ Partial Public Class Form1
 
         Dim xZoom As Single = CSng(Format(txtAW.ZoomFactor, "0.0"))
 
-        Dim tt As New ToolTip
+        Static tt As New ToolTip
 
         'Set up the delays
         tt.AutoPopDelay = 5000
