@@ -573,9 +573,9 @@ Partial Public Class frmAttributes
             str_WorldName = Form1.greeterAW.Attributes.WorldName
             lblWorldName.Text = str_WorldName
             int_WorldObjectCount = Form1.greeterAW.Attributes.WorldObjectCount
-            ' The "#,###" pattern adds group separators, so 12345 shows as "12,345 objects". A
-            ' count of 0 formats as an empty string, which leaves only " objects".
-            lblObjectCount.Text = String.Format("{0:#,###}", int_WorldObjectCount) & " objects"
+            ' The "#,##0" pattern adds group separators, so 12345 shows as "12,345 objects", and
+            ' 0 shows as "0 objects".
+            lblObjectCount.Text = String.Format("{0:#,##0}", int_WorldObjectCount) & " objects"
             ' The object path is read only with caretaker rights. Without them, the box shows a
             ' notice and str_WorldObjectPath is set to "", so it never keeps the path from an
             ' earlier call.

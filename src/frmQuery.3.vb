@@ -164,15 +164,15 @@ Partial Friend Class frmQuery
 
                 Else
                     If object_countSearch = 0 Then
-                        lblStatus.Text = "Query complete: No objects found among " & String.Format("{0:#,###}", object_count) & " total objects at sector (" & query_x & "," & query_z & ")"
+                        lblStatus.Text = "Query complete: No objects found among " & String.Format("{0:#,##0}", object_count) & " total objects at sector (" & query_x & "," & query_z & ")"
                     Else
                         ' Exactly one match uses the singular "object"; zero matches are worded
                         ' separately above.
                         If object_countSearch = 1 Then
 
-                            lblStatus.Text = "Query complete: " & String.Format("{0:#,###}", object_countSearch) & " object found among " & String.Format("{0:#,###}", object_count) & " total objects at sector (" & query_x & "," & query_z & ")"
+                            lblStatus.Text = "Query complete: " & String.Format("{0:#,##0}", object_countSearch) & " object found among " & String.Format("{0:#,##0}", object_count) & " total objects at sector (" & query_x & "," & query_z & ")"
                         Else
-                            lblStatus.Text = "Query complete: " & String.Format("{0:#,###}", object_countSearch) & " objects found among " & String.Format("{0:#,###}", object_count) & " total objects at sector (" & query_x & "," & query_z & ")"
+                            lblStatus.Text = "Query complete: " & String.Format("{0:#,##0}", object_countSearch) & " objects found among " & String.Format("{0:#,##0}", object_count) & " total objects at sector (" & query_x & "," & query_z & ")"
                         End If
                     End If
 
@@ -467,19 +467,19 @@ Partial Friend Class frmQuery
                 If queryStop = False Then
                     ' clean up status
                     If Trim(search_model) = "" And Trim(search_desc) = "" And Trim(search_action) = "" And Trim(search_owner) = "" Then
-                        lblStatus.Text = "Query complete: " & String.Format("{0:#,###}", object_count) & " objects at sector (" & query_x & "," & query_z & ")"
+                        lblStatus.Text = "Query complete: " & String.Format("{0:#,##0}", object_count) & " objects at sector (" & query_x & "," & query_z & ")"
                         lblStatus2.Text = "Entering live update mode."
 
 
                     Else
                         If object_countSearch = 0 Then
-                            lblStatus.Text = "Query complete: No objects found among " & String.Format("{0:#,###}", object_count) & " total objects at sector (" & query_x & "," & query_z & ")"
+                            lblStatus.Text = "Query complete: No objects found among " & String.Format("{0:#,##0}", object_count) & " total objects at sector (" & query_x & "," & query_z & ")"
                         Else
                             If object_countSearch = 1 Then
 
-                                lblStatus.Text = "Query complete: " & String.Format("{0:#,###}", object_countSearch) & " object found among " & String.Format("{0:#,###}", object_count) & " total objects at sector (" & query_x & "," & query_z & ")"
+                                lblStatus.Text = "Query complete: " & String.Format("{0:#,##0}", object_countSearch) & " object found among " & String.Format("{0:#,##0}", object_count) & " total objects at sector (" & query_x & "," & query_z & ")"
                             Else
-                                lblStatus.Text = "Query complete: " & String.Format("{0:#,###}", object_countSearch) & " objects found among " & String.Format("{0:#,###}", object_count) & " total objects at sector (" & query_x & "," & query_z & ")"
+                                lblStatus.Text = "Query complete: " & String.Format("{0:#,##0}", object_countSearch) & " objects found among " & String.Format("{0:#,##0}", object_count) & " total objects at sector (" & query_x & "," & query_z & ")"
                             End If
                         End If
 

@@ -130,11 +130,11 @@ Partial Friend Class frmQuery
         End If
 
         ' With no filter, only the total is shown. Otherwise both counts are shown as (matches,
-        ' total). The format "#,###" turns 1234 into "1,234" and 0 into an empty string.
+        ' total). The format "#,##0" turns 1234 into "1,234" and 0 into "0".
         If Trim(search_model) = "" And Trim(search_desc) = "" And Trim(search_action) = "" And Trim(search_owner) = "" Then
-            lblStatus.Text = "Querying.....Please wait     (" + String.Format("{0:#,###}", object_count) + ")"
+            lblStatus.Text = "Querying.....Please wait     (" + String.Format("{0:#,##0}", object_count) + ")"
         Else
-            lblStatus.Text = "Querying.....Please wait     (" + String.Format("{0:#,###}", object_countSearch) + ", " + String.Format("{0:#,###}", object_count) + ")"
+            lblStatus.Text = "Querying.....Please wait     (" + String.Format("{0:#,##0}", object_countSearch) + ", " + String.Format("{0:#,##0}", object_count) + ")"
         End If
 
 
@@ -143,15 +143,14 @@ Partial Friend Class frmQuery
         ' event shows the final text.
         If queryComplete = True Then
             If Trim(search_model) = "" And Trim(search_desc) = "" And Trim(search_action) = "" And Trim(search_owner) = "" Then
-                lblStatus.Text = "Query complete: " + String.Format("{0:#,###}", object_count) + " objects at sector (" + query_x.ToString + "," + query_z.ToString + ")"
+                lblStatus.Text = "Query complete: " + String.Format("{0:#,##0}", object_count) + " objects at sector (" + query_x.ToString + "," + query_z.ToString + ")"
             Else
-                ' Zero matches get their own wording because "#,###" prints nothing for 0.
                 If object_countSearch = 0 Then
-                    lblStatus.Text = "Query complete: No objects found among " + String.Format("{0:#,###}", object_count) + " total objects at sector (" + query_x.ToString + "," + query_z.ToString + ")"
+                    lblStatus.Text = "Query complete: No objects found among " + String.Format("{0:#,##0}", object_count) + " total objects at sector (" + query_x.ToString + "," + query_z.ToString + ")"
                 ElseIf object_countSearch = 1 Then
-                    lblStatus.Text = "Query complete: " + String.Format("{0:#,###}", object_countSearch) + " object found among " + String.Format("{0:#,###}", object_count) + " total objects at sector (" + query_x.ToString + "," + query_z.ToString + ")"
+                    lblStatus.Text = "Query complete: " + String.Format("{0:#,##0}", object_countSearch) + " object found among " + String.Format("{0:#,##0}", object_count) + " total objects at sector (" + query_x.ToString + "," + query_z.ToString + ")"
                 Else
-                    lblStatus.Text = "Query complete: " + String.Format("{0:#,###}", object_countSearch) + " objects found among " + String.Format("{0:#,###}", object_count) + " total objects at sector (" + query_x.ToString + "," + query_z.ToString + ")"
+                    lblStatus.Text = "Query complete: " + String.Format("{0:#,##0}", object_countSearch) + " objects found among " + String.Format("{0:#,##0}", object_count) + " total objects at sector (" + query_x.ToString + "," + query_z.ToString + ")"
                 End If
             End If
         End If
@@ -160,20 +159,20 @@ Partial Friend Class frmQuery
             If Trim(search_model) = "" And Trim(search_desc) = "" And Trim(search_action) = "" And Trim(search_owner) = "" Then
                 lblStatus.Visible = False
                 lblStop.Visible = True
-                lblStop.Text = "Query stopped: " + String.Format("{0:#,###}", object_count) + " objects found before interruption"
+                lblStop.Text = "Query stopped: " + String.Format("{0:#,##0}", object_count) + " objects found before interruption"
             Else
                 If object_countSearch = 0 Then
                     lblStatus.Visible = False
                     lblStop.Visible = True
-                    lblStop.Text = "Query stopped: No objects found among " + String.Format("{0:#,###}", object_count) + " total objects before interruption"
+                    lblStop.Text = "Query stopped: No objects found among " + String.Format("{0:#,##0}", object_count) + " total objects before interruption"
                 ElseIf object_countSearch = 1 Then
                     lblStatus.Visible = False
                     lblStop.Visible = True
-                    lblStop.Text = "Query stopped: " + String.Format("{0:#,###}", object_countSearch) + " object found among " + String.Format("{0:#,###}", object_count) + " total objects before interruption"
+                    lblStop.Text = "Query stopped: " + String.Format("{0:#,##0}", object_countSearch) + " object found among " + String.Format("{0:#,##0}", object_count) + " total objects before interruption"
                 Else
                     lblStatus.Visible = False
                     lblStop.Visible = True
-                    lblStop.Text = "Query stopped: " + String.Format("{0:#,###}", object_countSearch) + " objects found among " + String.Format("{0:#,###}", object_count) + " total objects before interruption"
+                    lblStop.Text = "Query stopped: " + String.Format("{0:#,##0}", object_countSearch) + " objects found among " + String.Format("{0:#,##0}", object_count) + " total objects before interruption"
                 End If
             End If
         End If
@@ -256,14 +255,14 @@ Partial Friend Class frmQuery
                 End If
             End If
             If Trim(search_model) = "" And Trim(search_desc) = "" And Trim(search_action) = "" And Trim(search_owner) = "" Then
-                lblStatus.Text = "Query complete: " + String.Format("{0:#,###}", object_count) + " objects at sector (" + query_x.ToString + "," + query_z.ToString + ")"
+                lblStatus.Text = "Query complete: " + String.Format("{0:#,##0}", object_count) + " objects at sector (" + query_x.ToString + "," + query_z.ToString + ")"
             Else
                 If object_countSearch = 0 Then
-                    lblStatus.Text = "Query complete: No objects found among " + String.Format("{0:#,###}", object_count) + " total objects at sector (" + query_x.ToString + "," + query_z.ToString + ")"
+                    lblStatus.Text = "Query complete: No objects found among " + String.Format("{0:#,##0}", object_count) + " total objects at sector (" + query_x.ToString + "," + query_z.ToString + ")"
                 ElseIf object_countSearch = 1 Then
-                    lblStatus.Text = "Query complete: " + String.Format("{0:#,###}", object_countSearch) + " object found among " + String.Format("{0:#,###}", object_count) + " total objects at sector (" + query_x.ToString + "," + query_z.ToString + ")"
+                    lblStatus.Text = "Query complete: " + String.Format("{0:#,##0}", object_countSearch) + " object found among " + String.Format("{0:#,##0}", object_count) + " total objects at sector (" + query_x.ToString + "," + query_z.ToString + ")"
                 Else
-                    lblStatus.Text = "Query complete: " + String.Format("{0:#,###}", object_countSearch) + " objects found among " + String.Format("{0:#,###}", object_count) + " total objects at sector (" + query_x.ToString + "," + query_z.ToString + ")"
+                    lblStatus.Text = "Query complete: " + String.Format("{0:#,##0}", object_countSearch) + " objects found among " + String.Format("{0:#,##0}", object_count) + " total objects at sector (" + query_x.ToString + "," + query_z.ToString + ")"
                 End If
 
             End If
@@ -338,14 +337,14 @@ Partial Friend Class frmQuery
 
             End Try
             If Trim(search_model) = "" And Trim(search_desc) = "" And Trim(search_action) = "" And Trim(search_owner) = "" Then
-                lblStatus.Text = "Query complete: " + String.Format("{0:#,###}", object_count) + " objects at sector (" + query_x.ToString + "," + query_z.ToString + ")"
+                lblStatus.Text = "Query complete: " + String.Format("{0:#,##0}", object_count) + " objects at sector (" + query_x.ToString + "," + query_z.ToString + ")"
             Else
                 If object_countSearch = 0 Then
-                    lblStatus.Text = "Query complete: No objects found among " + String.Format("{0:#,###}", object_count) + " total objects at sector (" + query_x.ToString + "," + query_z.ToString + ")"
+                    lblStatus.Text = "Query complete: No objects found among " + String.Format("{0:#,##0}", object_count) + " total objects at sector (" + query_x.ToString + "," + query_z.ToString + ")"
                 ElseIf object_countSearch = 1 Then
-                    lblStatus.Text = "Query complete: " + String.Format("{0:#,###}", object_countSearch) + " object found among " + String.Format("{0:#,###}", object_count) + " total objects at sector (" + query_x.ToString + "," + query_z.ToString + ")"
+                    lblStatus.Text = "Query complete: " + String.Format("{0:#,##0}", object_countSearch) + " object found among " + String.Format("{0:#,##0}", object_count) + " total objects at sector (" + query_x.ToString + "," + query_z.ToString + ")"
                 Else
-                    lblStatus.Text = "Query complete: " + String.Format("{0:#,###}", object_countSearch) + " objects found among " + String.Format("{0:#,###}", object_count) + " total objects at sector (" + query_x.ToString + "," + query_z.ToString + ")"
+                    lblStatus.Text = "Query complete: " + String.Format("{0:#,##0}", object_countSearch) + " objects found among " + String.Format("{0:#,##0}", object_count) + " total objects at sector (" + query_x.ToString + "," + query_z.ToString + ")"
                 End If
             End If
         Catch ex As Exception

@@ -109,9 +109,8 @@ Partial Class frmQuery
                         ' inside the target world.
                         WorldSize = Form1.queryBot.Attributes.WorldSize 'We can do this as the query bot has entered the world
                         WorldObjCount = Form1.queryBot.Attributes.WorldObjectCount
-                        ' For example, 1234567 becomes "1,234,567". With the "#,###" pattern,
-                        ' a count of 0 gives an empty string.
-                        str_WorldObjCount = String.Format("{0:#,###}", WorldObjCount)
+                        ' For example, 1234567 becomes "1,234,567", and 0 becomes "0".
+                        str_WorldObjCount = String.Format("{0:#,##0}", WorldObjCount)
 
                         ProgressBar1.Visible = True
                         lblPercent.Visible = True
@@ -180,7 +179,7 @@ Partial Class frmQuery
 
                         If chkSort.Checked = True Then SortList()
                         If queryStop = False Then
-                            Me.lblStatus.Text = ("Query complete: " & String.Format("{0:#,###}", object_count) & " objects in the world " & txtWorld.Text.ToLower & " (P-" & WorldSize & ")")
+                            Me.lblStatus.Text = ("Query complete: " & String.Format("{0:#,##0}", object_count) & " objects in the world " & txtWorld.Text.ToLower & " (P-" & WorldSize & ")")
 
                             ' oFileStream may never have been opened. In that case the Close
                             ' call throws, and the exception is ignored.
@@ -212,7 +211,7 @@ Partial Class frmQuery
                         Else
                             lblStatus.Visible = False
                             lblStop.Visible = True
-                            lblStop.Text = "Query stopped: " & String.Format("{0:#,###}", object_count) & " objects found before interruption"
+                            lblStop.Text = "Query stopped: " & String.Format("{0:#,##0}", object_count) & " objects found before interruption"
                             EnableControls()
                             txtCoords.Enabled = True
                             chk5x5.Enabled = True
@@ -253,7 +252,7 @@ queryin:
 
         WorldSize = Form1.greeterAW.Attributes.WorldSize
         WorldObjCount = Form1.greeterAW.Attributes.WorldObjectCount
-        str_WorldObjCount = String.Format("{0:#,###}", WorldObjCount)
+        str_WorldObjCount = String.Format("{0:#,##0}", WorldObjCount)
 
         ProgressBar1.Visible = True
         lblPercent.Visible = True
@@ -304,7 +303,7 @@ queryin:
 
         If chkSort.Checked = True Then SortList()
         If queryStop = False Then
-            Me.lblStatus.Text = ("Query complete: " & String.Format("{0:#,###}", object_count) & " objects in the world " & txtWorld.Text.ToLower & " (P-" & WorldSize & ")")
+            Me.lblStatus.Text = ("Query complete: " & String.Format("{0:#,##0}", object_count) & " objects in the world " & txtWorld.Text.ToLower & " (P-" & WorldSize & ")")
 
             Try
                 oFileStream.Close()
@@ -337,7 +336,7 @@ queryin:
         Else
             lblStatus.Visible = False
             lblStop.Visible = True
-            lblStop.Text = "Query stopped: " & String.Format("{0:#,###}", object_count) & " objects found before interruption"
+            lblStop.Text = "Query stopped: " & String.Format("{0:#,##0}", object_count) & " objects found before interruption"
             EnableControls()
             txtCoords.Enabled = True
             chk5x5.Enabled = True

@@ -223,12 +223,12 @@ Partial Class frmQuery
             Me.lblPercent.Text = Percent & " %"
 
             Dim output As String
-            output = String.Format("{0:#,###}", WorldObjCount)
+            output = String.Format("{0:#,##0}", WorldObjCount)
         Catch ex As Exception
         End Try
 
         Dim StatusOutput As String
-        StatusOutput = String.Format("{0:#,###}", object_count)
+        StatusOutput = String.Format("{0:#,##0}", object_count)
 
 
         If queryStop = False Then
