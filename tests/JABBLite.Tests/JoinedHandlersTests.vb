@@ -192,12 +192,21 @@ Public Class JoinedHandlersTests
         Dim pointName As String = "porch" & Now.Ticks Mod 100000
         Server("arrive Carol citizen=4 x=1000 y=0 z=-2000 yaw=900 ip=127.0.0.4")
         Assert.IsTrue(PumpUntil(Function() form1.cboAW.Items.Contains("Carol"), 10), "Carol did not arrive")
+        ' A citizen with no jump points who asks for the list still gets an answer.
+        Dim whispers As Integer = Split(ServerOutput(), "Whisper to Carol").Length
+        Server("say Carol <j/list")
+        Assert.IsTrue(PumpUntil(Function() Split(ServerOutput(), "Whisper to Carol").Length > whispers, 10), "no list: " & ServerOutput())
         Server("move Carol 3000 500 5000 1800")
         PumpUntil(Function() False, 2)
         Server("say Carol <j/create " & pointName)
         Dim ini As String = DataPath("JumpPoints-" & form1.Jump_World & ".ini")
         Assert.IsTrue(PumpUntil(Function() File.Exists(ini) AndAlso File.ReadAllText(ini).Contains(pointName), 10), "no jump point: " & ServerOutput())
         StringAssert.Contains(pointName & "=5N 3W 0.5a 180", File.ReadAllText(ini))
+        ' A blank line before the point, as ini files often have, must not keep it from loading.
+        File.WriteAllText(ini, "[2]" & vbCrLf & "Home=1N 1W 0a 0" & vbCrLf & vbCrLf & File.ReadAllText(ini))
+        form1.CheckCTRights()
+        Server("say Carol <j " & pointName)
+        Assert.IsTrue(PumpUntil(Function() ServerOutput().Contains(" Teleport Carol"), 10), "no jump: " & ServerOutput())
         File.Delete(ini)
     End Sub
 End Class
