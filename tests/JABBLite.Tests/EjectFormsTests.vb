@@ -1,7 +1,7 @@
 Imports System.Threading
 
 ''' <summary>
-''' The jobs of the eject forms of the forms issue.
+''' The jobs of the eject report and eject management forms.
 ''' </summary>
 <TestFixture, Apartment(ApartmentState.STA)>
 Public Class EjectFormsTests

@@ -3,7 +3,7 @@ Imports System.Net.Sockets
 Imports System.Threading
 
 ''' <summary>
-''' The jobs of the small forms of the forms issue.
+''' The jobs of the small forms.
 ''' </summary>
 <TestFixture, Apartment(ApartmentState.STA)>
 Public Class FormsTests

@@ -1,5 +1,5 @@
 
-' The handlers of issue 7, each reached the way the program joins it (its menu item, button or
+' Handlers, each reached the way the program joins it (its menu item, button or
 ' event), with the bot logged in to the server stand-in (stubs/AWServer) on a loopback port.
 <TestFixture>
 Public Class JoinedHandlersTests

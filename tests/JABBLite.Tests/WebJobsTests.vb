@@ -2,7 +2,7 @@ Imports System.Net
 Imports System.Threading
 
 ''' <summary>
-''' The web-backed jobs of the stand-ins issue, against the files kept in stubs/www.
+''' The web-backed jobs, against the files kept in stubs/www.
 ''' </summary>
 <TestFixture, Apartment(ApartmentState.STA)>
 Public Class WebJobsTests
