@@ -1,4 +1,0 @@
-Partial Public Class frmAttributes
-    Inherits System.Windows.Forms.Form
-
-End Class

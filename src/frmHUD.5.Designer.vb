@@ -1,4 +1,0 @@
-Partial Class frmHUD
-    Inherits System.Windows.Forms.Form
-
-End Class
