@@ -1,7 +1,7 @@
 Imports System.IO
 
 ''' <summary>
-''' Writes one key of an ini file in the layout ArrJumpPoints (Form1.10.vb) reads: "[section]"
+''' Writes one key of an ini file in the layout ArrJumpPoints (Form1.HudEventsAndTranslation.vb) reads: "[section]"
 ''' header lines, each followed by "key=value" lines, with no blank lines. The file is read and
 ''' written with the system ANSI code page, as the reader uses.
 ''' </summary>

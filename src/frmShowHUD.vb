@@ -1,5 +1,5 @@
 ''' <summary>
-''' The desktop notice of EventsHUD (Form1.10.vb): one line of text, no border, above all windows,
+''' The desktop notice of EventsHUD (Form1.HudEventsAndTranslation.vb): one line of text, no border, above all windows,
 ''' closed by Timer1 once the Interval the caller sets has passed. The caller sets only Left, so the
 ''' designer places it near the top of the screen.
 ''' </summary>

@@ -3,7 +3,7 @@
 Namespace AW
 
     ''' <summary>
-    ''' The nine anchor points of a HUD element, numbered 0-8 in the order of frmHUD.5 CheckOrigin;
+    ''' The nine anchor points of a HUD element, numbered 0-8 in the order of frmHUD.TextChanges.vb CheckOrigin;
     ''' every spelling the callers use shares its number.
     ''' </summary>
     Public Enum HudOrigin

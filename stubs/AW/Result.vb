@@ -86,7 +86,7 @@ Namespace AW
         LoginNameIsTooShort = 113
         BotNameTooShort = 113
 
-        ' Object building (frmSeed, frmQuery.12): each its own message
+        ' Object building (frmSeed, frmQuery.BuildWorld.vb): each its own message
         ObjTypeInvalid = 200
         LocScriptImmunity = 201
         LocOutOfBounds = 202
@@ -136,7 +136,7 @@ Namespace AW
         ResultNoInstance = 445
         _ERR_No_Instance = 445
 
-        ' 446: lost connection to the world, the SDK tries again (Form1.5 AW_EventWorldDisconnect)
+        ' 446: lost connection to the world, the SDK tries again (Form1.DataFilesAndConnection.vb AW_EventWorldDisconnect)
         NoBind = 446
 
         ' 447: no such ejection (Instance.WorldEjectionNext / UniverseEjectionNext)

@@ -1,7 +1,7 @@
 ' Stand-in for System.Speech.Synthesis (the Windows speech synthesizer), which Mono does not have.
 ' There is no sound device here: each text it is asked to speak is written, with the voice, to
 ' standard output as one line "[speech <voice>] <text>".
-' Form1.10.vb also imports System.Speech.Synthesis.TtsEngine and uses nothing from it; an Imports
+' Form1.HudEventsAndTranslation.vb also imports System.Speech.Synthesis.TtsEngine and uses nothing from it; an Imports
 ' that resolves to nothing is only a warning (BC40056), so that namespace is not made here.
 Imports System.Collections.ObjectModel
 Imports System.Globalization
