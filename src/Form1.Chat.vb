@@ -32,10 +32,9 @@ Partial Public Class Form1
             Dim str As String = Trim(cit.Attributes.ChatMessage)
             Dim italicfont As New Font(txtAW.Font, FontStyle.Italic)
             Dim boldfont As New Font(txtAW.Font, FontStyle.Bold)
-            ' Despite its name, this holds the chat type. 2 is handled as a whisper, 1 gets bold
-            ' styling, and -1 removes the sender from the chat lists instead of displaying
-            ' anything.
-            Dim UserId As Integer = cit.Attributes.ChatType
+            ' The chat type: 2 is handled as a whisper, 1 gets bold styling, and -1 removes the
+            ' sender from the chat lists instead of displaying anything.
+            Dim chatType As Integer = cit.Attributes.ChatType
             Dim chatChannel As Integer = CType(cit.Attributes.ChatChannel, Integer)
             Dim citizen As Integer = cit.GetInt(Attributes.CID)
             Dim username As String = cit.GetString(Attributes.DisplayName)
@@ -43,7 +42,7 @@ Partial Public Class Form1
             Dim intCVC As Integer = cit.Attributes.AvatarCitizen
             Dim CPL As Integer = cit.Attributes.AvatarPrivilege
 
-            If UserId <> -1 Then
+            If chatType <> -1 Then
                 Dim add As Boolean = False
 
                 ' Only senders whose AvatarPrivilege equals user may run <bringme and <goto. Other
@@ -142,7 +141,7 @@ Partial Public Class Form1
                 ' reply.
                 If str.ToLower.StartsWith("[" & bot_name.ToLower & "]") And str.ToLower.Contains("version") Then
 
-                    If UserId = 2 Then
+                    If chatType = 2 Then
                         txtAW.SelectionFont = italicfont
                         txtAW.SelectionColor = Color.Blue
                         txtAW.SelectedText = username & ":" & Chr(9)
@@ -165,7 +164,7 @@ Partial Public Class Form1
                 End If
 
                 If str.ToLower.StartsWith(bot_name.ToLower) And str.ToLower.Contains("version") Then
-                    If UserId = 2 Then
+                    If chatType = 2 Then
                         txtAW.SelectionFont = italicfont
                         txtAW.SelectionColor = Color.Blue
                         txtAW.SelectedText = username & ":" & Chr(9)
@@ -255,7 +254,7 @@ Partial Public Class Form1
                 txtAW.SelectionHangingIndent = 120
 
                 'Create special message colors for speak and global channel numbers
-                If UserId = 2 Then
+                If chatType = 2 Then
                     ' Whispers from users listed in the conference go to Conf_Chat instead of the
                     ' chat box. Entries match on ab(0) against the display name, and entries whose
                     ' ab(1) is Nothing are skipped.
@@ -303,7 +302,7 @@ Partial Public Class Form1
                     WriteLog(username & ":" & Chr(9) & "*whisper*  " & str, True)
                     If WhisperHUD Then Call EventsHUD("*Whisper*  " & username & ": " & str)
 
-                ElseIf UserId = 1 Then
+                ElseIf chatType = 1 Then
                     Try
                         If bolSpeakSound Then
                             Dim q As New System.Media.SoundPlayer
