@@ -631,13 +631,13 @@ Public Class frmSettings
     End Sub
 
     ''' <summary>
-    ''' Despite its name, DenyList holds the characters that are let through. Any other key except
-    ''' Enter is marked handled and never reaches the text box.
+    ''' AllowList holds the characters that are let through. Any other key except Enter is marked
+    ''' handled and never reaches the text box.
     ''' </summary>
     Private Sub txtAvatar_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles txtAvatar.KeyPress
-        Dim DenyList As String = "0123456789" & ControlChars.Back
+        Dim AllowList As String = "0123456789" & ControlChars.Back
         If e.KeyChar <> ControlChars.Cr _
-        AndAlso DenyList.IndexOf(e.KeyChar) = -1 Then
+        AndAlso AllowList.IndexOf(e.KeyChar) = -1 Then
             e.Handled = True
         End If
     End Sub
@@ -645,9 +645,9 @@ Public Class frmSettings
     ''' Same key filter as txtAvatar_KeyPress.
     ''' </summary>
     Private Sub txtHUDsize_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles txtHUDsize.KeyPress
-        Dim DenyList As String = "0123456789" & ControlChars.Back
+        Dim AllowList As String = "0123456789" & ControlChars.Back
         If e.KeyChar <> ControlChars.Cr _
-        AndAlso DenyList.IndexOf(e.KeyChar) = -1 Then
+        AndAlso AllowList.IndexOf(e.KeyChar) = -1 Then
             e.Handled = True
         End If
     End Sub
@@ -655,9 +655,9 @@ Public Class frmSettings
     ''' Same key filter as txtAvatar_KeyPress.
     ''' </summary>
     Private Sub txtHUDTime_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles txtHUDTime.KeyPress
-        Dim DenyList As String = "0123456789" & ControlChars.Back
+        Dim AllowList As String = "0123456789" & ControlChars.Back
         If e.KeyChar <> ControlChars.Cr _
-        AndAlso DenyList.IndexOf(e.KeyChar) = -1 Then
+        AndAlso AllowList.IndexOf(e.KeyChar) = -1 Then
             e.Handled = True
         End If
     End Sub
