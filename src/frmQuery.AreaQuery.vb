@@ -81,8 +81,8 @@ Partial Friend Class frmQuery
             End If
             ' CInt throws if the trimmed text is not numeric. The cell coordinate is then
             ' converted to a sector, which is the unit Query takes.
-            query_x = AW.Utility.SectorFromCell(CInt(Trim$(int_x)))
-            query_z = AW.Utility.SectorFromCell(CInt(Trim$(int_z)))
+            query_x = AW.Utility.SectorFromCell(CInt(Trim$(str_x)))
+            query_z = AW.Utility.SectorFromCell(CInt(Trim$(str_z)))
 
 
             object_count = 0 ' must be here to total up object number correctly
@@ -397,8 +397,8 @@ Partial Friend Class frmQuery
                     Erase sequence
                     ReDim sequence(4, 4)
                 End If
-                query_x = AW.Utility.SectorFromCell(CInt(Trim$(int_x)))
-                query_z = AW.Utility.SectorFromCell(CInt(Trim$(int_z)))
+                query_x = AW.Utility.SectorFromCell(CInt(Trim$(str_x)))
+                query_z = AW.Utility.SectorFromCell(CInt(Trim$(str_z)))
 
 
                 object_count = 0 ' must be here to total up object number correctly

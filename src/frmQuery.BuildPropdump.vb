@@ -368,12 +368,12 @@ Partial Friend Class frmQuery
                     Dim updatedate As DateTime = TimeVRT(Byte2Str(aw_action))
                     Me.dg.Rows.Add(coordinates, owner + " ", action + " ", description + " ", model_count, updatedate + " ", " ")
                     object_count += 1
-                    ' aw_type is stored in its string form at index 10, and SortObject compares
-                    ' that against "2" and so on. This layout must stay in step with SortObject.
+                    ' aw_type is stored in its string form at index 10, and FilterByType compares
+                    ' that against "2" and so on. This layout must stay in step with FilterByType.
                     aw_objects.Add(New String() {coordinates, owner, action, description, model_count, updatedate, "", "", "", "", aw_type})
                     lblStatus.Text = "Loading.....Please wait     (" & object_count & ")"
 
-                    ' These colors must match the ladder in SortObject so filtered rows look the
+                    ' These colors must match the ladder in FilterByType so filtered rows look the
                     ' same as loaded ones.
                     If aw_type = 2 Then
                         Dim row = dg.Rows.Count - 1
@@ -546,7 +546,7 @@ Partial Friend Class frmQuery
     Private Sub Label12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label12.Click
         If aw_objects.Count = 0 Then Exit Sub
         If search_zone = False Then
-            SortObject("2")
+            FilterByType("2")
             search_zone = True
             search_PE = False
             search_mover = False
@@ -564,11 +564,11 @@ Partial Friend Class frmQuery
         End If
     End Sub
     ''' <summary>
-    ''' Despite the name, this filters rather than sorts: it rebuilds the grid from aw_objects with
-    ''' only the rows whose type string equals object_data. The match is plain string equality, so
-    ''' object_data must use the same form the type was stored in.
+    ''' Rebuilds the grid from aw_objects with only the rows whose type string equals object_data.
+    ''' The match is plain string equality, so object_data must use the same form the type was
+    ''' stored in.
     ''' </summary>
-    Private Sub SortObject(ByVal object_data As String)
+    Private Sub FilterByType(ByVal object_data As String)
         dg.Rows.Clear()
         lblStop.Visible = False
         lblStatus.Visible = True

@@ -337,7 +337,7 @@ Partial Friend Class frmQuery
 
 
     ''' <summary>
-    ''' Parses "&lt;number&gt;N|S &lt;number&gt;W|E" into int_z and int_x. South and east are
+    ''' Parses "&lt;number&gt;N|S &lt;number&gt;W|E" into str_z and str_x. South and east are
     ''' negative. Returns 1 on success and 0 on a bad format. Empty text means 0,0 and counts as
     ''' success. For example, "12.5s 3,2w" gives z = -12.5 and x = 3.2.
     ''' </summary>
@@ -345,8 +345,8 @@ Partial Friend Class frmQuery
         Try
 
             If txtCoords.Text = vbNullString Then
-                int_z = 0
-                int_x = 0
+                str_z = 0
+                str_x = 0
                 Return 1
             End If
 
@@ -410,23 +410,23 @@ Partial Friend Class frmQuery
                     ' Val stops at the first non-numeric character, so a trailing letter doesn't
                     ' affect the number.
                     length = Val(ReplaceCharacters(item(0), ",", "."))
-                    int_z = length
+                    str_z = length
                 ElseIf item(0).Contains("S") Then
                     ReplaceCharacters(item(0), "S", "")
                     length = Val(ReplaceCharacters(item(0), ",", "."))
                     length = length * -1
-                    int_z = length
+                    str_z = length
                 End If
 
                 If item(1).Contains("W") Then
                     ReplaceCharacters(item(1), "W", "")
                     length = Val(ReplaceCharacters(item(1), ",", "."))
-                    int_x = length
+                    str_x = length
                 ElseIf item(1).Contains("E") Then
                     ReplaceCharacters(item(1), "E", "")
                     length = Val(ReplaceCharacters(item(1), ",", "."))
                     length = length * -1
-                    int_x = length
+                    str_x = length
                 End If
 
             Next item

@@ -88,7 +88,7 @@ Partial Class frmQuery
         Else
             If search_PE = False Then
                 ' Passes the same code string that LoadAll reads from index 10 to colour rows.
-                SortObject("3")
+                FilterByType("3")
                 search_PE = True
                 search_zone = False
                 search_mover = False
@@ -123,7 +123,7 @@ Partial Class frmQuery
             Exit Sub
         Else
             If search_mover = False Then
-                SortObject("4")
+                FilterByType("4")
                 search_PE = False
                 search_zone = False
                 search_mover = True
@@ -157,7 +157,7 @@ Partial Class frmQuery
             Exit Sub
         Else
             If search_camera = False Then
-                SortObject("5")
+                FilterByType("5")
                 search_PE = False
                 search_zone = False
                 search_mover = False
@@ -191,7 +191,7 @@ Partial Class frmQuery
             Exit Sub
         Else
             If search_cloth = False Then
-                SortObject("6")
+                FilterByType("6")
                 search_PE = False
                 search_zone = False
                 search_mover = False
@@ -225,7 +225,7 @@ Partial Class frmQuery
             Exit Sub
         Else
             If search_unknown = False Then
-                SortObject("1")
+                FilterByType("1")
                 search_PE = False
                 search_zone = False
                 search_mover = False

@@ -31,11 +31,10 @@ Partial Friend Class frmQuery
     Friend WithEvents CopyObjectsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
 
     ''' <summary>
-    ''' Both coordinates are held as String despite the names, so any arithmetic on them needs
-    ''' parsing first.
+    ''' Both coordinates are held as String, so any arithmetic on them needs parsing first.
     ''' </summary>
-    Private int_z As String
-    Private int_x As String
+    Private str_z As String
+    Private str_x As String
     Private sequence As Integer(,)
     Private object_count As Integer
     Private object_countSearch As Integer
