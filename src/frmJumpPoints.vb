@@ -5,7 +5,7 @@ Public Class frmJumpPoints
         Call ReadSettings()
     End Sub
 
-    Private Sub TextBox2_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtCreate.MouseHover
+    Private Sub txtCreate_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtCreate.MouseHover
         Static msg As New ToolTip()
         msg.AutoPopDelay = 10000
         msg.InitialDelay = 500

@@ -120,15 +120,15 @@ Public Class frmTeleportUser
         Dim yaw As Integer
         Dim posns As Integer
 
-        Dim aryWhyTheHedoNamesNeedSpacesSucks As New ArrayList
+        Dim coordParts As New ArrayList
         Dim ary As Object = Nothing
 
         ' Nothing is sent unless a user is selected.
         If cboEjectName.SelectedItem <> Nothing Then
             ary = Trim(txtCoords.Text)
             If ary IsNot Nothing Then
-                aryWhyTheHedoNamesNeedSpacesSucks.Add(ary.Split(" "))
-                For Each ary In aryWhyTheHedoNamesNeedSpacesSucks
+                coordParts.Add(ary.Split(" "))
+                For Each ary In coordParts
                     ' Expects at least four space-separated parts: world, N/S, W/E and altitude. A
                     ' north/south or west/east part without its letter leaves that axis at 0.
                     If ary.Length < 4 Then
