@@ -126,22 +126,21 @@ Public Class frmSettings
             chkAvWhisper.Checked = qSettings.GetSetting("Settings/SoundWhisper", -1)
             chkIP.Checked = qSettings.GetSetting("Settings/ShowIP", 0)
             txtAvatar.Text = qSettings.GetSetting("Settings/Avatar", 0)
-            Dim a As Integer, r As Integer, g As Integer
-            ' a, r and g hold red, green and blue in that order, matching the _R, _G and _B keys.
+            Dim red As Integer, green As Integer, blue As Integer
             ' FromArgb with three values uses alpha 255. The defaults 165, 42, 42 give Brown, the
             ' colour the reset button uses.
-            a = qSettings.GetSetting("Settings/AvEnter_R", CInt(165))
-            r = qSettings.GetSetting("Settings/AvEnter_G", CInt(42))
-            g = qSettings.GetSetting("Settings/AvEnter_B", CInt(42))
-            Form1.AvEnterColor = Color.FromArgb(a, r, g)
-            btnAvEnter.BackColor = Color.FromArgb(a, r, g)
-            Dim a1 As Integer, r1 As Integer, g1 As Integer
+            red = qSettings.GetSetting("Settings/AvEnter_R", 165)
+            green = qSettings.GetSetting("Settings/AvEnter_G", 42)
+            blue = qSettings.GetSetting("Settings/AvEnter_B", 42)
+            Form1.AvEnterColor = Color.FromArgb(red, green, blue)
+            btnAvEnter.BackColor = Color.FromArgb(red, green, blue)
+            Dim red1 As Integer, green1 As Integer, blue1 As Integer
             ' The defaults 72, 61, 139 give DarkSlateBlue, matching the reset button.
-            a1 = qSettings.GetSetting("Settings/AvExit_R", CInt(72))
-            r1 = qSettings.GetSetting("Settings/AvExit_G", CInt(61))
-            g1 = qSettings.GetSetting("Settings/AvExit_B", CInt(139))
-            Form1.AvExitColor = Color.FromArgb(a1, r1, g1)
-            btnAvExit.BackColor = Color.FromArgb(a1, r1, g1)
+            red1 = qSettings.GetSetting("Settings/AvExit_R", 72)
+            green1 = qSettings.GetSetting("Settings/AvExit_G", 61)
+            blue1 = qSettings.GetSetting("Settings/AvExit_B", 139)
+            Form1.AvExitColor = Color.FromArgb(red1, green1, blue1)
+            btnAvExit.BackColor = Color.FromArgb(red1, green1, blue1)
             chkEnterBold.Checked = qSettings.GetSetting("Settings/EnterBold", 0)
             chkExitBold.Checked = qSettings.GetSetting("Settings/ExitBold", 0)
             ' txtAvatar2 is hidden and keeps the avatar as loaded. Button1_Click compares against
@@ -228,14 +227,14 @@ Public Class frmSettings
                 ' past the end throws, and the catch swallows it, which also skips the volume,
                 ' rate and speech checkboxes below.
                 If cmbSpeech.Items.Count > 0 Then
-                    cmbSpeech.SelectedIndex = qSettings.GetSetting("Settings/SpeechVoices", CInt(0))
+                    cmbSpeech.SelectedIndex = qSettings.GetSetting("Settings/SpeechVoices", 0)
                 End If
                 Form1.strSpeechVoice = cmbSpeech.Text
                 ' Setting the slider values raises ValueChanged, which applies volume and rate to
                 ' Form1.Speech at once. Volume accepts 0 to 100 and rate -10 to 10, since the
                 ' TrackBar's default Maximum is 10. A stored value outside that range throws and
                 ' lands in the catch.
-                sldSpeechVolume.Value = qSettings.GetSetting("Settings/SpeechVolume", CInt(80))
+                sldSpeechVolume.Value = qSettings.GetSetting("Settings/SpeechVolume", 80)
                 sldSpeechRate.Value = qSettings.GetSetting("Settings/SpeechRate", CInt(-1))
                 chkSpeechEnter.Checked = qSettings.GetSetting("Settings/SpeechEnter", 0)
                 chkSpeechExit.Checked = qSettings.GetSetting("Settings/SpeechExit", 0)
