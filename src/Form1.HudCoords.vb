@@ -28,7 +28,7 @@ Partial Public Class Form1
             Dim PrevCoords As New ArrayList
             ' The two appended spaces guarantee two empty trailing fields, so a line may omit
             ' altitude and speed.
-            PrevCoords.Add((CoordsHUD & "  ").Split(CStr(" ")))
+            PrevCoords.Add((CoordsHUD & "  ").Split(" "))
 
             For Each Coord In PrevCoords
                 ' Each Exit Function returns Nothing. A longitude field holding N or S is also
