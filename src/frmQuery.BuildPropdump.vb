@@ -435,7 +435,7 @@ Partial Friend Class frmQuery
         Dim openDia As New OpenFileDialog()
         Dim loadpath As String
         loadpath = settings.GetSetting("Query/LoadDump", Application.StartupPath)
-        Dim prodump_path As String
+        Dim propdump_path As String
         openDia.Title = "Open a Prodump file"
         openDia.FilterIndex = 1
         openDia.FileName = ""
@@ -443,7 +443,7 @@ Partial Friend Class frmQuery
         openDia.Filter = "Text (*.txt) |*.txt"
         openDia.FilterIndex = 1
         If openDia.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            prodump_path = openDia.FileName
+            propdump_path = openDia.FileName
             loadpath = System.IO.Path.GetDirectoryName(openDia.FileName)
             ' The folder is saved as soon as a file is picked, even if the size warning is then
             ' declined.
@@ -453,7 +453,7 @@ Partial Friend Class frmQuery
         End If
         ' The whole file is read once only to count its lines. One line is taken off, so the count
         ' assumes a single header line.
-        Dim totalObjects As Integer = IO.File.ReadAllLines(prodump_path).Length
+        Dim totalObjects As Integer = IO.File.ReadAllLines(propdump_path).Length
         totalObjects -= 1
         ' Above 50,000 objects the user must confirm. Answering No leaves aw_objects and the grid
         ' as they were.
@@ -465,7 +465,7 @@ Partial Friend Class frmQuery
 
         ' The list is cleared only after the user has confirmed.
         aw_objects.Clear()
-        LoadProdump(prodump_path, totalObjects)
+        LoadPropdump(propdump_path, totalObjects)
 
     End Sub
 

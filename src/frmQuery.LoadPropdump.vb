@@ -9,7 +9,7 @@ Partial Friend Class frmQuery
     ''' expected number of objects and is used for the progress text and to decide whether error
     ''' search is offered.
     ''' </summary>
-    Private Sub LoadProdump(ByVal file_path As String, ByVal ObjectCount As Integer)
+    Private Sub LoadPropdump(ByVal file_path As String, ByVal ObjectCount As Integer)
 
         Dim i As Integer
 
