@@ -283,7 +283,7 @@ Partial Public Class Form1
             ' of creating it.
             If TextHUD1 <> Nothing Then
                 Dim myWidth1 As Double = CalculateTheWidth(frmHUD.txtHUD1, TextHUD1)
-                Dim myHeight1 As Double = SurroundingSub(TextHUD1)
+                Dim myHeight1 As Double = ArialTextWidth(TextHUD1)
                 Dim myHeight3 As Double = CalculateTheHeight(frmHUD.txtHUD1, TextHUD1)
 
                 ' The element is described through greeterAW.Attributes and then built by

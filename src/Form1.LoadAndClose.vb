@@ -395,7 +395,7 @@ Partial Public Class Form1
     ''' Returns the measured pixel width minus the character count. For example, 5 characters
     ''' measuring 50 px give 45. The Font constructor throws when HUDSizeWidth is 0 or less.
     ''' </summary>
-    Private Function SurroundingSub(ByVal text As String)
+    Private Function ArialTextWidth(ByVal text As String)
         Dim size As Integer = HUDSizeWidth
 
         Dim fnt As New Font("arial", size, FontStyle.Regular)
@@ -413,7 +413,7 @@ Partial Public Class Form1
     Private Function CalculateTheWidth(ByVal HUD As System.Windows.Forms.TextBox, ByVal txt As String)
         Dim size As Integer = HUDSizeWidth
 
-        ' Uses the same sum as SurroundingSub, but measured in Calibri instead of Arial.
+        ' Uses the same sum as ArialTextWidth, but measured in Calibri instead of Arial.
         Dim fnt As New Font("Calibri", size, FontStyle.Regular)
 
 
