@@ -26,7 +26,7 @@ Partial Public Class Form1
 
                     If tmpFunc1 = Result.SUCCESS Then
                         sender_name = greeterAW.Attributes.CitizenName
-                    ElseIf tmpFunc1 = Result.PARAM_MISSING_1 Then
+                    ElseIf tmpFunc1 <> Result.NO_SUCH_CITIZEN Then
                         ' UsersArr rows hold the citizen number in column 0 and the name in column
                         ' 1.
                         For Each user As Object In UsersArr
@@ -37,13 +37,6 @@ Partial Public Class Form1
                         Next
                     ElseIf tmpFunc1 = Result.NO_SUCH_CITIZEN Then 'if citizen does not exist
                         sender_name = "*No Such Citizen*"
-                    Else
-                        For Each user As Object In UsersArr
-                            If (user(0) = sublist(0)) Then 'if match is found
-                                sender_name = user(1) ' get sender's name
-                                Exit For
-                            End If
-                        Next
                     End If
 
                     Dim jumpname As String = sublist(1)
