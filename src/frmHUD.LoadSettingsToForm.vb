@@ -102,6 +102,74 @@ Partial Public Class frmHUD
         ' block already set.
         Try
 
+            ' Blank boxes are reset to "0" before they are read, so a slot left empty passes 0 on
+            ' instead of stopping the copy of every later setting.
+            If txtPicHUDHeight1.Text = Nothing Then txtPicHUDHeight1.Text = "0"
+            If txtPicHUDWidth1.Text = Nothing Then txtPicHUDWidth1.Text = "0"
+            If txtPicHUDHeight2.Text = Nothing Then txtPicHUDHeight2.Text = "0"
+            If txtPicHUDWidth2.Text = Nothing Then txtPicHUDWidth2.Text = "0"
+            If txtPicHUDHeight3.Text = Nothing Then txtPicHUDHeight3.Text = "0"
+            If txtPicHUDWidth3.Text = Nothing Then txtPicHUDWidth3.Text = "0"
+            If txtPicHUDHeight4.Text = Nothing Then txtPicHUDHeight4.Text = "0"
+            If txtPicHUDWidth4.Text = Nothing Then txtPicHUDWidth4.Text = "0"
+            If txtPicHUDHeight5.Text = Nothing Then txtPicHUDHeight5.Text = "0"
+            If txtPicHUDWidth5.Text = Nothing Then txtPicHUDWidth5.Text = "0"
+            If txtPicHUDHeight6.Text = Nothing Then txtPicHUDHeight6.Text = "0"
+            If txtPicHUDWidth6.Text = Nothing Then txtPicHUDWidth6.Text = "0"
+            If txtPicHUDHeight7.Text = Nothing Then txtPicHUDHeight7.Text = "0"
+            If txtPicHUDWidth7.Text = Nothing Then txtPicHUDWidth7.Text = "0"
+            If txtPicHUDHeight8.Text = Nothing Then txtPicHUDHeight8.Text = "0"
+            If txtPicHUDWidth8.Text = Nothing Then txtPicHUDWidth8.Text = "0"
+            If txtPicHUDHeight9.Text = Nothing Then txtPicHUDHeight9.Text = "0"
+            If txtPicHUDWidth9.Text = Nothing Then txtPicHUDWidth9.Text = "0"
+            If txtPicHUDHeight10.Text = Nothing Then txtPicHUDHeight10.Text = "0"
+            If txtPicHUDWidth10.Text = Nothing Then txtPicHUDWidth10.Text = "0"
+
+            If txtPicHUDOffsetUD1.Text = Nothing Then txtPicHUDOffsetUD1.Text = "0"
+            If txtPicHUDOffsetRL1.Text = Nothing Then txtPicHUDOffsetRL1.Text = "0"
+            If txtZorder1.Text = Nothing Then txtZorder1.Text = "0"
+
+            If txtPicHUDOffsetUD2.Text = Nothing Then txtPicHUDOffsetUD2.Text = "0"
+            If txtPicHUDOffsetRL2.Text = Nothing Then txtPicHUDOffsetRL2.Text = "0"
+            If txtZorder2.Text = Nothing Then txtZorder2.Text = "0"
+
+            If txtPicHUDOffsetUD3.Text = Nothing Then txtPicHUDOffsetUD3.Text = "0"
+            If txtPicHUDOffsetRL3.Text = Nothing Then txtPicHUDOffsetRL3.Text = "0"
+            If txtZorder3.Text = Nothing Then txtZorder3.Text = "0"
+
+            If txtPicHUDOffsetUD4.Text = Nothing Then txtPicHUDOffsetUD4.Text = "0"
+            If txtPicHUDOffsetRL4.Text = Nothing Then txtPicHUDOffsetRL4.Text = "0"
+            If txtZorder4.Text = Nothing Then txtZorder4.Text = "0"
+
+            If txtPicHUDOffsetUD5.Text = Nothing Then txtPicHUDOffsetUD5.Text = "0"
+            If txtPicHUDOffsetRL5.Text = Nothing Then txtPicHUDOffsetRL5.Text = "0"
+            If txtZorder5.Text = Nothing Then txtZorder5.Text = "0"
+
+            If txtPicHUDOffsetUD6.Text = Nothing Then txtPicHUDOffsetUD6.Text = "0"
+            If txtPicHUDOffsetRL6.Text = Nothing Then txtPicHUDOffsetRL6.Text = "0"
+            If txtZorder6.Text = Nothing Then txtZorder6.Text = "0"
+
+            If txtPicHUDOffsetUD7.Text = Nothing Then txtPicHUDOffsetUD7.Text = "0"
+            If txtPicHUDOffsetRL7.Text = Nothing Then txtPicHUDOffsetRL7.Text = "0"
+            If txtZorder7.Text = Nothing Then txtZorder7.Text = "0"
+
+            If txtPicHUDOffsetUD8.Text = Nothing Then txtPicHUDOffsetUD8.Text = "0"
+            If txtPicHUDOffsetRL8.Text = Nothing Then txtPicHUDOffsetRL8.Text = "0"
+            If txtZorder8.Text = Nothing Then txtZorder8.Text = "0"
+
+            If txtPicHUDOffsetUD9.Text = Nothing Then txtPicHUDOffsetUD9.Text = "0"
+            If txtPicHUDOffsetRL9.Text = Nothing Then txtPicHUDOffsetRL9.Text = "0"
+            If txtZorder9.Text = Nothing Then txtZorder9.Text = "0"
+
+            If txtPicHUDOffsetUD10.Text = Nothing Then txtPicHUDOffsetUD10.Text = "0"
+            If txtPicHUDOffsetRL10.Text = Nothing Then txtPicHUDOffsetRL10.Text = "0"
+            If txtZorder10.Text = Nothing Then txtZorder10.Text = "0"
+
+            If txtPicHUDOpenH.Text = Nothing Then txtPicHUDOpenH.Text = "0"
+            If txtPicHUDOpenW.Text = Nothing Then txtPicHUDOpenW.Text = "0"
+            If txtPicHUDOpenOffsetUD.Text = Nothing Then txtPicHUDOpenOffsetUD.Text = "0"
+            If txtPicHUDOpenOffsetRL.Text = Nothing Then txtPicHUDOpenOffsetRL.Text = "0"
+
             ' HUDPictures is True only when the images radio button is checked.
             If radHUDImages.Checked = True Then
                 Form1.HUDPictures = True
@@ -152,8 +220,8 @@ Partial Public Class frmHUD
             Form1.FlashPic2 = chkFlashPic2.Checked
             Form1.HUDPicCoords2 = txtPicHUDcoords2.Text
             Form1.HUDPicWarp2 = chkWarpPic2.Checked
-            ' CInt throws on blank or non-numeric text. That jumps to the Catch and skips every
-            ' later assignment in this block, including HUDPicHide, int_HUDShow and HudWarn.
+            ' CInt throws on non-numeric text. That jumps to the Catch and skips every later
+            ' assignment in this block, including HUDPicHide, int_HUDShow and HudWarn.
             Form1.int_PicHUDHeight2 = CInt(txtPicHUDHeight2.Text)
             Form1.int_PicHUDWidth2 = CInt(txtPicHUDWidth2.Text)
             Form1.HUDPicTransparency2 = (trkTranspHUD2.Value / 100)
@@ -295,73 +363,6 @@ Partial Public Class frmHUD
             Form1.FlashPicShow = chkPicHUDShowFlash.Checked
 
 
-            ' These resets write only to the text boxes. They do not change any value already
-            ' copied to Form1 above.
-            If txtPicHUDHeight1.Text = Nothing Then txtPicHUDHeight1.Text = "0"
-            If txtPicHUDWidth1.Text = Nothing Then txtPicHUDWidth1.Text = "0"
-            If txtPicHUDHeight2.Text = Nothing Then txtPicHUDHeight2.Text = "0"
-            If txtPicHUDWidth2.Text = Nothing Then txtPicHUDWidth2.Text = "0"
-            If txtPicHUDHeight3.Text = Nothing Then txtPicHUDHeight3.Text = "0"
-            If txtPicHUDWidth3.Text = Nothing Then txtPicHUDWidth3.Text = "0"
-            If txtPicHUDHeight4.Text = Nothing Then txtPicHUDHeight4.Text = "0"
-            If txtPicHUDWidth4.Text = Nothing Then txtPicHUDWidth4.Text = "0"
-            If txtPicHUDHeight5.Text = Nothing Then txtPicHUDHeight5.Text = "0"
-            If txtPicHUDWidth5.Text = Nothing Then txtPicHUDWidth5.Text = "0"
-            If txtPicHUDHeight6.Text = Nothing Then txtPicHUDHeight6.Text = "0"
-            If txtPicHUDWidth6.Text = Nothing Then txtPicHUDWidth6.Text = "0"
-            If txtPicHUDHeight7.Text = Nothing Then txtPicHUDHeight7.Text = "0"
-            If txtPicHUDWidth7.Text = Nothing Then txtPicHUDWidth7.Text = "0"
-            If txtPicHUDHeight8.Text = Nothing Then txtPicHUDHeight8.Text = "0"
-            If txtPicHUDWidth8.Text = Nothing Then txtPicHUDWidth8.Text = "0"
-            If txtPicHUDHeight9.Text = Nothing Then txtPicHUDHeight9.Text = "0"
-            If txtPicHUDWidth9.Text = Nothing Then txtPicHUDWidth9.Text = "0"
-            If txtPicHUDHeight10.Text = Nothing Then txtPicHUDHeight10.Text = "0"
-            If txtPicHUDWidth10.Text = Nothing Then txtPicHUDWidth10.Text = "0"
-
-            If txtPicHUDOffsetUD1.Text = Nothing Then txtPicHUDOffsetUD1.Text = "0"
-            If txtPicHUDOffsetRL1.Text = Nothing Then txtPicHUDOffsetRL1.Text = "0"
-            If txtZorder1.Text = Nothing Then txtZorder1.Text = "0"
-
-            If txtPicHUDOffsetUD2.Text = Nothing Then txtPicHUDOffsetUD2.Text = "0"
-            If txtPicHUDOffsetRL2.Text = Nothing Then txtPicHUDOffsetRL2.Text = "0"
-            If txtZorder2.Text = Nothing Then txtZorder2.Text = "0"
-
-            If txtPicHUDOffsetUD3.Text = Nothing Then txtPicHUDOffsetUD3.Text = "0"
-            If txtPicHUDOffsetRL3.Text = Nothing Then txtPicHUDOffsetRL3.Text = "0"
-            If txtZorder3.Text = Nothing Then txtZorder3.Text = "0"
-
-            If txtPicHUDOffsetUD4.Text = Nothing Then txtPicHUDOffsetUD4.Text = "0"
-            If txtPicHUDOffsetRL4.Text = Nothing Then txtPicHUDOffsetRL4.Text = "0"
-            If txtZorder4.Text = Nothing Then txtZorder4.Text = "0"
-
-            If txtPicHUDOffsetUD5.Text = Nothing Then txtPicHUDOffsetUD5.Text = "0"
-            If txtPicHUDOffsetRL5.Text = Nothing Then txtPicHUDOffsetRL5.Text = "0"
-            If txtZorder5.Text = Nothing Then txtZorder5.Text = "0"
-
-            If txtPicHUDOffsetUD6.Text = Nothing Then txtPicHUDOffsetUD6.Text = "0"
-            If txtPicHUDOffsetRL6.Text = Nothing Then txtPicHUDOffsetRL6.Text = "0"
-            If txtZorder6.Text = Nothing Then txtZorder6.Text = "0"
-
-            If txtPicHUDOffsetUD7.Text = Nothing Then txtPicHUDOffsetUD7.Text = "0"
-            If txtPicHUDOffsetRL7.Text = Nothing Then txtPicHUDOffsetRL7.Text = "0"
-            If txtZorder7.Text = Nothing Then txtZorder7.Text = "0"
-
-            If txtPicHUDOffsetUD8.Text = Nothing Then txtPicHUDOffsetUD8.Text = "0"
-            If txtPicHUDOffsetRL8.Text = Nothing Then txtPicHUDOffsetRL8.Text = "0"
-            If txtZorder8.Text = Nothing Then txtZorder8.Text = "0"
-
-            If txtPicHUDOffsetUD9.Text = Nothing Then txtPicHUDOffsetUD9.Text = "0"
-            If txtPicHUDOffsetRL9.Text = Nothing Then txtPicHUDOffsetRL9.Text = "0"
-            If txtZorder9.Text = Nothing Then txtZorder9.Text = "0"
-
-            If txtPicHUDOffsetUD10.Text = Nothing Then txtPicHUDOffsetUD10.Text = "0"
-            If txtPicHUDOffsetRL10.Text = Nothing Then txtPicHUDOffsetRL10.Text = "0"
-            If txtZorder10.Text = Nothing Then txtZorder10.Text = "0"
-
-            If txtPicHUDOpenH.Text = Nothing Then txtPicHUDOpenH.Text = "0"
-            If txtPicHUDOpenW.Text = Nothing Then txtPicHUDOpenW.Text = "0"
-            If txtPicHUDOpenOffsetUD.Text = Nothing Then txtPicHUDOpenOffsetUD.Text = "0"
-            If txtPicHUDOpenOffsetRL.Text = Nothing Then txtPicHUDOpenOffsetRL.Text = "0"
 
             ' The first checked box wins, so if several are checked the lowest number is used. If
             ' none is checked, HUDPicHide is 0.

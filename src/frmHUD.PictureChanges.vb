@@ -137,149 +137,148 @@ Partial Public Class frmHUD
         ElseIf UpdateOrigin(cboAnchor1.SelectedItem) <> Form1.origin1 _
             Or txtPicHUD1.Text <> Form1.HUDPic1 _
             Or txtPicHUDHeight1.Text <> Form1.int_PicHUDHeight1.ToString _
-            Or CInt(txtPicHUDWidth1.Text) <> Form1.int_PicHUDWidth1 _
+            Or Val(txtPicHUDWidth1.Text) <> Form1.int_PicHUDWidth1 _
             Or trkTranspHUD1.Value / 100 <> Form1.HUDPicTransparency1 _
-            Or CInt(txtPicHUDOffsetUD1.Text) <> Form1.int_PicHUDOffsetUD1 _
-            Or CInt(txtPicHUDOffsetRL1.Text) <> Form1.int_PicHUDOffsetRL1 _
+            Or Val(txtPicHUDOffsetUD1.Text) <> Form1.int_PicHUDOffsetUD1 _
+            Or Val(txtPicHUDOffsetRL1.Text) <> Form1.int_PicHUDOffsetRL1 _
             Or chkFlashPic1.Checked <> Form1.FlashPic1 _
             Or txtPicHUDcoords1.Text <> Form1.HUDPicCoords1 _
             Or chkWarpPic1.Checked <> Form1.HUDPicWarp1 _
             Or btnBackColor1.BackColor <> Form1.int_PicColor1 _
-            Or CInt(txtZorder1.Text) <> Form1.int_Zorder1 Then
+            Or Val(txtZorder1.Text) <> Form1.int_Zorder1 Then
             Velocity1 = True
         End If
         ' Each picture is tested the same way as picture 1 above. Picture 1's test hangs off the
         ' selection check by ElseIf, but that branch exits, so all ten tests run independently. Or
         ' is used rather than OrElse, so every operand is evaluated even after a difference is
-        ' found. A non-numeric entry in any width, offset or z-order box therefore raises an
-        ' exception here. Height is compared as text, so "07" against a stored 7 counts as a
-        ' change, while width "07" matches through CInt. CInt also rounds, so a width of "12.6"
-        ' equals a stored 13. Transparency divides the slider value by 100 as a Double, so 75 is
+        ' found. Val reads an empty width, offset or z-order box as 0. Height is compared as text,
+        ' so "07" against a stored 7 counts as a change, while width "07" matches through Val.
+        ' Transparency divides the slider value by 100 as a Double, so 75 is
         ' compared against 0.75.
         If UpdateOrigin(cboAnchor2.SelectedItem) <> Form1.origin2 _
             Or txtPicHUD2.Text <> Form1.HUDPic2 _
             Or txtPicHUDHeight2.Text <> Form1.int_PicHUDHeight2.ToString _
-            Or CInt(txtPicHUDWidth2.Text) <> Form1.int_PicHUDWidth2 _
+            Or Val(txtPicHUDWidth2.Text) <> Form1.int_PicHUDWidth2 _
             Or trkTranspHUD2.Value / 100 <> Form1.HUDPicTransparency2 _
-            Or CInt(txtPicHUDOffsetUD2.Text) <> Form1.int_PicHUDOffsetUD2 _
-            Or CInt(txtPicHUDOffsetRL2.Text) <> Form1.int_PicHUDOffsetRL2 _
+            Or Val(txtPicHUDOffsetUD2.Text) <> Form1.int_PicHUDOffsetUD2 _
+            Or Val(txtPicHUDOffsetRL2.Text) <> Form1.int_PicHUDOffsetRL2 _
             Or chkFlashPic2.Checked <> Form1.FlashPic2 _
             Or txtPicHUDcoords2.Text <> Form1.HUDPicCoords2 _
             Or chkWarpPic2.Checked <> Form1.HUDPicWarp2 _
             Or btnBackColor2.BackColor <> Form1.int_PicColor2 _
-            Or CInt(txtZorder2.Text) <> Form1.int_Zorder2 Then
+            Or Val(txtZorder2.Text) <> Form1.int_Zorder2 Then
             Velocity2 = True
         End If
         If UpdateOrigin(cboAnchor3.SelectedItem) <> Form1.origin3 _
             Or txtPicHUD3.Text <> Form1.HUDPic3 _
             Or txtPicHUDHeight3.Text <> Form1.int_PicHUDHeight3.ToString _
-            Or CInt(txtPicHUDWidth3.Text) <> Form1.int_PicHUDWidth3 _
+            Or Val(txtPicHUDWidth3.Text) <> Form1.int_PicHUDWidth3 _
             Or trkTranspHUD3.Value / 100 <> Form1.HUDPicTransparency3 _
-            Or CInt(txtPicHUDOffsetUD3.Text) <> Form1.int_PicHUDOffsetUD3 _
-            Or CInt(txtPicHUDOffsetRL3.Text) <> Form1.int_PicHUDOffsetRL3 _
+            Or Val(txtPicHUDOffsetUD3.Text) <> Form1.int_PicHUDOffsetUD3 _
+            Or Val(txtPicHUDOffsetRL3.Text) <> Form1.int_PicHUDOffsetRL3 _
             Or chkFlashPic3.Checked <> Form1.FlashPic3 _
             Or txtPicHUDcoords3.Text <> Form1.HUDPicCoords3 _
             Or chkWarpPic3.Checked <> Form1.HUDPicWarp3 _
             Or btnBackColor3.BackColor <> Form1.int_PicColor3 _
-            Or CInt(txtZorder3.Text) <> Form1.int_Zorder3 Then
+            Or Val(txtZorder3.Text) <> Form1.int_Zorder3 Then
             Velocity3 = True
         End If
         If UpdateOrigin(cboAnchor4.SelectedItem) <> Form1.origin4 _
             Or txtPicHUD4.Text <> Form1.HUDPic4 _
             Or txtPicHUDHeight4.Text <> Form1.int_PicHUDHeight4.ToString _
-            Or CInt(txtPicHUDWidth4.Text) <> Form1.int_PicHUDWidth4 _
+            Or Val(txtPicHUDWidth4.Text) <> Form1.int_PicHUDWidth4 _
             Or trkTranspHUD4.Value / 100 <> Form1.HUDPicTransparency4 _
-            Or CInt(txtPicHUDOffsetUD4.Text) <> Form1.int_PicHUDOffsetUD4 _
-            Or CInt(txtPicHUDOffsetRL4.Text) <> Form1.int_PicHUDOffsetRL4 _
+            Or Val(txtPicHUDOffsetUD4.Text) <> Form1.int_PicHUDOffsetUD4 _
+            Or Val(txtPicHUDOffsetRL4.Text) <> Form1.int_PicHUDOffsetRL4 _
             Or chkFlashPic4.Checked <> Form1.FlashPic4 _
             Or txtPicHUDcoords4.Text <> Form1.HUDPicCoords4 _
             Or chkWarpPic4.Checked <> Form1.HUDPicWarp4 _
             Or btnBackColor4.BackColor <> Form1.int_PicColor4 _
-            Or CInt(txtZorder4.Text) <> Form1.int_Zorder4 Then
+            Or Val(txtZorder4.Text) <> Form1.int_Zorder4 Then
             Velocity4 = True
         End If
         If UpdateOrigin(cboAnchor5.SelectedItem) <> Form1.origin5 _
             Or txtPicHUD5.Text <> Form1.HUDPic5 _
             Or txtPicHUDHeight5.Text <> Form1.int_PicHUDHeight5.ToString _
-            Or CInt(txtPicHUDWidth5.Text) <> Form1.int_PicHUDWidth5 _
+            Or Val(txtPicHUDWidth5.Text) <> Form1.int_PicHUDWidth5 _
             Or trkTranspHUD5.Value / 100 <> Form1.HUDPicTransparency5 _
-            Or CInt(txtPicHUDOffsetUD5.Text) <> Form1.int_PicHUDOffsetUD5 _
-            Or CInt(txtPicHUDOffsetRL5.Text) <> Form1.int_PicHUDOffsetRL5 _
+            Or Val(txtPicHUDOffsetUD5.Text) <> Form1.int_PicHUDOffsetUD5 _
+            Or Val(txtPicHUDOffsetRL5.Text) <> Form1.int_PicHUDOffsetRL5 _
             Or chkFlashPic5.Checked <> Form1.FlashPic5 _
             Or txtPicHUDcoords5.Text <> Form1.HUDPicCoords5 _
             Or chkWarpPic5.Checked <> Form1.HUDPicWarp5 _
             Or btnBackColor5.BackColor <> Form1.int_PicColor5 _
-            Or CInt(txtZorder5.Text) <> Form1.int_Zorder5 Then
+            Or Val(txtZorder5.Text) <> Form1.int_Zorder5 Then
             Velocity5 = True
         End If
         If UpdateOrigin(cboAnchor6.SelectedItem) <> Form1.origin6 _
             Or txtPicHUD6.Text <> Form1.HUDPic6 _
             Or txtPicHUDHeight6.Text <> Form1.int_PicHUDHeight6.ToString _
-            Or CInt(txtPicHUDWidth6.Text) <> Form1.int_PicHUDWidth6 _
+            Or Val(txtPicHUDWidth6.Text) <> Form1.int_PicHUDWidth6 _
             Or trkTranspHUD6.Value / 100 <> Form1.HUDPicTransparency6 _
-            Or CInt(txtPicHUDOffsetUD6.Text) <> Form1.int_PicHUDOffsetUD6 _
-            Or CInt(txtPicHUDOffsetRL6.Text) <> Form1.int_PicHUDOffsetRL6 _
+            Or Val(txtPicHUDOffsetUD6.Text) <> Form1.int_PicHUDOffsetUD6 _
+            Or Val(txtPicHUDOffsetRL6.Text) <> Form1.int_PicHUDOffsetRL6 _
             Or chkFlashPic6.Checked <> Form1.FlashPic6 _
             Or txtPicHUDcoords6.Text <> Form1.HUDPicCoords6 _
             Or chkWarpPic6.Checked <> Form1.HUDPicWarp6 _
             Or btnBackColor6.BackColor <> Form1.int_PicColor6 _
-            Or CInt(txtZorder6.Text) <> Form1.int_Zorder6 Then
+            Or Val(txtZorder6.Text) <> Form1.int_Zorder6 Then
             Velocity6 = True
         End If
         If UpdateOrigin(cboAnchor7.SelectedItem) <> Form1.origin7 _
             Or txtPicHUD7.Text <> Form1.HUDPic7 _
             Or txtPicHUDHeight7.Text <> Form1.int_PicHUDHeight7.ToString _
-            Or CInt(txtPicHUDWidth7.Text) <> Form1.int_PicHUDWidth7 _
+            Or Val(txtPicHUDWidth7.Text) <> Form1.int_PicHUDWidth7 _
             Or trkTranspHUD7.Value / 100 <> Form1.HUDPicTransparency7 _
-            Or CInt(txtPicHUDOffsetUD7.Text) <> Form1.int_PicHUDOffsetUD7 _
-            Or CInt(txtPicHUDOffsetRL7.Text) <> Form1.int_PicHUDOffsetRL7 _
+            Or Val(txtPicHUDOffsetUD7.Text) <> Form1.int_PicHUDOffsetUD7 _
+            Or Val(txtPicHUDOffsetRL7.Text) <> Form1.int_PicHUDOffsetRL7 _
             Or chkFlashPic7.Checked <> Form1.FlashPic7 _
             Or txtPicHUDcoords7.Text <> Form1.HUDPicCoords7 _
             Or chkWarpPic7.Checked <> Form1.HUDPicWarp7 _
             Or btnBackColor7.BackColor <> Form1.int_PicColor7 _
-            Or CInt(txtZorder7.Text) <> Form1.int_Zorder7 Then
+            Or Val(txtZorder7.Text) <> Form1.int_Zorder7 Then
             Velocity7 = True
         End If
         If UpdateOrigin(cboAnchor8.SelectedItem) <> Form1.origin8 _
             Or txtPicHUD8.Text <> Form1.HUDPic8 _
             Or txtPicHUDHeight8.Text <> Form1.int_PicHUDHeight8.ToString _
-            Or CInt(txtPicHUDWidth8.Text) <> Form1.int_PicHUDWidth8 _
+            Or Val(txtPicHUDWidth8.Text) <> Form1.int_PicHUDWidth8 _
             Or trkTranspHUD8.Value / 100 <> Form1.HUDPicTransparency8 _
-            Or CInt(txtPicHUDOffsetUD8.Text) <> Form1.int_PicHUDOffsetUD8 _
-            Or CInt(txtPicHUDOffsetRL8.Text) <> Form1.int_PicHUDOffsetRL8 _
+            Or Val(txtPicHUDOffsetUD8.Text) <> Form1.int_PicHUDOffsetUD8 _
+            Or Val(txtPicHUDOffsetRL8.Text) <> Form1.int_PicHUDOffsetRL8 _
             Or chkFlashPic8.Checked <> Form1.FlashPic8 _
             Or txtPicHUDcoords8.Text <> Form1.HUDPicCoords8 _
             Or chkWarpPic8.Checked <> Form1.HUDPicWarp8 _
             Or btnBackColor8.BackColor <> Form1.int_PicColor8 _
-            Or CInt(txtZorder8.Text) <> Form1.int_Zorder8 Then
+            Or Val(txtZorder8.Text) <> Form1.int_Zorder8 Then
             Velocity8 = True
         End If
         If UpdateOrigin(cboAnchor9.SelectedItem) <> Form1.origin9 _
             Or txtPicHUD9.Text <> Form1.HUDPic9 _
             Or txtPicHUDHeight9.Text <> Form1.int_PicHUDHeight9.ToString _
-            Or CInt(txtPicHUDWidth9.Text) <> Form1.int_PicHUDWidth9 _
+            Or Val(txtPicHUDWidth9.Text) <> Form1.int_PicHUDWidth9 _
             Or trkTranspHUD9.Value / 100 <> Form1.HUDPicTransparency9 _
-            Or CInt(txtPicHUDOffsetUD9.Text) <> Form1.int_PicHUDOffsetUD9 _
-            Or CInt(txtPicHUDOffsetRL9.Text) <> Form1.int_PicHUDOffsetRL9 _
+            Or Val(txtPicHUDOffsetUD9.Text) <> Form1.int_PicHUDOffsetUD9 _
+            Or Val(txtPicHUDOffsetRL9.Text) <> Form1.int_PicHUDOffsetRL9 _
             Or chkFlashPic9.Checked <> Form1.FlashPic9 _
             Or txtPicHUDcoords9.Text <> Form1.HUDPicCoords9 _
             Or chkWarpPic9.Checked <> Form1.HUDPicWarp9 _
             Or btnBackColor9.BackColor <> Form1.int_PicColor9 _
-            Or CInt(txtZorder9.Text) <> Form1.int_Zorder9 Then
+            Or Val(txtZorder9.Text) <> Form1.int_Zorder9 Then
             Velocity9 = True
         End If
         If UpdateOrigin(cboAnchor10.SelectedItem) <> Form1.origin10 _
             Or txtPicHUD10.Text <> Form1.HUDPic10 _
             Or txtPicHUDHeight10.Text <> Form1.int_PicHUDHeight10.ToString _
-            Or CInt(txtPicHUDWidth10.Text) <> Form1.int_PicHUDWidth10 _
+            Or Val(txtPicHUDWidth10.Text) <> Form1.int_PicHUDWidth10 _
             Or trkTranspHUD10.Value / 100 <> Form1.HUDPicTransparency10 _
-            Or CInt(txtPicHUDOffsetUD10.Text) <> Form1.int_PicHUDOffsetUD10 _
-            Or CInt(txtPicHUDOffsetRL10.Text) <> Form1.int_PicHUDOffsetRL10 _
+            Or Val(txtPicHUDOffsetUD10.Text) <> Form1.int_PicHUDOffsetUD10 _
+            Or Val(txtPicHUDOffsetRL10.Text) <> Form1.int_PicHUDOffsetRL10 _
             Or chkFlashPic10.Checked <> Form1.FlashPic10 _
             Or txtPicHUDcoords10.Text <> Form1.HUDPicCoords10 _
             Or chkWarpPic10.Checked <> Form1.HUDPicWarp10 _
             Or btnBackColor10.BackColor <> Form1.int_PicColor10 _
-            Or CInt(txtZorder10.Text) <> Form1.int_Zorder10 Then
+            Or Val(txtZorder10.Text) <> Form1.int_Zorder10 Then
             Velocity10 = True
         End If
 

@@ -138,9 +138,10 @@ Partial Public Class frmHUD
 
         ' While the HUD is disabled, nothing is pushed and settings are only reloaded.
         If chkHUDenable.Checked Then
-            ' CDbl throws on empty or non-numeric offset or space text. The trackbar is scaled to
-            ' a fraction, e.g. 75 becomes 0.75, before comparing it with HUDTextTransparency.
-            If CDbl(txtOffsetText.Text) <> Form1.HUDTextOffset Or CDbl(txtSpaceText.Text) <> Form1.HUDTextSpace Or (TrackBar2.Value / 100) <> Form1.HUDTextTransparency Or cboTextSize.SelectedItem <> Form1.HUDTextSize Then
+            ' Val reads an empty offset or space box as 0, as LoadSettingsToForm does. The trackbar
+            ' is scaled to a fraction, e.g. 75 becomes 0.75, before comparing it with
+            ' HUDTextTransparency.
+            If Val(txtOffsetText.Text) <> Form1.HUDTextOffset Or Val(txtSpaceText.Text) <> Form1.HUDTextSpace Or (TrackBar2.Value / 100) <> Form1.HUDTextTransparency Or cboTextSize.SelectedItem <> Form1.HUDTextSize Then
                 ' A change to offset, space, transparency or size marks every line and the hide
                 ' colour, so all of them are resent.
                 HUD1change = True
