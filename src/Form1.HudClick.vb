@@ -1417,13 +1417,11 @@ Partial Public Class Form1
                 'Hide
                 greeterAW.HudDestroy(session, HUD_ID & 656)
                 ' The panel for this session was already destroyed on the line above, in both
-                ' directions of the toggle. The toggle's caption is then read back from
-                ' greeterAW's text attribute. The match is exact and case-sensitive: only "Show"
-                ' takes this branch, and any other text, including an empty one, is handled as the
-                ' other state.
-                If greeterAW.GetString(Attributes.HudElementText) = "Show" Then
-                    ' With caption "Show", the ten buttons are recreated with True from 10 down to
-                    ' 1, and the caption then becomes "Hide".
+                ' directions of the toggle. The toggle's state is this user's own: a name in
+                ' HUDusers has the buttons hidden, so the click shows them.
+                If HUDusers.ToArray().Any(Function(hudUser) hudUser(0) = str_HUDuser) Then
+                    ' The ten buttons are recreated with True from 10 down to 1, and the caption
+                    ' then becomes "Hide".
                     HUDCreate10(session, True)
                     HUDCreate9(session, True)
                     HUDCreate8(session, True)
@@ -1472,8 +1470,8 @@ Partial Public Class Form1
                     Catch
                     End Try
                 Else
-                    ' With any other caption, the ten buttons are called with False from 10 down
-                    ' to 1, and the caption becomes "Show".
+                    ' Otherwise the ten buttons are called with False from 10 down to 1, and the
+                    ' caption becomes "Show".
                     HUDCreate10(session, False)
                     HUDCreate9(session, False)
                     HUDCreate8(session, False)
