@@ -127,14 +127,15 @@ Public Class frmQueryCits
 
 
     Private Sub txtQueryNumAW_TextChanged(sender As System.Object, e As System.EventArgs) Handles txtQueryNumAW.TextChanged
-        Dim double1 As Double = 0
-        ' Anything that does not parse as a Double is cleared. Text like "2.5" still passes, and
-        ' CInt later rounds it, to 2 in that case.
-        If Not Double.TryParse(txtQueryNumAW.Text, double1) Then txtQueryNumAW.Text = ""
+        Dim number1 As Integer = 0
+        ' Anything that does not parse as an Integer is cleared, so CInt later gets a whole
+        ' number in range.
+        If Not Integer.TryParse(txtQueryNumAW.Text, number1) Then txtQueryNumAW.Text = ""
     End Sub
 
 
     Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles Button1.Click
+        If TextBox1.Text = "" Or TextBox2.Text = "" Then Exit Sub
         Dim grr1 As Integer = TextBox1.Text
         Dim grr2 As Integer = TextBox2.Text
         ' A reversed range is rejected. Equal bounds are allowed and query a single number.
@@ -201,19 +202,19 @@ Public Class frmQueryCits
                         Form1.txtAW.SelectionHangingIndent = 120
                         Form1.txtAW.SelectionColor = Color.Red
                         Form1.txtAW.SelectedText = "SDK API has not been initialized!" & ControlChars.NewLine
-                        Exit Sub
+                        Exit Do
                     ElseIf result = AW.Result.NoInstance Then
                         Form1.txtAW.SelectionStart = Len(Form1.txtAW.Text)
                         Form1.txtAW.SelectionHangingIndent = 120
                         Form1.txtAW.SelectionColor = Color.Red
                         Form1.txtAW.SelectedText = "No instance!" & ControlChars.NewLine
-                        Exit Sub
+                        Exit Do
                     ElseIf result = AW.Result.ConnectionDown Then
                         Form1.txtAW.SelectionStart = Len(Form1.txtAW.Text)
                         Form1.txtAW.SelectionHangingIndent = 120
                         Form1.txtAW.SelectionColor = Color.Red
                         Form1.txtAW.SelectedText = "Connection to the server is down!" & ControlChars.NewLine
-                        Exit Sub
+                        Exit Do
                     End If
                     grr1 += 1
                     GoTo cont
@@ -229,31 +230,31 @@ Public Class frmQueryCits
 
 cont:
             Loop
-            Button1.Enabled = True
-            TextBox1.Enabled = True
-            TextBox2.Enabled = True
-
-            txtQueryNameAW.Enabled = True
-            txtQueryNumAW.Enabled = True
-
-            btnQueryNameAW.Enabled = True
-            btnQueryNumAW.Enabled = True
 
             Form1.txtAW.SelectionStart = Len(Form1.txtAW.Text)
             Form1.txtAW.SelectedText = ControlChars.NewLine
         Catch ex As Exception
 
         End Try
+        Button1.Enabled = True
+        TextBox1.Enabled = True
+        TextBox2.Enabled = True
+
+        txtQueryNameAW.Enabled = True
+        txtQueryNumAW.Enabled = True
+
+        btnQueryNameAW.Enabled = True
+        btnQueryNumAW.Enabled = True
     End Sub
 
 
     Private Sub TextBox1_TextChanged(sender As System.Object, e As System.EventArgs) Handles TextBox1.TextChanged
-        Dim double1 As Double = 0
-        If Not Double.TryParse(TextBox1.Text, double1) Then TextBox1.Text = ""
+        Dim number1 As Integer = 0
+        If Not Integer.TryParse(TextBox1.Text, number1) Then TextBox1.Text = ""
     End Sub
 
     Private Sub TextBox2_TextChanged(sender As System.Object, e As System.EventArgs) Handles TextBox2.TextChanged
-        Dim double1 As Double = 0
-        If Not Double.TryParse(TextBox2.Text, double1) Then TextBox2.Text = ""
+        Dim number1 As Integer = 0
+        If Not Integer.TryParse(TextBox2.Text, number1) Then TextBox2.Text = ""
     End Sub
 End Class
