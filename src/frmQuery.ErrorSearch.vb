@@ -292,18 +292,18 @@ Partial Class frmQuery
                 MsgBox("No objects found!", MsgBoxStyle.Information, "Nothing Found")
             End If
 
-            frmErrorSearch.chkKeepOpen.Enabled = True
-            frmErrorSearch.chkSaveSearch.Enabled = True
-            frmErrorSearch.chkNotShow.Enabled = True
-            frmErrorSearch.chkShowAction.Enabled = True
-            frmErrorSearch.chkShowNames.Enabled = True
-            frmErrorSearch.Button3.Enabled = True
-            frmErrorSearch.Button1.Enabled = True
-            frmErrorSearch.Button2.Enabled = True
-
         Catch ex As Exception
             MsgBox(ex.Message.ToString)
         End Try
+
+        frmErrorSearch.chkKeepOpen.Enabled = True
+        frmErrorSearch.chkSaveSearch.Enabled = True
+        frmErrorSearch.chkNotShow.Enabled = True
+        frmErrorSearch.chkShowAction.Enabled = True
+        frmErrorSearch.chkShowNames.Enabled = True
+        frmErrorSearch.Button3.Enabled = True
+        frmErrorSearch.Button1.Enabled = True
+        frmErrorSearch.Button2.Enabled = True
     End Sub
 
     ''' <summary>
