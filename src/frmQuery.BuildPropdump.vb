@@ -328,11 +328,9 @@ Partial Friend Class frmQuery
                     action = s.Substring(owner_begin, action_begin)
                     Dim data3() As Byte = System.Text.Encoding.Default.GetBytes(action)
                     For i As Integer = 0 To (data3.Length - 1)
-                        ' The "&H.." strings are converted to numbers for the comparison. &H80 and
-                        ' &H3F become carriage return and &H7F becomes line feed, so a literal "?"
-                        ' (&H3F) in the text also turns into a carriage return.
+                        ' The "&H.." strings are converted to numbers for the comparison. &H80
+                        ' becomes carriage return and &H7F becomes line feed.
                         If data3(i) = "&H80" Then data3(i) = "&H0D"
-                        If data3(i) = "&H3F" Then data3(i) = "&H0D"
                         If data3(i) = "&H7F" Then data3(i) = "&H0A"
                     Next
                     action = System.Text.Encoding.Default.GetString(data3)
@@ -340,7 +338,6 @@ Partial Friend Class frmQuery
                     Dim data4() As Byte = System.Text.Encoding.Default.GetBytes(description)
                     For i As Integer = 0 To (data4.Length - 1)
                         If data4(i) = "&H80" Then data4(i) = "&H0D"
-                        If data4(i) = "&H3F" Then data4(i) = "&H0D"
                         If data4(i) = "&H7F" Then data4(i) = "&H0A"
                     Next
                     description = System.Text.Encoding.Default.GetString(data4)

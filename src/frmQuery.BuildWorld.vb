@@ -529,12 +529,9 @@ Partial Friend Class frmQuery
                         Dim bstops As Byte() = System.Text.Encoding.Default.GetBytes(objname)
                         For znx As Integer = 0 To bstops.Length - 1
                             ' VB converts the string "&H80" to the number 128 before comparing
-                            ' with the byte. Bytes 0x80 and 0x3F become CR (0x0D) and 0x7F becomes
-                            ' LF (0x0A), so a literal "?" (0x3F) in the text also turns into CR.
+                            ' with the byte. Byte 0x80 becomes CR (0x0D) and 0x7F becomes LF
+                            ' (0x0A), the reverse of the propdump writer.
                             If bstops(znx) = "&H80" Then
-                                bstops(znx) = "&H0D"
-                            End If
-                            If bstops(znx) = "&H3F" Then
                                 bstops(znx) = "&H0D"
                             End If
                             If bstops(znx) = "&H7F" Then
@@ -549,9 +546,6 @@ Partial Friend Class frmQuery
                         Dim bstops2 As Byte() = System.Text.Encoding.Default.GetBytes(objattrib)
                         For znx As Integer = 0 To bstops2.Length - 1
                             If bstops2(znx) = "&H80" Then
-                                bstops2(znx) = "&H0D"
-                            End If
-                            If bstops2(znx) = "&H3F" Then
                                 bstops2(znx) = "&H0D"
                             End If
                             If bstops2(znx) = "&H7F" Then

@@ -352,14 +352,10 @@ Partial Friend Class frmQuery
                     Dim bytearray As Byte()
                     bytearray = System.Text.Encoding.Default.GetBytes(ObjectName1)
 
-                    ' Maps 0x80 and 0x3F to CR and 0x7F to LF, so the name can show line breaks
-                    ' that a single line read by ReadLine cannot contain. A literal question mark
-                    ' (0x3F) also becomes CR.
+                    ' Maps 0x80 to CR and 0x7F to LF, so the name can show line breaks that a
+                    ' single line read by ReadLine cannot contain.
                     For i = 0 To bytearray.Length - 1
                         If bytearray(i) = &H80 Then
-                            bytearray(i) = &HD
-                        End If
-                        If bytearray(i) = &H3F Then
                             bytearray(i) = &HD
                         End If
                         If bytearray(i) = &H7F Then
@@ -379,9 +375,6 @@ Partial Friend Class frmQuery
                     ' Uses the same byte mapping as the name.
                     For i = 0 To bytearray1.Length - 1
                         If bytearray1(i) = &H80 Then
-                            bytearray1(i) = &HD
-                        End If
-                        If bytearray1(i) = &H3F Then
                             bytearray1(i) = &HD
                         End If
                         If bytearray1(i) = &H7F Then
