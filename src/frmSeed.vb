@@ -12,8 +12,8 @@ Public Class frmSeed
     ''' </summary>
     Public WithEvents SeedBot As Instance
     ''' <summary>
-    ''' Scaled coordinates kept as text, z from N/S, x from W/E, y from altitude; they keep their
-    ''' values between clicks.
+    ''' Scaled coordinates kept as text, z from N/S, x from W/E, y from altitude (0 when none is
+    ''' typed); each seed sets all three.
     ''' </summary>
     Dim int_z As String
     Dim int_x As String
@@ -112,7 +112,7 @@ Public Class frmSeed
                 End If
 
                 ' The empty token left by the trailing space counts as Nothing, which makes the
-                ' altitude optional.
+                ' altitude optional; without one the object goes to altitude 0.
                 If Coords(2) <> Nothing Then
                     If Coords(2).contains("A") Then
 
@@ -133,6 +133,8 @@ Public Class frmSeed
                         int_y = int_y_value_Double
 
                     End If
+                Else
+                    int_y = 0
                 End If
 
                 Seed()
