@@ -40,6 +40,8 @@ Public Class frmTeleports
                     txtYaw.Text = "0"
                 End If
 
+                ' The grid's edits and deletions are saved first, so the reload below keeps them.
+                SaveData()
                 Dim sw As IO.StreamWriter = New IO.StreamWriter(Application.StartupPath & "\Teleports.txt", True)
                 ' Each line is stored as world|N-S|W-E|height|yaw|description, with world and
                 ' height lower-cased and both coordinates upper-cased, e.g.
