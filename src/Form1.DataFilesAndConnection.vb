@@ -147,11 +147,9 @@ Partial Public Class Form1
     Public Function CheckConn() As String
         Dim HostName As String = "auth.activeworlds.com" ' This is the domain name of the site you are checking.
         Dim PortNumber As Integer = 6670 ' This is the Port Number to check. 6670 is for Activeworld Browser.
-        ' The DNS lookup is outside the Try, so a failed lookup reaches the caller as an
-        ' exception.
-        Dim HostAddress As System.Net.IPAddress = System.Net.Dns.GetHostAddresses(HostName)(0) ' This line will create the needed IP Address of the session.
-
         Try
+            ' A failed DNS lookup is a SocketException too, so it also gives "False".
+            Dim HostAddress As System.Net.IPAddress = System.Net.Dns.GetHostAddresses(HostName)(0) ' This line will create the needed IP Address of the session.
             Using Socket As New Socket(System.Net.Sockets.AddressFamily.InterNetwork, System.Net.Sockets.SocketType.Stream, System.Net.Sockets.ProtocolType.Tcp)
             Socket.Connect(HostAddress, PortNumber) ' This line will attempt to connect to the host and port specified above.
             If (Socket.Connected = True) Then

@@ -635,7 +635,7 @@ Public Class LoginForm1
             Catch ex As Exception
                 MsgBox("Wrong format on the Presets!" & vbNewLine & _
                        "The file has been renamed to ""Preset_old.txt"" so you can retrieve the already saved presets.", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "Error!")
-                My.Computer.FileSystem.RenameFile(Application.StartupPath & "\Preset.txt", "Preset_old.txt")
+                My.Computer.FileSystem.MoveFile(Application.StartupPath & "\Preset.txt", Application.StartupPath & "\Preset_old.txt", True)
                 Exit Try
             End Try
         End If
@@ -732,8 +732,8 @@ Public Class LoginForm1
         Dim strHost As String = Form1.UNIHost
         Dim strPort = Form1.UNIPort
 
-        Dim hostIP As System.Net.IPAddress = System.Net.Dns.GetHostAddresses(strHost)(0)
         Try
+            Dim hostIP As System.Net.IPAddress = System.Net.Dns.GetHostAddresses(strHost)(0)
             Dim testSocket As New System.Net.Sockets.Socket( _
             System.Net.Sockets.AddressFamily.InterNetwork, _
             System.Net.Sockets.SocketType.Stream, _
