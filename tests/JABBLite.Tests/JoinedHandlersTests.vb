@@ -61,6 +61,13 @@ Public Class JoinedHandlersTests
 
         Forms.Form1.SeedAObjectAtLocationToolStripMenuItem.PerformClick()
         Assert.AreEqual("testworld", Forms.frmSeed.txtWorld.Text)
+        Forms.frmSeed.txtCoords.Text = "1N 1W 5a"
+        answer = AnswerDialog()
+        Forms.frmSeed.btnOK.PerformClick()
+        answer.Stop()
+        Assert.IsTrue(PumpUntil(Function() ServerOutput().Contains("at x=1000 y=5000 z=1000"), 10), ServerOutput())
+        ' Without an altitude the object goes to altitude 0, not to the one typed before.
+        Forms.Form1.SeedAObjectAtLocationToolStripMenuItem.PerformClick()
         Forms.frmSeed.txtCoords.Text = "1.5N 2W"
         answer = AnswerDialog()
         Forms.frmSeed.btnOK.PerformClick()
@@ -133,6 +140,84 @@ Public Class JoinedHandlersTests
         Assert.AreEqual("http://127.0.0.1/open.png", hud.txtPicHUDShow.Text)
         hud.Close()
         File.Delete(DataPath("HUD-Presets.txt"))
+    End Sub
+
+    <Test>
+    Public Sub HudApplyWithABlankBoxCopiesTheOtherSettings()
+        Dim hud = Forms.frmHUD
+        Dim settingsFile As String = DataPath("settings.xml")
+        Dim oldSettings As Byte() = File.ReadAllBytes(settingsFile)
+        hud.Show()
+        hud.chkHUDenable.Checked = True
+        DialogText = Nothing
+        Dim answer As Timer = AnswerDialog()
+        Try
+            ' Text overlay, a later apply: the offset box emptied.
+            hud.radHUDText.Checked = True
+            Forms.Form1.text_enabled = False
+            hud.txtOffsetText.Text = ""
+            hud.btnApply.PerformClick()
+            Assert.AreEqual("0", hud.txtOffsetText.Text)
+            ' Picture overlay, the first apply: the width of unused slot 2 emptied.
+            hud.radHUDImages.Checked = True
+            Forms.Form1.pic_enabled = True
+            hud.chkOpen3.Checked = True
+            hud.txtPicHUDWidth2.Text = ""
+            hud.btnApply.PerformClick()
+            Assert.AreEqual(3, Forms.Form1.HUDPicHide)
+            Assert.IsNull(DialogText, DialogText)
+            ' A lone minus, which the offset boxes let through, on a later apply.
+            Forms.Form1.pic_origin = False
+            hud.txtPicHUDOffsetUD2.Text = "-"
+            hud.btnApply.PerformClick()
+            Assert.IsTrue(hud.Visible)
+        Finally
+            answer.Stop()
+            hud.Close()
+            File.WriteAllBytes(settingsFile, oldSettings)
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub HudToggleHidesTheButtonsOfEachClickerOnly()
+        Dim form1 = Forms.Form1
+        Server("arrive Dora ip=127.0.0.5")
+        Server("arrive Edna ip=127.0.0.6")
+        Assert.IsTrue(PumpUntil(Function() form1.cboAW.Items.Contains("Dora") AndAlso form1.cboAW.Items.Contains("Edna"), 10), "Dora and Edna did not arrive")
+        Dim toggle As String = CInt(form1.HUD_ID & "655").ToString
+        form1.bol_InGlobal = True
+        form1.enable_HUD = True
+        form1.HUDPictures = False
+        Try
+            ' Each one's first click hides that one's buttons, whatever the other did before.
+            For Each name In {"Dora", "Edna"}
+                Dim before As Integer = ServerOutput().Length
+                Server("hudclick " & name & " " & toggle)
+                Assert.IsTrue(PumpUntil(Function() ServerOutput().Substring(before).Split({vbLf}, StringSplitOptions.None).Any(
+                    Function(line) line.Contains("HudCreate id=" & toggle & " to " & name & "#") AndAlso line.TrimEnd().EndsWith("text=""Show""")), 10), ServerOutput().Substring(before))
+            Next
+        Finally
+            form1.bol_InGlobal = False
+            form1.HUDusers.Clear()
+            Server("leave Dora")
+            Server("leave Edna")
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub CitizenQueriesPassOverAnEmptyRangeBoxAndAnOutOfRangeNumber()
+        Forms.Form1.CitizenQueriesToolStripMenuItem.PerformClick()
+        Dim cits = Forms.frmQueryCits
+        cits.TextBox1.Text = ""
+        cits.TextBox2.Text = "3"
+        cits.Button1.PerformClick()
+        cits.txtQueryNumAW.Text = "99999999999"
+        cits.btnQueryNumAW.PerformClick()
+        cits.TextBox1.Text = "2"
+        cits.Button1.PerformClick()
+        StringAssert.Contains("#3  Bob", Forms.Form1.txtAW.Text)
+        Assert.IsTrue(cits.TextBox1.Enabled)
+        cits.Close()
     End Sub
 
     <Test>

@@ -59,4 +59,47 @@ Public Class LoginTests
             File.Delete(DataPath("db-" & server.Port & ".txt"))
         End Using
     End Sub
+
+    <Test>
+    Public Sub UniverseHostThatDoesNotResolveShowsNoConnection()
+        If Forms.Form1.KillBotToolStripMenuItem.Enabled Then Forms.Form1.KillBotToolStripMenuItem.PerformClick()
+        Dim login = Forms.LoginForm1
+        login.Show()
+        login.txtCitNR.Text = "1"
+        login.txtPW.Text = "secret"
+        login.txtBotName.Text = "Greeter"
+        login.txtWorld.Text = "Testworld"
+        Forms.Form1.UNIHost = "nohost.invalid"
+        Forms.Form1.bol_UniDisconnect = False
+        DialogText = Nothing
+        Dim answer = AnswerDialog()
+        login.OK.PerformClick()
+        Assert.IsTrue(PumpUntil(Function() DialogText IsNot Nothing, 20), "no message")
+        answer.Stop()
+        StringAssert.Contains("No connection to the Universe!", DialogText)
+    End Sub
+
+    <Test>
+    Public Sub MalformedPresetFileIsSetAsideOverAnEarlierCopy()
+        Dim presets As String = DataPath("Preset.txt")
+        Dim oldCopy As String = DataPath("Preset_old.txt")
+        File.WriteAllText(oldCopy, "earlier copy" & vbCrLf)
+        File.WriteAllText(presets, "Local|1" & vbCrLf)
+        DialogText = Nothing
+        Dim answer = AnswerDialog()
+        Using login As New JABB_Lite.LoginForm1
+            Try
+                login.Show()
+                Assert.IsTrue(PumpUntil(Function() DialogText IsNot Nothing, 10), "no message")
+                StringAssert.Contains("Wrong format on the Presets!", DialogText)
+                PumpUntil(Function() False, 1)
+                Assert.IsFalse(File.Exists(presets), "Preset.txt not set aside")
+                Assert.AreEqual("Local|1" & vbCrLf, File.ReadAllText(oldCopy))
+            Finally
+                answer.Stop()
+                File.Delete(presets)
+                File.Delete(oldCopy)
+            End Try
+        End Using
+    End Sub
 End Class

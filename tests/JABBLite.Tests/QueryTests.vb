@@ -7,7 +7,8 @@ Public Class QueryTests
         "[citizens]" & vbLf & "1|Lead Owner|secret|" & vbLf &
         "[world Dumpworld]" & vbLf & "WorldBotsRight=*" & vbLf &
         "[objects Dumpworld]" & vbLf & "1|1|1700000000|0 0 0|0 0 0|0|first.rwx|||" & vbLf &
-        "2|1|1700000000|1500 0 -500|0 0 0|0|second.rwx|||" & vbLf & "3|1|1700000000|12000 0 8000|0 0 0|0|third.rwx|||" & vbLf
+        "2|1|1700000000|1500 0 -500|0 0 0|0|second.rwx|||" & vbLf & "3|1|1700000000|12000 0 8000|0 0 0|0|third.rwx|||" & vbLf &
+        "4|1|1700000000|3000 0 3000|0 0 0|0|fourth.rwx|why?|create sign; activate url http://x/?id=3|" & vbLf
 
     ''' <summary>Runs a propdump of the bot's own world in the open query window and returns the file's text.</summary>
     Private Function Propdump() As String
@@ -49,6 +50,61 @@ Public Class QueryTests
             Next
             Forms.frmQuery.Close()
         End Using
+    End Sub
+
+    <Test>
+    Public Sub LoadedPropdumpKeepsTheQuestionMarksOfAnAction()
+        Using server As New ServerStandIn(DumpWorld)
+            server.LogIn("Dumper", "Dumpworld")
+            Forms.Form1.ObjectQueriesToolStripMenuItem.PerformClick()
+            Propdump()
+            Dim query = Forms.frmQuery
+            Dim pick As Timer = AnswerDialog(DataPath("Propdumps\dumpworld_" & Format(Now, "yyyy-MM-dd") & ".txt"))
+            query.btnLoadDump.PerformClick()
+            pick.Stop()
+            Assert.IsTrue(PumpUntil(Function() query.lblStatus.Text.StartsWith("Loading done"), 20), query.lblStatus.Text)
+            Dim cells As String() = query.dg.Rows.Cast(Of DataGridViewRow)().SelectMany(Function(row) row.Cells.Cast(Of DataGridViewCell)()).Select(Function(cell) CStr(cell.Value)).ToArray()
+            Assert.IsTrue(cells.Any(Function(cell) cell IsNot Nothing AndAlso cell.Contains("url http://x/?id=3")), String.Join("|", cells))
+            query.Close()
+        End Using
+    End Sub
+
+    <Test>
+    Public Sub ErrorSearchWithALineItCannotReadGivesTheWindowBack()
+        Using server As New ServerStandIn(DumpWorld)
+            server.LogIn("Dumper", "Dumpworld")
+            Forms.Form1.ObjectQueriesToolStripMenuItem.PerformClick()
+            Forms.frmQuery.chkDumpShow.Checked = True
+            Propdump()
+            Forms.frmQuery.btnErrorSearch.PerformClick()
+            Dim search = Forms.frmErrorSearch
+            search.chkKeepOpen.Checked = True
+            search.TextBox1.Text = "Warning: unable to download http://x/nodot (404)"
+            DialogText = Nothing
+            Dim answer As Timer = AnswerDialog()
+            search.Button1.PerformClick()
+            answer.Stop()
+            Assert.IsNotNull(DialogText, "the error was not shown")
+            Assert.IsTrue(search.Button1.Enabled, "search button left disabled")
+            search.Close()
+            Forms.frmQuery.Close()
+        End Using
+    End Sub
+
+    <Test>
+    Public Sub CitizenRangeQueryAfterTheConnectionDropsGivesTheWindowBack()
+        Dim server As New ServerStandIn(DumpWorld)
+        server.LogIn("Dumper", "Dumpworld")
+        Forms.Form1.CitizenQueriesToolStripMenuItem.PerformClick()
+        server.Dispose()
+        Threading.Thread.Sleep(1000)
+        Dim cits = Forms.frmQueryCits
+        cits.TextBox1.Text = "1"
+        cits.TextBox2.Text = "2"
+        cits.Button1.PerformClick()
+        StringAssert.Contains("Connection to the server is down!", Forms.Form1.txtAW.Text)
+        Assert.IsTrue(cits.TextBox1.Enabled, "range boxes left disabled")
+        cits.Close()
     End Sub
 
 End Class

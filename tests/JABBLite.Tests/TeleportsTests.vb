@@ -37,4 +37,30 @@ Public Class TeleportsTests
             If backup IsNot Nothing Then File.WriteAllBytes(teleportsFile, backup)
         End Try
     End Sub
+
+    <Test>
+    Public Sub AddingATeleportKeepsTheRowsDeletedBefore()
+        Dim teleportsFile As String = DataPath("Teleports.txt")
+        Dim backup As Byte() = If(File.Exists(teleportsFile), File.ReadAllBytes(teleportsFile), Nothing)
+        Try
+            File.WriteAllText(teleportsFile, "aw|1N|1W|0a|0|home|" & vbCrLf & "aw|2N|2W|0a|0|shop|" & vbCrLf)
+            Forms.Form1.ManageTeleportsToolStripMenuItem.PerformClick()
+            Dim teleports = Forms.frmTeleports
+            teleports.dgAlerts.CurrentCell = teleports.dgAlerts(0, 0)
+            teleports.Delete.PerformClick()
+            teleports.txtWorld.Text = "aw"
+            teleports.txtNS.Text = "3N"
+            teleports.txtWE.Text = "3W"
+            teleports.txtA.Text = "0a"
+            teleports.txtYaw.Text = "0"
+            teleports.txtDesc.Text = "park"
+            teleports.btnAdd.PerformClick()
+            Dim descriptions As String() = teleports.dgAlerts.Rows.Cast(Of DataGridViewRow)().Select(Function(row) CStr(row.Cells(5).Value)).ToArray()
+            CollectionAssert.AreEqual({"shop", "park"}, descriptions)
+            teleports.Close()
+        Finally
+            If File.Exists(teleportsFile) Then File.Delete(teleportsFile)
+            If backup IsNot Nothing Then File.WriteAllBytes(teleportsFile, backup)
+        End Try
+    End Sub
 End Class

@@ -25,7 +25,7 @@ Friend Module TestSupport
 
     ''' <summary>
     ''' Answers the next dialog that is not one of the program's forms (a message box, an input box
-    ''' given the text, a file dialog) as a user would, with the button of that caption or its
+    ''' or a file dialog given the text) as a user would, with the button of that caption or its
     ''' accept button.
     ''' </summary>
     Friend DialogText As String
@@ -36,7 +36,7 @@ Friend Module TestSupport
                                     For Each open As Form In Application.OpenForms
                                         If open.GetType.Namespace <> "JABB_Lite" AndAlso open.Visible Then
                                             If text IsNot Nothing Then
-                                                For Each box As TextBox In open.Controls.OfType(Of TextBox)()
+                                                For Each box As Control In open.Controls.OfType(Of TextBox)().Cast(Of Control)().Concat(open.Controls.OfType(Of ComboBox)())
                                                     box.Text = text
                                                 Next
                                             End If
