@@ -325,7 +325,7 @@ Partial Public Class Form1
                         setting.PutSetting("Settings/NameDBTime", UsersCheck)
 
                         Using client As New WebClient()
-                        Dim fileSizeRequest As WebRequest = WebRequest.Create("http://userdb.example/aw/bots/Users.zip")
+                        Dim fileSizeRequest As WebRequest = WebRequest.Create("https://userdb.example/aw/bots/Users.zip")
                         fileSizeRequest.Method = WebRequestMethods.Http.Get
                         ' Get the file size in Integer
                         Dim fileSize As Integer
@@ -343,7 +343,7 @@ Partial Public Class Form1
                                 ' NameDBTrue is 0 after a download and -1, which is VB True, when
                                 ' an update is waiting for a manual download.
                                 setting.PutSetting("Settings/NameDBTrue", 0) 'set True back to 0
-                                client.DownloadFile("http://userdb.example/aw/bots/Users.zip", Application.StartupPath & "\" & "Users.zip")
+                                client.DownloadFile("https://userdb.example/aw/bots/Users.zip", Application.StartupPath & "\" & "Users.zip")
 
                                 ' ZipEntry.Extract() throws if the target file
                                 ' already exists, so the old Users.txt has to be out of the way

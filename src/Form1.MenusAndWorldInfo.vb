@@ -413,13 +413,23 @@ Partial Public Class Form1
 
             Application.DoEvents()
 
-            Dim req As WebRequest = WebRequest.Create("http://files.example/aw/bots/Users.zip")
+            Dim req As WebRequest = WebRequest.Create("https://files.example/aw/bots/Users.zip")
             req.Method = "GET"
 
-            Dim size As Integer = CInt(req.GetResponse().ContentLength)
+            Dim size As Integer
+            Try
+                size = CInt(req.GetResponse().ContentLength)
 
-            settings.PutSetting("Settings/NameDBTrue", 0)
-            wc.DownloadFile("http://files.example/aw/bots/Users.zip", "Users.zip")
+                wc.DownloadFile("https://files.example/aw/bots/Users.zip", "Users.zip")
+                settings.PutSetting("Settings/NameDBTrue", 0)
+            Catch ex As WebException
+                frmWt.Close()
+                txtAW.SelectionStart = Len(txtAW.Text)
+                txtAW.SelectionHangingIndent = 240
+                txtAW.SelectionColor = Color.Red
+                txtAW.SelectedText = vbNewLine + vbTab + "Unable to connect to the update server" + vbNewLine + vbNewLine
+                Exit Sub
+            End Try
 
             If File.Exists(Application.StartupPath + "\Users.txt-old") Then
                 File.Delete(Application.StartupPath + "\Users.txt-old")

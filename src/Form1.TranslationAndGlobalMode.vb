@@ -452,7 +452,7 @@ Partial Public Class Form1
 
     Private Sub SearchForUpdatesToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles SearchForUpdatesToolStripMenuItem.Click
 
-        Dim url_update As String = "http://updates.example/aw/bots/botupdates/"
+        Dim url_update As String = "https://updates.example/aw/bots/botupdates/"
         Dim updated_names As Boolean = False
 
         Dim myFrmWait As New frmWait
@@ -469,7 +469,7 @@ Partial Public Class Form1
             Dim wcNames As New WebClient
 
 
-            Dim ebRequest As WebRequest = WebRequest.Create("http://updates.example/aw/bots/Users.zip")
+            Dim ebRequest As WebRequest = WebRequest.Create("https://updates.example/aw/bots/Users.zip")
             ebRequest.Method = "GET"
             Dim ebResponse As WebResponse = Nothing
             Try
@@ -495,7 +495,7 @@ Partial Public Class Form1
                     SettingsN.PutSetting("Settings/NameDBTrue", 0)
 
                     'se actualizó el archivo y se tiene permiso de descargarlo
-                    wcNames.DownloadFile("http://updates.example/aw/bots/Users.zip", Application.StartupPath + "\Users.zip")
+                    wcNames.DownloadFile("https://updates.example/aw/bots/Users.zip", Application.StartupPath + "\Users.zip")
 
                     If File.Exists(Application.StartupPath + "\Users.txt-old") Then
                         File.Delete(Application.StartupPath + "\Users.txt-old")

@@ -1,7 +1,7 @@
 Imports System.IO
 Imports AW
 Public Class LoginForm1
-    Private RemotePath As String = "http://updates.example/bots/botupdates/"
+    Private RemotePath As String = "https://updates.example/bots/botupdates/"
 
     Private Sub OK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK.Click
         ErrorProvider1.Clear()

@@ -15,9 +15,12 @@ Public Class WebJobsTests
         Implements IWebRequestCreate
 
         Public Function Create(ByVal uri As Uri) As WebRequest Implements IWebRequestCreate.Create
-            Return WebRequest.Create(New Uri(Path.Combine(WwwFolder(), uri.AbsolutePath.TrimStart("/"c))))
+            Return WebRequest.Create(New Uri(Path.Combine(If(ServedFolder, WwwFolder()), uri.AbsolutePath.TrimStart("/"c))))
         End Function
     End Class
+
+    ''' <summary>When set, the folder served instead of stubs/www; an empty one answers every URL with an error.</summary>
+    Private Shared ServedFolder As String
 
     Private Shared Function WwwFolder() As String
         Dim folder As DirectoryInfo = New DirectoryInfo(Application.StartupPath)
@@ -30,14 +33,14 @@ Public Class WebJobsTests
 
     ''' <summary>
     ''' Help > Update the Users.txt file, answered Yes: the Users.zip served at
-    ''' http://files.example/aw/bots/Users.zip replaces Users.txt in the program's folder and the
+    ''' https://files.example/aw/bots/Users.zip replaces Users.txt in the program's folder and the
     ''' program's users list (Form1.UsersArr, the "newest citizen" menu line) holds the new names.
     ''' </summary>
     <Test>
     Public Sub UpdateUsersTxtReplacesTheFileAndReloadsTheNames()
         If Type.GetType("Mono.Runtime") Is Nothing Then Assert.Ignore("answers Mono's message box")
 
-        WebRequest.RegisterPrefix("http://files.example/", New StaticFolderRequestCreator)
+        WebRequest.RegisterPrefix("https://files.example/", New StaticFolderRequestCreator)
 
         Dim usersFile As String = DataPath("Users.txt")
         Dim settingsFile As String = DataPath("settings.xml")
@@ -77,4 +80,31 @@ Public Class WebJobsTests
         End Try
     End Sub
 
+    <Test>
+    Public Sub UpdateUsersTxtWithTheServerUnreachableSaysSoAndKeepsTheFile()
+        If Type.GetType("Mono.Runtime") Is Nothing Then Assert.Ignore("answers Mono's message box")
+
+        WebRequest.RegisterPrefix("https://files.example/", New StaticFolderRequestCreator)
+        Dim usersFile As String = DataPath("Users.txt")
+        Dim oldUsers As String = If(File.Exists(usersFile), File.ReadAllText(usersFile), Nothing)
+        Dim answerYes As System.Windows.Forms.Timer = Nothing
+        ServedFolder = Path.Combine(Path.GetTempPath(), "nothing-served")
+        Try
+            File.WriteAllText(usersFile, "1 Oldname" & vbCrLf)
+            Dim program = Forms.Form1
+            program.UpdateTheUserstxtFileToolStripMenuItem.Visible = True
+            answerYes = AnswerDialog(caption:="Yes")
+            program.UpdateTheUserstxtFileToolStripMenuItem.PerformClick()
+            answerYes.Stop()
+
+            StringAssert.EndsWith("Unable to connect to the update server" & vbLf & vbLf, program.txtAW.Text.Replace(vbCr, ""))
+            Assert.AreEqual("1 Oldname" & vbCrLf, File.ReadAllText(usersFile))
+            Assert.IsFalse(Application.OpenForms.OfType(Of JABB_Lite.frmWait)().Any(Function(wait) wait.Visible), "wait window left open")
+        Finally
+            ServedFolder = Nothing
+            If answerYes IsNot Nothing Then answerYes.Stop()
+            If File.Exists(usersFile) Then File.Delete(usersFile)
+            If oldUsers IsNot Nothing Then File.WriteAllText(usersFile, oldUsers)
+        End Try
+    End Sub
 End Class
