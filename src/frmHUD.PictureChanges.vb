@@ -151,10 +151,10 @@ Partial Public Class frmHUD
         ' Each picture is tested the same way as picture 1 above. Picture 1's test hangs off the
         ' selection check by ElseIf, but that branch exits, so all ten tests run independently. Or
         ' is used rather than OrElse, so every operand is evaluated even after a difference is
-        ' found. Val reads an empty width, offset or z-order box as 0. Height is compared as text,
-        ' so "07" against a stored 7 counts as a change, while width "07" matches through Val.
-        ' Transparency divides the slider value by 100 as a Double, so 75 is
-        ' compared against 0.75.
+        ' found. Blank boxes were set to "0" above, and Val reads a lone minus, which the offset
+        ' boxes let through, as 0. Height is compared as text, so "07" against a stored 7 counts
+        ' as a change, while width "07" matches through Val. Transparency divides the slider
+        ' value by 100 as a Double, so 75 is compared against 0.75.
         If UpdateOrigin(cboAnchor2.SelectedItem) <> Form1.origin2 _
             Or txtPicHUD2.Text <> Form1.HUDPic2 _
             Or txtPicHUDHeight2.Text <> Form1.int_PicHUDHeight2.ToString _
